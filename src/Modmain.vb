@@ -55,6 +55,72 @@ Module Modmain
     Friend SiIserial, WhitoutSafe As Boolean
     Friend Ltrue As Boolean
     Friend LdemoX As Byte
+    Friend CoN, CoNsus As MySqlConnection
+    Friend MyData As New DataTable
+    Friend MyCommand As New MySqlCommand
+    Friend MyCommandsUS As New MySqlCommand
+    Friend MyAdapter As New MySqlDataAdapter
+    ''' <summary>
+    ''' Opens CoN on the main database; an open CoN is closed first. False, with the error shown, when
+    ''' the server does not answer.
+    ''' </summary>
+    Friend Function ConectaLe(ByVal servidor As String, ByVal usuario As String, ByVal clave As String, ByVal basedatos As String) As Boolean
+        CN_Close(CoN)
+        Try
+            CoN = New MySqlConnection(CadenaConexion(servidor, usuario, clave, basedatos))
+            CoN.Open()
+            Return True
+        Catch ex As Exception
+            Errores_locales("ConectaLe", ex.Message, basedatos)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error de conexión con la base de datos")
+            Return False
+        End Try
+    End Function
+    ''' <summary>
+    ''' Opens CoNsus on the second database; a missing database is the usual case, so it fails quietly.
+    ''' </summary>
+    Friend Function ConectaLe3(ByVal servidor As String, ByVal usuario As String, ByVal clave As String, ByVal basedatos As String) As Boolean
+        CN_Close(CoNsus)
+        Try
+            CoNsus = New MySqlConnection(CadenaConexion(servidor, usuario, clave, basedatos))
+            CoNsus.Open()
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Friend Function CadenaConexion(ByVal servidor As String, ByVal usuario As String, ByVal clave As String, ByVal basedatos As String) As String
+        Dim stringConnec As New MySqlConnectionStringBuilder With
+{.Server = servidor,
+.Database = basedatos, .UserID = usuario, .Password = clave,
+.ConnectionTimeout = 240, .CharacterSet = "utf8"}
+        Return stringConnec.ToString
+    End Function
+    Friend Sub CN_Close(ByVal conexion As MySqlConnection)
+        Try
+            If conexion IsNot Nothing AndAlso conexion.State <> ConnectionState.Closed Then conexion.Close()
+        Catch ex As Exception
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Runs one statement on the main database over its own connection, so CoN and MyCommand keep
+    ''' their state. With callar = 0 an error is shown; with 1 it is only logged.
+    ''' </summary>
+    Friend Function CrearVarios(ByVal sql As String, ByVal callar As Integer) As Boolean
+        Try
+            Using con As New MySqlConnection(CadenaConexion(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal))
+                con.Open()
+                Using cmd As New MySqlCommand(sql, con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Return True
+        Catch ex As Exception
+            Errores_locales("CrearVarios", ex.Message, sql)
+            If callar = 0 Then MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error en la base de datos")
+            Return False
+        End Try
+    End Function
     Friend Function LeerInicio() As Boolean
         Dim rutapath As String = RutaLocal.ToString & Tnfileinfo
         If My.Computer.FileSystem.FileExists(rutapath) Then

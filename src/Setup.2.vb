@@ -231,7 +231,7 @@ Partial Public Class setup
     Sub RellenarDataCountry_ByID(piasss As Integer)
 
         Dim xpos As New Prod_listados
-        Dim xdata As New DataCountryIntegred
+        Dim xdata As DataCountryIntegred
         xdata = xpos.Dev_Data_Integrated_Countries(piasss)
         lblidcountry.Text = xdata.codigoNumPaisSTR
         cmbcountry.Text = xdata.nombrPaisSTR

@@ -118,7 +118,7 @@ Public Class Tecnicos
         Seguro(10, "Registrar Pago en Orden " & db1.Item(0, slrow).Value)
         If HRespA = False Then Exit Sub
         If CrearVarios("UPDATE ordenes SET ccheck = '1' WHERE otempc ='" & db1.Item(0, slrow).Value & "' ;", 0) = True Then
-            Hist_PagoTecnico(Today.Date, TimeOfDay + ControlChars.Tab & db1.Item(0, slrow).Value & ControlChars.Tab & db1.Item(1, slrow).Value & ControlChars.Tab & db1.Item(4, slrow).Value & ControlChars.Tab & db1.Item(5, slrow).Value & ControlChars.Tab & db1.Item(6, slrow).Value)
+            Hist_PagoTecnico(Today.Date, TimeOfDay & ControlChars.Tab & db1.Item(0, slrow).Value & ControlChars.Tab & db1.Item(1, slrow).Value & ControlChars.Tab & db1.Item(4, slrow).Value & ControlChars.Tab & db1.Item(5, slrow).Value & ControlChars.Tab & db1.Item(6, slrow).Value)
             MsgBox("Pago registrado en Orden (" & db1.Item(0, slrow).Value & ") Satisfactoriamente", MsgBoxStyle.Information, "Orden Guardada")
             BuscaporBusquedas(date1.Text, date2.Text, cmbmoving.Text, lblopcionbuscar.Text, lbltotal1.Text)
         Else

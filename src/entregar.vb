@@ -15,7 +15,7 @@ Public Class entregar
 
                     ' Quotes are dropped and the fault and repair texts are cut to 250 characters
                     ' before escaping.
-                    If CrearVarios("UPDATE equipos SET estatus ='ORDEN CERRADA', eulfall ='" & MySqlHelper.EscapeString(Left(Replace(ordenes.TextBox6.Text, "'", "", 1), 250)) & "', eulfix = '" & MySqlHelper.EscapeString(Left(Replace(ordenes.textbox7.Text, "'", "", 1), 250)) & "', efechaent ='" & txtemite.Text & "', efechawarranty ='" & txtgarantia.Text & "' WHERE equipoid ='" & Val(ordenes.lbledquipo.text) & "' ;", 0) = True Then
+                    If CrearVarios("UPDATE equipos SET estatus ='ORDEN CERRADA', eulfall ='" & MySqlHelper.EscapeString(Strings.Left(Replace(ordenes.TextBox6.Text, "'", "", 1), 250)) & "', eulfix = '" & MySqlHelper.EscapeString(Strings.Left(Replace(ordenes.textbox7.Text, "'", "", 1), 250)) & "', efechaent ='" & txtemite.Text & "', efechawarranty ='" & txtgarantia.Text & "' WHERE equipoid ='" & Val(ordenes.lbledquipo.text) & "' ;", 0) = True Then
                         equipos.FindEquipo(ordenes.lbledquipo.Text, 1)
 
 
