@@ -61,8 +61,8 @@ Module Modmain
     Friend MyCommandsUS As New MySqlCommand
     Friend MyAdapter As New MySqlDataAdapter
     ''' <summary>
-    ''' Opens CoN on the main database; an open CoN is closed first. False, with the error shown, when
-    ''' the server does not answer.
+    ''' Opens CoN on the main database; an open CoN is closed first. False, with the error logged, when
+    ''' the server does not answer (callers return quietly; splash ends the program).
     ''' </summary>
     Friend Function ConectaLe(ByVal servidor As String, ByVal usuario As String, ByVal clave As String, ByVal basedatos As String) As Boolean
         CN_Close(CoN)
@@ -72,7 +72,6 @@ Module Modmain
             Return True
         Catch ex As Exception
             Errores_locales("ConectaLe", ex.Message, basedatos)
-            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error de conexión con la base de datos")
             Return False
         End Try
     End Function

@@ -1,0 +1,17 @@
+Public Class ArranqueTests
+    <Fact>
+    Public Sub ArranqueLeeLaBaseYLaCompania()
+        Preparar("TALLER DE PRUEBA")
+        Assert.True(VerificarVerDB())
+        Assert.True(CargarSetupValues())
+        Assert.Equal("TALLER DE PRUEBA", NombreEmpresa.ToString)
+        Assert.Equal("RIF", IDPAIS.ToString)
+    End Sub
+
+    <Fact>
+    Public Sub SinBaseDeDatosVerificarVerDBFalla()
+        Preparar()
+        DBGlobal = "servicios_no_existe"
+        Assert.False(VerificarVerDB())
+    End Sub
+End Class
