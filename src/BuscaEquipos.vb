@@ -242,7 +242,7 @@ Public Class BuscaEquipos
 
 
 
-            Case "Equipos"
+            Case "Equipos", "Trabajos"
                 equipos.txtsearch.Text = abuscar
                 equipos.FindEquipo(abuscar, 0)
                 equipos.txtsearch.Focus()

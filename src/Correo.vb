@@ -29,7 +29,7 @@ Public Class Correo
             secure = 0
         Else
             Dim mdat(8) As String
-            mdat = Split(dat & Chr(166) & 1, Chr(166))
+            mdat = Split(dat & "|" & 1, "|")
             f_desde = mdat(0)
             servidor = mdat(1)
             puerto = mdat(2)
@@ -45,7 +45,7 @@ Public Class Correo
         msgoculto = Replace(msgoculto, " ", "")
         msgoculto = Replace(msgoculto, ";", ",")
 
-        ccuerpo = ccuerpo & loadMail(RutaMain.ToString & Empfolder & "Resources\", 1)
+        ccuerpo = ccuerpo & loadMail(RutaMain.ToString & Empfolder & "Servicios\", 1)
         '-------------------------------------------------
         Try
             MyMailMessage = New MailMessage(f_desde, para, asunto, ccuerpo)
@@ -73,7 +73,7 @@ Public Class Correo
 
     Friend Function Save_Correo(what_save As String) As Boolean
         Try
-            FileOpen(1, RutaMain.ToString & Empfolder & "data\smail1.dbf", OpenMode.Output)
+            FileOpen(1, RutaMain.ToString & Empfolder & "Data\smail1.dbf", OpenMode.Output)
             PrintLine(1, Chr(220) & what_save)
             FileClose(1)
             Return True
@@ -87,7 +87,7 @@ Public Class Correo
     Friend Function Open_Correo() As String
         Dim ldato As String = ""
         Try
-            FileOpen(1, RutaMain.ToString & Empfolder & "data\smail1.dbf", OpenMode.Input)
+            FileOpen(1, RutaMain.ToString & Empfolder & "Data\smail1.dbf", OpenMode.Input)
             While Not EOF(1)
                 ldato = Mid(LineInput(1), 2)
             End While
@@ -140,7 +140,7 @@ Public Class Correo
         Next
         Return Resultado
     End Function
-    Private Function EncriptarCaracter(caracter As String, variable As Integer, a_indice As Integer) As String
+    Private Function EncriptarCaracter(caracter As Char, variable As Integer, a_indice As Integer) As String
         Dim caracter_busca As String
         Dim Posicion As Integer
         Dim Resultado As String = ""
@@ -164,7 +164,7 @@ Public Class Correo
 
         Return Resultado
     End Function
-    Private Function DesEncriptarCaracter(caracter As String, variable As Integer, a_indice As Integer) As String
+    Private Function DesEncriptarCaracter(caracter As Char, variable As Integer, a_indice As Integer) As String
         Dim caracter_busca As String
         Dim Posicion As Integer
         Dim Resultado As String = ""

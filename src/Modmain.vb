@@ -445,7 +445,9 @@ Module Modmain
     End Sub
     Friend Function Seguro(ByVal CodEA As Short, ByVal edescribe As String) As Boolean
         ' With WhitoutSafe on, the "acceso total" role skips the password dialog. Every other case
-        ' passes the code in pasword.Tag and the text in lblpasw.Tag.
+        ' passes the code in pasword.Tag and the text in lblpasw.Tag. HRespA is cleared first, so a
+        ' cancelled dialog leaves it False.
+        HRespA = False
         If WhitoutSafe = True And Quien_Es = "acceso total" Then
             Seguridad(CodEA, edescribe)
         Else
@@ -501,7 +503,7 @@ Module Modmain
                 MsgBox("Acceso denegado a Usuario", vbInformation, "Usuario no Autorizado")
                 Exit Function
             Else
-                Tecnicos.lbltotal1.Text = UserOnline
+                Tecnicos.lbltotal1.Text = UsuarioDiario
                 Tecnicos.ShowDialog()
             End If
         ElseIf CodEA = 6 Then
@@ -1736,7 +1738,7 @@ Module Modmain
                     ' matching row, Quien_Es and UsuarioDiario keep their old values and the
                     ' result is False; any error also gives False.
                     Do While rdr.Read()
-                        Quien_Es = LCase(rdr.GetString("permisos"))
+                        Quien_Es = LCase(UsuariosF.DevPermiso(rdr.GetInt32("logsg")))
                         UsuarioDiario = suer.ToLower()
                         linkd = True
                     Loop
@@ -1806,4 +1808,139 @@ Module Modmain
         End Try
     End Function
     '////////////////////////////////////////////////////////////////////////// FUNCIONES PARA SERVICIOS-ORDENES
+    '////////////////////////////////////////////////////////////////////////// MANTENIMIENTO DE BASE DE DATOS
+    ''' <summary>
+    ''' Runs SQL on the server without choosing a database, so it can create or drop one. With
+    ''' callar = 0 an error is shown, as in CrearVarios.
+    ''' </summary>
+    Private Function CrearVariosServidor(ByVal sql As String, ByVal callar As Integer) As Boolean
+        Try
+            Using con As New MySqlConnection(CadenaConexion(Ser_localHost, UserDordabexRoot, PassDordabexRoot, ""))
+                con.Open()
+                Using cmd As New MySqlCommand(sql, con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Return True
+        Catch ex As Exception
+            Errores_locales("CrearVariosServidor", ex.Message, Left(sql, 200))
+            If callar = 0 Then MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error en la base de datos")
+            Return False
+        End Try
+    End Function
+    ''' <summary>
+    ''' Creates db when missing and runs schema.sql in it. The schema only adds what is missing
+    ''' (tables and the fijos row at version 17), so an existing database keeps its rows.
+    ''' </summary>
+    Friend Function CrearDBase(ByVal db As String, ByVal callar As Integer) As Boolean
+        Dim esquema As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema.sql"))
+        Return CrearVariosServidor("CREATE DATABASE IF NOT EXISTS `" & db & "` CHARACTER SET utf8mb4; USE `" & db & "`;" & esquema, callar)
+    End Function
+    Friend Function Dkill_dBase(ByVal db As String) As Boolean
+        Return CrearVariosServidor("DROP DATABASE `" & db & "`;", 0)
+    End Function
+    ''' <summary>
+    ''' mysqlcheck checks every table of db, repairing what it finds damaged, and then optimizes
+    ''' them.
+    ''' </summary>
+    Friend Function Optimizar_Base(ByVal db As String, ByVal callar As Integer) As Boolean
+        Dim hecho As Boolean = HerramientaMysql("mysqlcheck", "--auto-repair --check """ & db & """", "") AndAlso HerramientaMysql("mysqlcheck", "--optimize """ & db & """", "")
+        If hecho = False And callar = 0 Then MsgBox("¡No se pudo revisar la Base de Datos " & db & "!", MsgBoxStyle.Exclamation, "Error en la base de datos")
+        Return hecho
+    End Function
+    ''' <summary>
+    ''' Brings DBGlobal up to schema.sql and stores MyDBersion. The schema adds the missing tables;
+    ''' the columns an older table lacks are copied, as SHOW CREATE TABLE writes them, from a
+    ''' scratch database made from the same file and dropped afterwards.
+    ''' </summary>
+    Friend Function ActualizarBasedeDatos(ByVal version As String) As Boolean
+        Dim copia As String = DBGlobal & "_esquema"
+        Dim hecho As Boolean = False
+        If CrearDBase(DBGlobal, 0) AndAlso CrearDBase(copia, 0) Then
+            Try
+                Using con As New MySqlConnection(CadenaConexion(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal))
+                    con.Open()
+                    Dim faltan As New DataTable
+                    Dim cmd As New MySqlCommand("SELECT n.TABLE_NAME, n.COLUMN_NAME FROM information_schema.COLUMNS n LEFT JOIN information_schema.COLUMNS v ON v.TABLE_SCHEMA = @vieja AND v.TABLE_NAME = n.TABLE_NAME AND v.COLUMN_NAME = n.COLUMN_NAME WHERE n.TABLE_SCHEMA = @copia AND v.COLUMN_NAME IS NULL;", con)
+                    cmd.Parameters.AddWithValue("@vieja", DBGlobal)
+                    cmd.Parameters.AddWithValue("@copia", copia)
+                    faltan.Load(cmd.ExecuteReader())
+                    For Each falta As DataRow In faltan.Rows
+                        Dim tabla As New DataTable
+                        tabla.Load(New MySqlCommand("SHOW CREATE TABLE `" & copia & "`.`" & falta(0) & "`;", con).ExecuteReader())
+                        For Each linea As String In Split(tabla.Rows(0).Item(1).ToString, vbLf)
+                            If linea.Trim.StartsWith("`" & falta(1) & "` ") Then
+                                Call New MySqlCommand("ALTER TABLE `" & falta(0) & "` ADD COLUMN " & linea.Trim.TrimEnd(","c) & ";", con).ExecuteNonQuery()
+                            End If
+                        Next
+                    Next
+                    cmd = New MySqlCommand("UPDATE fijos SET hdbmysqlversion = @version;", con)
+                    cmd.Parameters.AddWithValue("@version", MyDBersion)
+                    cmd.ExecuteNonQuery()
+                    hecho = True
+                End Using
+            Catch ex As Exception
+                Errores_locales("ActualizarBasedeDatos", ex.Message, version)
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error al actualizar la base de datos")
+            End Try
+        End If
+        CrearVariosServidor("DROP DATABASE IF EXISTS `" & copia & "`;", 1)
+        Return hecho
+    End Function
+    ''' <summary>
+    ''' Runs a MySQL client tool from RutaMysqlS on the program's server and user; entrada, when
+    ''' given, is a file sent to its standard input. The password goes in MYSQL_PWD, not on the
+    ''' command line that other users can read. False, with the tool's message logged, when it
+    ''' fails.
+    ''' </summary>
+    Friend Function HerramientaMysql(ByVal programa As String, ByVal argumentos As String, ByVal entrada As String) As Boolean
+        Dim proceso As New ProcessStartInfo(Replace(RutaMysqlS.ToString, "\", IO.Path.DirectorySeparatorChar) & programa, "--host=" & Ser_localHost & " --user=" & UserDordabexRoot & " " & argumentos)
+        proceso.UseShellExecute = False
+        proceso.CreateNoWindow = True
+        proceso.RedirectStandardError = True
+        proceso.RedirectStandardInput = (entrada <> "")
+        proceso.EnvironmentVariables("MYSQL_PWD") = PassDordabexRoot
+        Try
+            Using p As Process = Process.Start(proceso)
+                If entrada <> "" Then
+                    Using archivo As IO.FileStream = IO.File.OpenRead(entrada)
+                        archivo.CopyTo(p.StandardInput.BaseStream)
+                    End Using
+                    p.StandardInput.Close()
+                End If
+                Dim mensaje As String = p.StandardError.ReadToEnd()
+                p.WaitForExit()
+                If p.ExitCode = 0 Then Return True
+                Errores_locales(programa, mensaje, argumentos)
+                Return False
+            End Using
+        Catch ex As Exception
+            Errores_locales(programa, ex.Message, argumentos)
+            Return False
+        End Try
+    End Function
+    ''' <summary>
+    ''' Dumps db with mysqldump into ruta, or into RutaBackup when ruta is "". The file is named
+    ''' after the RIF and the moment, for example "J123456789_20250121_153000_4.sql"; a failed dump
+    ''' leaves no file.
+    ''' </summary>
+    Friend Function MakeAccionBackup(ByVal ruta As String, ByVal db As String, ByVal rif As String) As Boolean
+        If ruta = "" Then ruta = RutaBackup.ToString
+        Dim archivo As String = Replace(ruta, "\", IO.Path.DirectorySeparatorChar) & ReemP(rif) & "_" & Format(Now, "yyyyMMdd_HHmmss") & "_" & dataBback
+        If HerramientaMysql("mysqldump", "--result-file=""" & archivo & """ """ & db & """", "") Then Return True
+        If IO.File.Exists(archivo) Then IO.File.Delete(archivo)
+        Return False
+    End Function
+    ''' <summary>
+    ''' True only when the activation that ParamOnlyDordaBex reads for rif is one that
+    ''' YesIniciarParamDataD3All accepts: a readable file for this machine and RIF, not expired for
+    ''' more than 15 days. The demo file does not count.
+    ''' </summary>
+    Friend Function ValidarDatosACTs(ByVal rif As String) As Boolean
+        Dim licencia As New ParamOnlyDordaBex
+        Dim charIn() As String = Split(licencia.ObtenerDatosLIcenciaMIento(rif), "|")
+        If UBound(charIn) < 8 Then Return False
+        If Val(charIn(8)) <> 1 Then Return False
+        Return Not (Val(charIn(3)) = 1 And Val(charIn(2)) < -15)
+    End Function
 End Module

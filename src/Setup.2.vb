@@ -6,13 +6,13 @@ Partial Public Class setup
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub setup_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub setup_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Me.Dispose()
 
     End Sub
 
-    Private Sub setup_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub setup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lb2.BackColor = MyColorDordaBex
         Label39.BackColor = MyColorDordaBex
         lb3.BackColor = MyColorDordaBex

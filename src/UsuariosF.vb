@@ -58,7 +58,7 @@ Partial Public Class UsuariosF
         End Try
     End Sub
 
-    Private Function DevPermiso(ncodem As Integer) As String
+    Friend Function DevPermiso(ncodem As Integer) As String
         If crear1 = 10 Then
             Label4.Text = Text1.Text
         End If
@@ -496,7 +496,7 @@ Partial Public Class UsuariosF
             ByVal logsg As Integer, _
             ByVal logsrEmpty As Integer) As Boolean
         'Modificación de datos
-        If CrearVarios("UPDATE usuarios SET user ='" + MySqlHelper.EscapeString(nuserNamelo.ToLower.Trim) + "',password=SHA2('" + MySqlHelper.EscapeString(epassWord) + "', 256),permisos='" + MySqlHelper.EscapeString(eTablePermisos.Trim) + "',logsg=" + CStr(logsg) + ",logsr=" + CStr(logsrEmpty) + " WHERE user='" + MySqlHelper.EscapeString(nusermainFirst) + "'", 0) = True Then
+        If CrearVarios("UPDATE usuarios SET user ='" + MySqlHelper.EscapeString(nuserNamelo.ToLower.Trim) + "',password=IF(password='" + MySqlHelper.EscapeString(epassWord) + "', password, SHA2('" + MySqlHelper.EscapeString(epassWord) + "', 256)),permisos='" + MySqlHelper.EscapeString(eTablePermisos.Trim) + "',logsg=" + CStr(logsg) + ",logsr=" + CStr(logsrEmpty) + " WHERE user='" + MySqlHelper.EscapeString(nusermainFirst) + "'", 0) = True Then
             Return True
         Else
             Return False

@@ -29,7 +29,7 @@ Public Class clientes
 
             ElseIf pordonde = 1 Then
                 MyCommand.CommandText = "select clienteid, crif, cnombre, cotros, ctelefono, ccorreo," _
-                & " cobservaciones, cfechainicio, ccheck FROM Clientes where replace(crif,'-','') ='" & MySqlHelper.EscapeString(bfind) & "';"
+                & " cobservaciones, cfechainicio, ccheck FROM Clientes where replace(replace(crif,'-',''),'.','') ='" & MySqlHelper.EscapeString(bfind) & "';"
             End If
             MyAdapter.SelectCommand = MyCommand
             Try

@@ -11,7 +11,7 @@ Public Class dPdf
     Dim maxItems As Integer
     Friend Function ListadosEnPDF(ByVal NombreArchivo As String, ByVal Obji As Object, ByVal ititulo As String, ByVal ititulo1 As String, ByVal iforma As Short, ByVal id1 As Short, ByVal id2 As Short, ByVal id3 As Short, ByVal id4 As Short, ByVal id5 As Short, ByVal id6 As Short, ByVal id7 As Short, ByVal id8 As Short, ByVal id9 As Short, ByVal id10 As Short, ByVal id11 As Short, ByVal ch1 As Boolean) As Boolean
         Dim myDocument As New Document(PageSize.A4, 0, 0, 0, 0)
-        Dim myWriter As PdfWriter
+        Dim myWriter As PdfWriter, salida As System.IO.FileStream
         Dim content As PdfContentByte
         Dim myFont6 As BaseFont
         Dim totalpaginas As Integer
@@ -30,7 +30,8 @@ Public Class dPdf
             ' FileMode.Create overwrites any existing file. FileShare.None makes the open fail if
             ' another program holds the file, and that failure ends in the Catch, which returns
             ' False.
-            myWriter = PdfWriter.GetInstance(myDocument, New System.IO.FileStream(NombreArchivo, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.None))
+            salida = New System.IO.FileStream(NombreArchivo, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.None)
+            myWriter = PdfWriter.GetInstance(myDocument, salida)
             myDocument.Open()
 
             content = myWriter.DirectContent
@@ -221,15 +222,16 @@ Public Class dPdf
             content.EndText()
             myWriter.Flush()
             myDocument.Close()
+            salida.Close()
 
             Return True
 
         Catch e As Exception
-            ' The document is closed before the delete so the output stream opened with
+            ' The output stream is closed before the delete so the stream opened with
             ' FileShare.None is released. Otherwise the delete would find the file still in use.
             If System.IO.File.Exists(NombreArchivo) Then
                 If myDocument.IsOpen Then
-                    myDocument.Close()
+                    salida.Close()
                 End If
                 System.IO.File.Delete(NombreArchivo)
             End If
@@ -251,7 +253,7 @@ Public Class dPdf
                               ByVal i1a As Double, ByVal i2a As Double, ByVal i3a As Double, Optional ByVal chupe As Boolean = False) As Boolean
 
         Dim myDocument As New Document(PageSize.A4, 0, 0, 0, 0)
-        Dim myWriter As PdfWriter
+        Dim myWriter As PdfWriter, salida As System.IO.FileStream
         Dim content As PdfContentByte
         Dim myFont6 As BaseFont
         Dim myFont18 As BaseFont
@@ -267,7 +269,8 @@ Public Class dPdf
         Dim pagina As Integer = 1
 
         Try
-            myWriter = PdfWriter.GetInstance(myDocument, New System.IO.FileStream(NombreArchivo, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.None))
+            salida = New System.IO.FileStream(NombreArchivo, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.None)
+            myWriter = PdfWriter.GetInstance(myDocument, salida)
             myDocument.Open()
             content = myWriter.DirectContent
 
@@ -441,13 +444,14 @@ Public Class dPdf
             content.EndText()
             myWriter.Flush()
             myDocument.Close()
+            salida.Close()
 
             Return True
 
         Catch e As Exception
             If System.IO.File.Exists(NombreArchivo) Then
                 If myDocument.IsOpen Then
-                    myDocument.Close()
+                    salida.Close()
                 End If
                 System.IO.File.Delete(NombreArchivo)
             End If
@@ -465,7 +469,7 @@ Public Class dPdf
     ''' </summary>
     Friend Function PDFRecibo(ByVal NombreArchivo As String, ByVal DETPAGO As String) As Boolean
         Dim myDocument As New Document(PageSize.A4, 0, 0, 0, 0)
-        Dim myWriter As PdfWriter
+        Dim myWriter As PdfWriter, salida As System.IO.FileStream
         Dim content As PdfContentByte
         Dim myFont6 As BaseFont
         Dim myFont18 As BaseFont
@@ -483,7 +487,8 @@ Public Class dPdf
         ' indexing throws inside the Try, the partial file is deleted and False is returned.
         Volv = Split(DETPAGO, Chr(9))
         Try
-            myWriter = PdfWriter.GetInstance(myDocument, New System.IO.FileStream(NombreArchivo, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.None))
+            salida = New System.IO.FileStream(NombreArchivo, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.None)
+            myWriter = PdfWriter.GetInstance(myDocument, salida)
             myDocument.Open()
             content = myWriter.DirectContent
 
@@ -638,7 +643,9 @@ Public Class dPdf
             Dim oCode128_CharacterSetB As New Code128_CharacterSetB
             ' The barcode uses the same Val of field 0 as the order number in the title. It is
             ' drawn as an image, positioned absolutely at x 30, below the footer lines.
-            im = iTextSharp.text.Image.GetInstance(oCode128_CharacterSetB.Generate(Val(Volv(0)), True), Imaging.ImageFormat.Jpeg)
+            Dim codigoJpeg As New IO.MemoryStream
+            oCode128_CharacterSetB.Generate(Val(Volv(0)), True).Save(codigoJpeg, Imaging.ImageFormat.Jpeg)
+            im = iTextSharp.text.Image.GetInstance(codigoJpeg.ToArray())
 
             im.SetAbsolutePosition(30, totalpaginas - 20)
             myDocument.Add(im)
@@ -647,13 +654,14 @@ Public Class dPdf
             content.EndText()
             myWriter.Flush()
             myDocument.Close()
+            salida.Close()
 
             Return True
 
         Catch e As Exception
             If System.IO.File.Exists(NombreArchivo) Then
                 If myDocument.IsOpen Then
-                    myDocument.Close()
+                    salida.Close()
                 End If
                 System.IO.File.Delete(NombreArchivo)
             End If

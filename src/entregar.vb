@@ -37,14 +37,13 @@ Public Class entregar
                     End If
 
 
-                    FindLocalOrden(Label11.Text, 1)
+                    FindLocalOrden(Label11.Text, 0)
                     Dim Dm As New Impresiones
                     ' Fields are tab-separated and read from the orders form, so it must close
                     ' only after this line.
                     Dm.Informetecnico(InformeModel.ToString, Label11.Text & vbTab & ordenes.lblfecha.Text & vbTab & ordenes.Label7.Text & vbTab & txtgarantia.Text & vbTab & ordenes.lblequipop.Text & vbTab & ordenes.lblserial.Text & vbTab & ordenes.lblidcliente.Text & "-" & ordenes.lblclienten.Text & vbTab & ordenes.TextBox6.Text & vbTab & ordenes.textbox7.Text & vbTab & ordenes.Label12.Text, False)
 
                     ordenes.Close()
-                    ordenes.Dispose()
                     Me.Close()
                     Me.Dispose()
 

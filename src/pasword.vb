@@ -19,8 +19,8 @@ Public Class pasword
         openpass = IngresoSafeKeyPass(miuser, Me.txtpasword.Text)
         If openpass = True Then
             Me.Close()
-            Me.Dispose()
             Seguridad(Val(Me.Tag), lblpasw.Tag)
+            Me.Dispose()
         Else
             lblpasw.Text = "Usuario o Clave Incorrecta"
             txtpasword.Text = ""

@@ -273,9 +273,9 @@ ln1.ToString & vbTab &
                 ' image.
                 Me.pboxlogo.Image = Image.FromFile(Me.opl1.FileName)
 
-                ' The logo is copied to Servicios\logo1.jpg at 135x135. If that fails, the preview
+                ' The logo is copied to Serv\logo1.jpg at 135x135. If that fails, the preview
                 ' is cleared. A file that cannot be read as an image ends in the message below.
-                If Not CambiarImagePr(Me.opl1.FileName, 135, 135, RutaMain.ToString & Empfolder & "Servicios\logo1.jpg") Then
+                If Not CambiarImagePr(Me.opl1.FileName, 135, 135, RutaMain.ToString & Empfolder & "Serv\logo1.jpg") Then
                     Me.pboxlogo.Image = Nothing
                 End If
             End If

@@ -1,0 +1,11 @@
+Public Class Pagados
+    ' Tecnicos llena db1 con AHist_tecnico antes de mostrar la ventana; Load no la vacía.
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        AHist_tecnico(date1.Text, lbltotal1.Text)
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Me.Close()
+        Me.Dispose()
+    End Sub
+End Class
