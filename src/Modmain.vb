@@ -453,7 +453,12 @@ Module Modmain
         Else
             pasword.Tag = CodEA
             pasword.lblpasw.Tag = edescribe
-            pasword.ShowDialog()
+            ' The action runs once the dialog has closed, so a check made inside the window it opens
+            ' gets a new dialog of its own.
+            If pasword.ShowDialog() = DialogResult.OK Then
+                pasword.Dispose()
+                Seguridad(CodEA, edescribe)
+            End If
         End If
     End Function
     Friend Function Seguridad(ByVal CodEA As Short, ByVal edescribe As String) As Boolean
@@ -1927,6 +1932,7 @@ Module Modmain
     Friend Function MakeAccionBackup(ByVal ruta As String, ByVal db As String, ByVal rif As String) As Boolean
         If ruta = "" Then ruta = RutaBackup.ToString
         Dim archivo As String = Replace(ruta, "\", IO.Path.DirectorySeparatorChar) & ReemP(rif) & "_" & Format(Now, "yyyyMMdd_HHmmss") & "_" & dataBback
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(archivo))
         If HerramientaMysql("mysqldump", "--result-file=""" & archivo & """ """ & db & """", "") Then Return True
         If IO.File.Exists(archivo) Then IO.File.Delete(archivo)
         Return False

@@ -18,9 +18,7 @@ Public Class pasword
         miuser = miuser.ToLower
         openpass = IngresoSafeKeyPass(miuser, Me.txtpasword.Text)
         If openpass = True Then
-            Me.Close()
-            Seguridad(Val(Me.Tag), lblpasw.Tag)
-            Me.Dispose()
+            Me.DialogResult = DialogResult.OK
         Else
             lblpasw.Text = "Usuario o Clave Incorrecta"
             txtpasword.Text = ""
