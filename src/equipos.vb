@@ -7,7 +7,7 @@ Public Class equipos
     Private slrow As Integer
     Private lotes As Integer
 
-    Private Sub db1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles db1.CellContentClick
+    Private Sub db1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles db1.CellContentClick, db1.CellClick
         slrow = db1.CurrentRow().Index
     End Sub
 
@@ -21,8 +21,7 @@ Public Class equipos
     Private Sub AcctuarEn()
         If tlsave.Enabled = True Then Exit Sub
         If db1.Rows.Count = 0 Then Exit Sub
-        ' Column 0 holds the order number. slrow is updated only by cell-content clicks and
-        ' key-down.
+        ' Column 0 holds the order number. slrow is updated by cell clicks and key-down.
         If FindLocalOrden(db1.Item(0, slrow).Value, 0) = False Then Return
 
         ordenes.t2.Enabled = False
