@@ -102,12 +102,13 @@ Module Modmain
         End Try
     End Sub
     ''' <summary>
-    ''' Runs one statement on the main database over its own connection, so CoN and MyCommand keep
-    ''' their state. With callar = 0 an error is shown; with 1 it is only logged.
+    ''' Runs one statement on the main database (or on basedatos; "" is the server alone, to create or
+    ''' drop a database) over its own connection, so CoN and MyCommand keep their state. With
+    ''' callar = 0 an error is shown; with 1 it is only logged.
     ''' </summary>
-    Friend Function CrearVarios(ByVal sql As String, ByVal callar As Integer) As Boolean
+    Friend Function CrearVarios(ByVal sql As String, ByVal callar As Integer, Optional ByVal basedatos As String = Nothing) As Boolean
         Try
-            Using con As New MySqlConnection(CadenaConexion(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal))
+            Using con As New MySqlConnection(CadenaConexion(Ser_localHost, UserDordabexRoot, PassDordabexRoot, If(basedatos, DBGlobal)))
                 con.Open()
                 Using cmd As New MySqlCommand(sql, con)
                     cmd.ExecuteNonQuery()
@@ -1815,34 +1816,15 @@ Module Modmain
     '////////////////////////////////////////////////////////////////////////// FUNCIONES PARA SERVICIOS-ORDENES
     '////////////////////////////////////////////////////////////////////////// MANTENIMIENTO DE BASE DE DATOS
     ''' <summary>
-    ''' Runs SQL on the server without choosing a database, so it can create or drop one. With
-    ''' callar = 0 an error is shown, as in CrearVarios.
-    ''' </summary>
-    Private Function CrearVariosServidor(ByVal sql As String, ByVal callar As Integer) As Boolean
-        Try
-            Using con As New MySqlConnection(CadenaConexion(Ser_localHost, UserDordabexRoot, PassDordabexRoot, ""))
-                con.Open()
-                Using cmd As New MySqlCommand(sql, con)
-                    cmd.ExecuteNonQuery()
-                End Using
-            End Using
-            Return True
-        Catch ex As Exception
-            Errores_locales("CrearVariosServidor", ex.Message, Left(sql, 200))
-            If callar = 0 Then MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error en la base de datos")
-            Return False
-        End Try
-    End Function
-    ''' <summary>
     ''' Creates db when missing and runs schema.sql in it. The schema only adds what is missing
     ''' (tables and the fijos row at version 17), so an existing database keeps its rows.
     ''' </summary>
     Friend Function CrearDBase(ByVal db As String, ByVal callar As Integer) As Boolean
         Dim esquema As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema.sql"))
-        Return CrearVariosServidor("CREATE DATABASE IF NOT EXISTS `" & db & "` CHARACTER SET utf8mb4; USE `" & db & "`;" & esquema, callar)
+        Return CrearVarios("CREATE DATABASE IF NOT EXISTS `" & db & "` CHARACTER SET utf8mb4; USE `" & db & "`;" & esquema, callar, "")
     End Function
     Friend Function Dkill_dBase(ByVal db As String) As Boolean
-        Return CrearVariosServidor("DROP DATABASE `" & db & "`;", 0)
+        Return CrearVarios("DROP DATABASE `" & db & "`;", 0, "")
     End Function
     ''' <summary>
     ''' mysqlcheck checks every table of db, repairing what it finds damaged, and then optimizes
@@ -1889,7 +1871,7 @@ Module Modmain
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error al actualizar la base de datos")
             End Try
         End If
-        CrearVariosServidor("DROP DATABASE IF EXISTS `" & copia & "`;", 1)
+        CrearVarios("DROP DATABASE IF EXISTS `" & copia & "`;", 1, "")
         Return hecho
     End Function
     ''' <summary>
