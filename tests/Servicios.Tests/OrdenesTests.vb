@@ -44,4 +44,26 @@ Public Class OrdenesTests
         Assert.False(orden.btnfin.Enabled)
         orden.Close()
     End Sub
+
+    <Fact>
+    Public Sub EntregarCierraLaOrdenYElEquipo()
+        Preparar()
+        Valor("INSERT INTO equipos(equipoid, eserial, estatus) VALUES(8, 'S-8', 'ORDEN ABIERTA'); INSERT INTO ordenes(otempc, oequipoid, ofecha) VALUES('88', 8, '01/02/2025')")
+        ' The 30-day demo, started as the activation screen starts it, lets Legaliza through.
+        Assert.True(New ParamOnlyDordaBex().MakeDeCositasNew("J000000010"))
+        Assert.True(FindLocalOrden("88", 0))
+        Dim entrega = Global.Servicios.My.Forms.entregar
+        entrega.Label11.Text = "88"
+        entrega.Show()
+        entrega.NumericUpDown1.Value = 30
+        ' The demo notice, the closing message and the print dialog are closed unanswered.
+        Using cierre As New Timer With {.Interval = 300, .Enabled = True}
+            AddHandler cierre.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(v) v.Modal).ToList().ForEach(Sub(v) v.Close())
+            entrega.Button1.PerformClick()
+        End Using
+        Assert.Equal(1, CInt(Valor("select ostatus from ordenes where otempc='88'")))
+        Assert.Equal(Today.ToShortDateString, Valor("select fechac from ordenes where otempc='88'"))
+        Assert.Equal(Today.AddDays(30).ToShortDateString, Valor("select ogarantia from ordenes where otempc='88'"))
+        Assert.Equal("ORDEN CERRADA", Valor("select estatus from equipos where equipoid=8"))
+    End Sub
 End Class
