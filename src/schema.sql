@@ -1,6 +1,6 @@
 -- Schema of the program's main database (MyDBersion 17), in MariaDB/MySQL.
 -- Used by scripts/prepare-db.sh and by CrearDBase / ActualizarBasedeDatos (Modmain), which run it
--- statement by statement on the database named in the settings file. The code names tables in
+-- as one batch on the database named in the settings file. The code names tables in
 -- mixed case (FIJOS, Clientes): the server runs with lower_case_table_names=1.
 -- Flags read with Val are TINYINT (never TINYINT(1), which comes back as Boolean); dates are text.
 
