@@ -2,7 +2,7 @@ Public Class ConfRut
     Private datos As New Dictionary(Of String, String)
 
     Private Sub ConfRut_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Se muestran los valores del archivo actual; sin archivo, los valores por defecto.
+        ' Shows the values of the current file; with no file, the defaults.
         Dim rutapath As String = RutaLocal.ToString & Tnfileinfo
         If My.Computer.FileSystem.FileExists(rutapath) Then
             Dim buffer As String
@@ -41,7 +41,7 @@ Public Class ConfRut
     End Function
 
     ''' <summary>
-    ''' Escribe Center\efLoad.ini en el orden de campos que LeerInicio lee por posición.
+    ''' Writes Center\efLoad.ini in the field order that LeerInicio reads by position.
     ''' </summary>
     Friend Function GuardarRutas() As Boolean
         Dim menT As New Correo
@@ -93,7 +93,7 @@ Public Class ConfRut
         Catch ex As Exception
             MsgBox("¡No se pudieron crear las carpetas de datos!" & vbNewLine & ex.Message, vbExclamation, "Datos del servidor")
         End Try
-        ' Al inicio el programa sigue cargando solo; desde el menú se recarga la empresa.
+        ' At start-up the program goes on loading by itself; from the menu the company is reloaded.
         If btnexit.Text <> "Salir" Then ReinicioEmpresa()
         Me.Close()
         Me.Dispose()
@@ -104,7 +104,7 @@ Public Class ConfRut
     End Sub
 
     Private Sub ConfRut_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Sin archivo de configuración el programa no tiene servidor y no puede seguir.
+        ' Without a settings file the program has no server and cannot go on.
         If btnexit.Text = "Salir" And Not My.Computer.FileSystem.FileExists(RutaLocal.ToString & Tnfileinfo) Then End
         Me.Dispose()
     End Sub

@@ -1,5 +1,5 @@
 Public Class Pagados
-    ' Tecnicos llena db1 con AHist_tecnico antes de mostrar la ventana; Load no la vacía.
+    ' Tecnicos fills db1 with AHist_tecnico before showing the window; Load does not empty it.
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         AHist_tecnico(date1.Text, lbltotal1.Text)
     End Sub

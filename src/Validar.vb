@@ -1,5 +1,5 @@
 Public Class Validar
-    ' El título lo pone quien muestra el aviso.
+    ' Whoever shows the notice sets its title.
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Me.Close()
     End Sub

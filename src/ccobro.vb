@@ -1,9 +1,9 @@
 Public Class ccobro
-    ' date1 lo pone quien abre la ventana; la clave de desbloqueo la escribe quien crea el control.
+    ' Whoever opens the window sets date1; whoever creates the lock types the unlock key.
     ''' <summary>
-    ''' Agrega la línea que Acobro lee (la última): fecha de bloqueo, clave y contacto separados por
-    ''' tabulador y encriptados. La fecha sale de Value (Text queda vacío en Mono mientras el control
-    ''' no se ha mostrado).
+    ''' Appends the line that Acobro reads (the last one): lock date, key and contact, separated by
+    ''' tabs and encrypted. The date comes from Value (under Mono, Text stays empty while the control
+    ''' has not been shown).
     ''' </summary>
     Friend Function GuardarCobro() As Boolean
         Dim menT As New Correo

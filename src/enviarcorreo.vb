@@ -1,5 +1,5 @@
 Public Class enviarcorreo
-    ' Quien abre la ventana llena txtrecip, TextBox1 (asunto) y TextBox3 (mensaje); Load no los cambia.
+    ' Whoever opens the window fills txtrecip, TextBox1 (subject) and TextBox3 (message); Load keeps them.
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If Trim(txtrecip.Text) = "" Then
             MsgBox("¡Indique al menos un destinatario!", vbExclamation, "Enviar Correo")
@@ -8,7 +8,7 @@ Public Class enviarcorreo
         End If
         Dim C As New Correo
         Me.Cursor = Cursors.WaitCursor
-        ' Correo envía el mensaje como HTML, así que los saltos de línea pasan a <br>.
+        ' Correo sends the message as HTML, so line breaks become <br>.
         Dim enviado As Boolean = C.Enviar_correo(txtrecip.Text, TextBox1.Text, Replace(TextBox3.Text, vbNewLine, "<br>"), "")
         Me.Cursor = Cursors.Default
         If enviado Then
@@ -21,7 +21,7 @@ Public Class enviarcorreo
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        ' La dirección elegida en la lista se agrega a txtrecip (listasimple.proceder).
+        ' The address chosen in the list is added to txtrecip (listasimple.proceder).
         listasimple.Abrir_Correos("Lista de Correos")
         listasimple.ShowDialog()
     End Sub

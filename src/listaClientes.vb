@@ -1,12 +1,12 @@
 Public Class listaClientes
-    ' chkopcion.Text lo pone quien abre la lista; Load no lo cambia.
+    ' Whoever opens the list sets chkopcion.Text; Load does not change it.
     Private Sub listaClientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         BuscarClientes("")
     End Sub
 
     ''' <summary>
-    ''' Lista los clientes cuyo nombre, RIF (sin guiones) o teléfono contienen bfind; vacío lista
-    ''' todos.
+    ''' Lists the customers whose name, RIF (without dashes) or phone contain bfind; empty lists
+    ''' them all.
     ''' </summary>
     Friend Sub BuscarClientes(ByVal bfind As String)
         If Not ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) Then Exit Sub
@@ -38,7 +38,7 @@ Public Class listaClientes
 
     Private Sub db1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles db1.CellDoubleClick
         If e.RowIndex < 0 Or chkopcion.Checked = False Then Exit Sub
-        ' FindCliente carga el cliente en la ventana Clientes por su clienteid.
+        ' FindCliente loads the customer into the Clientes window by its clienteid.
         clientes.FindCliente(db1.Item(0, e.RowIndex).Value, 0)
         Me.Close()
         Me.Dispose()

@@ -191,7 +191,6 @@ Public Class ordenes
             If GuardarServicio() Then AbrirServicio(False)
             Exit Sub
         End If
-        HRespA = False
         Seguro(4, "Realizar Servicio Orden " & lblorden.Text)
         If HRespA = False Then Exit Sub
         Label7.Text = Trim(Today.Date)
@@ -200,7 +199,6 @@ Public Class ordenes
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
-        HRespA = False
         Seguro(6, "Editar Orden " & lblorden.Text)
         If HRespA = False Then Exit Sub
         t2.Enabled = True
@@ -226,7 +224,6 @@ Public Class ordenes
     End Function
 
     Private Sub btnfin_Click(sender As Object, e As EventArgs) Handles btnfin.Click
-        HRespA = False
         Seguro(7, "Entregar equipo orden " & lblorden.Text)
         If HRespA = False Then Exit Sub
         entregar.Label11.Text = lblorden.Text

@@ -41,8 +41,8 @@ INSERT IGNORE INTO `fijos` (`hdecov`, `hdbmysqlversion`) VALUES (10, '17');
 CREATE TABLE IF NOT EXISTS `usuarios` (
   `user`     VARCHAR(50)  NOT NULL,               -- lower-case login name
   `password` VARCHAR(128) NOT NULL DEFAULT '',    -- SHA2(x,256) hex (64); legacy forms store EncriptarCadena text
-  `permisos` VARCHAR(255) NOT NULL DEFAULT '',    -- role name or 25/200-char '0'/'1' string; read with GetString
-  `logsg`    INT          NOT NULL DEFAULT 0,     -- level 20..25
+  `permisos` VARCHAR(255) NOT NULL DEFAULT '',    -- role name or 25/200-char '0'/'1' string
+  `logsg`    INT          NOT NULL DEFAULT 0,     -- level 20..25; the login takes the role from it
   `logsr`    INT          NOT NULL DEFAULT 0,
   PRIMARY KEY (`user`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
