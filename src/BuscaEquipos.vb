@@ -423,7 +423,7 @@ Public Class BuscaEquipos
         ev.Graphics.DrawString(NombreEmpresa.ToString, New Font("Arial", 12, FontStyle.Bold), Brushes.Blue, 20, cory)
         ' The logo is optional and is drawn only if the file exists.
         If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") = True Then
-            ev.Graphics.DrawImage(Image.FromFile(RutaMain.ToString & Empfolder & "Serv\logo.jpg"), 700, cory, 100, 100)
+            ev.Graphics.DrawImage(Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(RutaMain.ToString & Empfolder & "Serv\logo.jpg"))), 700, cory, 100, 100)
         End If
         cory = cory + 20
         ev.Graphics.DrawString(IDPAIS.ToString & " " & RifEmpresa.ToString, New Font("Arial", 8, FontStyle.Regular), Brushes.Black, 20, cory)

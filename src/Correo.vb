@@ -67,6 +67,9 @@ Public Class Correo
         Catch ex As Exception
             Errores_locales(Err.Number, ex.Message, "Al enviar correo electronico")
             Enviar_correo = False
+        Finally
+            ' Releases the attachment so the same file can be written and sent again.
+            If MyMailMessage IsNot Nothing Then MyMailMessage.Attachments.Dispose()
         End Try
 
     End Function

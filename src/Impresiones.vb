@@ -878,7 +878,7 @@ Public Class Impresiones
         sdata = Split(VarIstrD.ToString, vbTab)
         '''''''''####IMAGEN LOGO######
         If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") Then
-            ev.Graphics.DrawImage(Image.FromFile(RutaMain.ToString & Empfolder & "Serv\logo.jpg"), 0, corey, 100, 100)
+            ev.Graphics.DrawImage(Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(RutaMain.ToString & Empfolder & "Serv\logo.jpg"))), 0, corey, 100, 100)
             corey += 120
         End If
 
@@ -975,8 +975,8 @@ Public Class Impresiones
                 PD_diaResp = PD_diag.ShowDialog
                 If PD_diaResp = Windows.Forms.DialogResult.OK Then
                     Dim contvar As Integer
-                    ' This prints ncopias1 + 1 times, as in RecibO.
-                    For contvar = 0 To ncopias1
+                    ' This prints ncopias2 + 1 times: ncopias2 holds the report copies.
+                    For contvar = 0 To ncopias2
 
                         ' "Informe II Carta" and "Informe III Carta" share the same handler, and
                         ' any other text falls back to InformetecnicoMedia.
@@ -1362,7 +1362,7 @@ Public Class Impresiones
         If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") Then
             ' The logo, if present, is drawn 100 x 100 at MarginBounds.Width + 60, which is x =
             ' 710 on Letter portrait with 1-inch margins.
-            ev.Graphics.DrawImage(Image.FromFile(RutaMain.ToString & Empfolder & "Serv\logo.jpg"), ev.MarginBounds.Width + 60, corey, 100, 100)
+            ev.Graphics.DrawImage(Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(RutaMain.ToString & Empfolder & "Serv\logo.jpg"))), ev.MarginBounds.Width + 60, corey, 100, 100)
             reduccion = 105
 
 

@@ -859,7 +859,10 @@ Module Modmain
             g.Clear(Color.White)
             g.DrawImage(OriginalBMP, New Rectangle(new_X, new_Y, new_Width, new_Height), New Rectangle(0, 0, OriginalBMP.Width, OriginalBMP.Height), GraphicsUnit.Pixel)
             ' The output is always JPEG, whatever extension UBICACIONsAVED has.
-            Thumbnail.Save(UBICACIONsAVED, Imaging.ImageFormat.Jpeg)
+            ' Written through a managed stream: Mono's drawing library does not map "\" in paths.
+            Using archivo As New IO.FileStream(UBICACIONsAVED, IO.FileMode.Create)
+                Thumbnail.Save(archivo, Imaging.ImageFormat.Jpeg)
+            End Using
             OriginalBMP.Dispose()
             g.Dispose()
             Thumbnail.Dispose()

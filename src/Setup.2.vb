@@ -74,7 +74,7 @@ Partial Public Class setup
         CO1_Plant_O()
         AbrirCF_CorreoLocal()
         ' A waiting logo1.jpg replaces logo.jpg before anything is shown. This must happen before
-        ' Image.FromFile, which keeps the loaded file locked.
+        ' the logo is loaded below.
         If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo1.jpg") = True Then
 
             Try
@@ -95,7 +95,7 @@ Partial Public Class setup
 
         End If
         If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") = True Then
-            pboxlogo.Image = Image.FromFile(RutaMain.ToString & Empfolder & "Serv\logo.jpg")
+            pboxlogo.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(RutaMain.ToString & Empfolder & "Serv\logo.jpg")))
         End If
 
         ' These defaults also cover a missing or unreadable local settings file, where CONF_LOCAL

@@ -46,7 +46,7 @@ Public Class Tecnicos
 
         ev.Graphics.DrawString(NombreEmpresa.ToString, New Font("Arial", 12, FontStyle.Bold), Brushes.Blue, 20, cory)
         If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") Then
-            ev.Graphics.DrawImage(Image.FromFile(RutaMain.ToString & Empfolder & "Serv\logo.jpg"), 700, cory, 100, 100)
+            ev.Graphics.DrawImage(Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(RutaMain.ToString & Empfolder & "Serv\logo.jpg"))), 700, cory, 100, 100)
         End If
         cory = cory + 20
         ev.Graphics.DrawString(IDPAIS.ToString & " " & RifEmpresa.ToString, New Font("Arial", 8, FontStyle.Regular), Brushes.Black, 20, cory)

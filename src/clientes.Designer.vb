@@ -332,6 +332,7 @@ Partial Class clientes
         '
         'txtsearch
         '
+        Me.txtsearch.AutoSize = False
         Me.txtsearch.Name = "txtsearch"
         Me.txtsearch.Size = New System.Drawing.Size(100, 39)
         '

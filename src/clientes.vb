@@ -226,7 +226,7 @@ Public Class clientes
         db33.Columns.Add(0, "Fecha")
         db33.Columns.Add(1, "Lotes de Equipos")
         db33.Columns.Add(2, "# Lote")
-        db33.Columns(2).Width = 0
+        db33.Columns(2).Visible = False
         Try
             db33.Rows.Clear()
             ' Each lot file name starts with the customer id before the first dot, e.g.
@@ -346,7 +346,7 @@ Public Class clientes
             ' False is concatenated as the word False, which MySQL reads as 0.
             If CrearVarios("INSERT INTO clientes(crif, cnombre, cotros, ctelefono, ccorreo, cobservaciones, cfechainicio, ccheck) VALUES('" & MySqlHelper.EscapeString(txtrif.Text) & "', '" & MySqlHelper.EscapeString(txtnombre.Text.ToUpper) & "', '" & MySqlHelper.EscapeString(txtotros.Text) &
                        "', '" & MySqlHelper.EscapeString(txttel.Text) &
-                       "', '" & MySqlHelper.EscapeString(Replace(txtemail.Text, "'", "")) & "', '" &
+                       "', '" & MySqlHelper.EscapeString(txtemail.Text.Replace("'", "")) & "', '" &
                        "', '" &
                        "', " & False & ");", 0) = True Then
 

@@ -551,6 +551,7 @@ Partial Class equipos
         '
         'txtsearch
         '
+        Me.txtsearch.AutoSize = False
         Me.txtsearch.Name = "txtsearch"
         Me.txtsearch.Size = New System.Drawing.Size(100, 39)
         '

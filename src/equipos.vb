@@ -52,6 +52,7 @@ Public Class equipos
         End If
     End Sub
     Private Shared Function SqlText(ByVal valor As String) As String
+        If valor Is Nothing Then Return ""
         Return Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(valor)
     End Function
     ''' <summary>

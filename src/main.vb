@@ -38,11 +38,11 @@ Public Class main
         ' after it, so a passing check cannot undo it.
         If VerificarPermisosdeRutasyRed() = True Then DeteneryBloquear(False) Else DeteneryBloquear(True)
         If LoclAllSystesms = True Then DeteneryBloquear(True)
-        Call Acobro()
         ' The company name is cut to 70 characters. A 90-character name shows only its first 70,
         ' and shorter names are unchanged.
         Text = "Sistemas DordaBex - Servicios Ver.  1.0.17  " & Strings.Left(NombreEmpresa.ToString, 70) & ".. Usuario: (" & UsuarioDiario & ").."
         BloquearCTRL(True)
+        Call Acobro()
         ' Only 0 gives the equipment labels. Any other value switches the button to jobs.
         If ModoTrabajo = 0 Then
             btnconsulta.Text = "Consultas"

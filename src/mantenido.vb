@@ -123,7 +123,7 @@ Public Class mantenido
 
         Return ret
     End Function
-    Private Function EncriptarCaracter(ByVal caracter As String, ByVal variable As Integer, ByVal a_indice As Integer) As String
+    Private Function EncriptarCaracter(ByVal caracter As Char, ByVal variable As Integer, ByVal a_indice As Integer) As String
         Dim nrotran As Integer
         Dim ret As String = ""
 
@@ -148,7 +148,7 @@ Public Class mantenido
 
         Return ret
     End Function
-    Private Function DesEncriptarCaracter(ByVal caracter As String, ByVal variable As Integer, ByVal a_indice As Integer) As String
+    Private Function DesEncriptarCaracter(ByVal caracter As Char, ByVal variable As Integer, ByVal a_indice As Integer) As String
         Dim nrotran As Integer
 
         Dim idx As Integer = Patron_encripta.IndexOf(caracter)

@@ -93,6 +93,8 @@ Public NotInheritable Class splash
     '-------------------------------------
     Private Sub Splash_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         '-------------------------------------
+        ' Mono raises Shown again when the splash is shown after ConfRut; the start-up runs once.
+        RemoveHandler Me.Shown, AddressOf Splash_Shown
         Me.Refresh()
         '---------------------------------------
         Mustradatos("Abriendo Configuración de Punto", "Iniciando....>", 100)
