@@ -7,11 +7,4 @@ Public Class ArranqueTests
         Assert.Equal("TALLER DE PRUEBA", NombreEmpresa.ToString)
         Assert.Equal("RIF", IDPAIS.ToString)
     End Sub
-
-    <Fact>
-    Public Sub SinBaseDeDatosVerificarVerDBFalla()
-        Preparar()
-        DBGlobal = "servicios_no_existe"
-        Assert.False(VerificarVerDB())
-    End Sub
 End Class

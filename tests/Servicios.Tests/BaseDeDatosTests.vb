@@ -23,21 +23,26 @@ Public Class BaseDeDatosTests
     End Sub
 
     <Fact>
-    Public Sub LaCopiaDeSeguridadSeRestauraEnUnaBaseVacia()
+    Public Sub LaCopiaDeSeguridadSeListaYSeRestaura()
         Preparar()
         RutaMysqlS.Length = 0 : RutaMysqlS.Append("/usr/bin\")
-        Dim carpeta As String = Path.Combine(RutaMain.ToString, "copias") & Path.DirectorySeparatorChar
+        Dim carpeta As String = Path.Combine(RutaMain.ToString, "copias")
         If Directory.Exists(carpeta) Then Directory.Delete(carpeta, True)
-        Directory.CreateDirectory(carpeta)
-        RutaBackup.Length = 0 : RutaBackup.Append(carpeta)
+        ' As LeerInicio leaves it: the folder of the settings file with a backslash appended.
+        RutaBackup.Length = 0 : RutaBackup.Append(carpeta & "\")
         Valor("INSERT INTO clientes (crif, cnombre) VALUES ('V1', 'ANA'), ('V2', 'LUIS')")
         Assert.False(MakeAccionBackup("", BaseNombre & "_no_existe", "J-1"))
-        Assert.Empty(Directory.GetFiles(carpeta))
+        Assert.False(Directory.EnumerateFiles(carpeta).Any())
         Assert.True(MakeAccionBackup("", DBGlobal, "J-1"))
-        Valor("DROP DATABASE IF EXISTS " & BaseNombre & "_copia; CREATE DATABASE " & BaseNombre & "_copia")
-        Assert.True(HerramientaMysql("mysql", BaseNombre & "_copia", Directory.GetFiles(carpeta).Single()))
-        Assert.Equal("ANA,LUIS", Valor("SELECT GROUP_CONCAT(cnombre ORDER BY cnombre) FROM " & BaseNombre & "_copia.clientes"))
-        Valor("DROP DATABASE " & BaseNombre & "_copia")
+        Valor("DELETE FROM clientes WHERE crif='V2'")
+        ' The form lists the copy; its restore asks to confirm (closed unanswered, it goes on).
+        Using copias As New backup
+            copias.Show()
+            Assert.Equal(1, copias.lstcopias.Items.Count)
+            copias.lstcopias.SelectedIndex = 0
+            ConDialogos(Sub() copias.btnrestaurar.PerformClick())
+        End Using
+        Assert.Equal("ANA,LUIS", Valor("SELECT GROUP_CONCAT(cnombre ORDER BY cnombre) FROM clientes"))
     End Sub
 
     <Fact>

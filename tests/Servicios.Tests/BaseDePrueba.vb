@@ -31,6 +31,40 @@ Friend Module BaseDePrueba
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Runs an action while a timer takes each modal dialog it opens once: a dialog that the given
+    ''' step takes (True) is left to it, any other is closed unanswered.
+    ''' </summary>
+    Friend Sub ConDialogos(ByVal accion As Action, Optional ByVal paso As Func(Of Form, Boolean) = Nothing)
+        Dim vistos As New HashSet(Of Form)
+        Using cierre As New Timer With {.Interval = 300, .Enabled = True}
+            AddHandler cierre.Tick, Sub()
+                                        For Each v As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso vistos.Add(f)).ToList()
+                                            If paso Is Nothing OrElse Not paso(v) Then v.Close()
+                                        Next
+                                    End Sub
+            accion()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Runs an action under a 30-day demo that starts today, begun as the activation screen begins
+    ''' it for a RIF of its own; the demo file is removed afterwards.
+    ''' </summary>
+    Friend Sub ConDemo(ByVal accion As Action)
+        Dim demos As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "USOIsbn")
+        Dim antes As String() = If(Directory.Exists(demos), Directory.GetFiles(demos), New String() {})
+        Try
+            Assert.True(New ParamOnlyDordaBex().MakeDeCositasNew("J" & Now.Ticks))
+            accion()
+        Finally
+            LdemoX = 0
+            For Each demo As String In Directory.GetFiles(demos).Except(antes)
+                File.Delete(demo)
+            Next
+        End Try
+    End Sub
+
     ''' <summary>Runs one query on the test database and gives its first value.</summary>
     Friend Function Valor(ByVal sql As String) As Object
         Using con As New MySqlConnection(CadenaConexion(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal))

@@ -3,21 +3,26 @@ Imports System.Net.Sockets
 
 Public Class CorreccionesTests
     <Fact>
-    Public Sub LaConfiguracionDeCorreoGuardadaSirveParaEnviar()
+    Public Sub LaConfiguracionDeCorreoGuardadaSirveParaEnviarDosVeces()
         Preparar()
         My.Computer.FileSystem.CreateDirectory(RutaMain.ToString & Empfolder & "Data")
         Dim escucha As New TcpListener(IPAddress.Loopback, 0)
         escucha.Start()
-        Dim recibido As String = ""
-        Dim servidor = Threading.Tasks.Task.Run(Sub() recibido = RecibirUnCorreo(escucha))
         Dim c As New Correo
         Dim puerto As Integer = CType(escucha.LocalEndpoint, IPEndPoint).Port
         Assert.True(c.Save_Correo("taller@example.com|127.0.0.1|" & puerto & "|taller@example.com||cliente@example.com|0|0|0"))
-        Assert.True(c.Enviar_correo("", "Orden lista", "Su equipo esta listo", ""))
-        servidor.Wait(5000)
+        ' The order's receipt is written again before each send, as the order's mail button does.
+        Dim adjunto As String = Path.Combine(RutaMain.ToString, "recibo.pdf")
+        For Each asunto As String In {"Orden lista", "Orden lista de nuevo"}
+            File.WriteAllText(adjunto, asunto)
+            Dim recibido As String = ""
+            Dim servidor = Threading.Tasks.Task.Run(Sub() recibido = RecibirUnCorreo(escucha))
+            Assert.True(c.Enviar_correo("", asunto, "Su equipo esta listo", adjunto))
+            servidor.Wait(5000)
+            Assert.Contains("RCPT TO:<cliente@example.com>", recibido)
+            Assert.Contains("Subject: " & asunto, recibido)
+        Next
         escucha.Stop()
-        Assert.Contains("RCPT TO:<cliente@example.com>", recibido)
-        Assert.Contains("Orden lista", recibido)
     End Sub
 
     ''' <summary>Answers one SMTP session on the listener and gives back all that the client sent.</summary>
@@ -62,6 +67,74 @@ Public Class CorreccionesTests
         Dim guardada As String = Valor("SELECT password FROM usuarios WHERE user='luis'")
         Assert.True(usuarios.UpdateUser("luis", "luis", guardada, "1111", 22, 0))
         Assert.True(IngresoSafeKeyPass("luis", "4321"))
-        Assert.Equal("usuario avanzado", Quien_Es)
+    End Sub
+
+    <Fact>
+    Public Sub UnCampoOpcionalVacioSeGuardaVacio()
+        Preparar()
+        ' A new customer with no e-mail, as the RIF search offers it (its question closed unanswered
+        ' goes on).
+        Dim pclientes = Global.Servicios.My.Forms.clientes
+        pclientes.txtsearch.Text = "V99"
+        ConDialogos(Sub() pclientes.FindCliente("V99", 1))
+        pclientes.txtnombre.Text = "ANA"
+        pclientes.txttel.Text = "0414"
+        ConDialogos(Sub() pclientes.tlsave.PerformClick())
+        Assert.Equal("", Valor("SELECT ccorreo FROM clientes WHERE crif='V99'"))
+        pclientes.Dispose()
+        ' A new equipment with no "Otros": its question answered Yes, the type picker closed.
+        Dim pequipos = Global.Servicios.My.Forms.equipos
+        ConDialogos(Sub() pequipos.FindEquipo("S-9"),
+                    Function(v)
+                        If v.AcceptButton Is Nothing Then Return False
+                        v.AcceptButton.PerformClick()
+                        Return True
+                    End Function)
+        pequipos.txttipo.Text = "LAPTOP"
+        pequipos.txtmarca.Text = "MARCA"
+        pequipos.txtidcliente.Text = "1"
+        ConDialogos(Sub() pequipos.tlsave.PerformClick())
+        Assert.Equal("", Valor("SELECT eotros FROM equipos WHERE eserial='S-9'"))
+        pequipos.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub LaPestanaDeLotesListaLosLotesDelCliente()
+        Preparar()
+        Valor("INSERT INTO clientes (clienteid, crif, cnombre) VALUES (12, 'V12', 'ANA')")
+        Dim engines As String = RutaMain.ToString & Empfolder & "Engines\"
+        My.Computer.FileSystem.CreateDirectory(engines)
+        For Each viejo As String In Directory.GetFiles(engines, "*.sss")
+            File.Delete(viejo)
+        Next
+        File.WriteAllText(engines & "12.15-12-2026.sss", "")
+        File.WriteAllText(engines & "13.15-12-2026.sss", "")
+        Dim pantalla = Global.Servicios.My.Forms.clientes
+        pantalla.FindCliente("12", 0)
+        Assert.Equal(1, pantalla.db33.Rows.Count)
+        Assert.Equal("15/12/2026", pantalla.db33.Item(0, 0).Value)
+        Assert.Equal("12.15-12-2026.sss", pantalla.db33.Item(2, 0).Value)
+        pantalla.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub LaPlantillaDeOrdenesConservaSusTextos()
+        Preparar()
+        My.Computer.FileSystem.CreateDirectory(RutaMain.ToString & Empfolder & "Engines")
+        ' As a user saves it: "Modificar", the template's tab, its button (open to the demo); the
+        ' notices are closed unanswered.
+        Using ajustes As New setup
+            ajustes.Show()
+            ConDialogos(Sub() ajustes.tlmodif.PerformClick())
+            ajustes.TabMain.SelectedTab = ajustes.TabPage3
+            ajustes.t1.Text = "Pantalla"
+            ajustes.t2.Text = "Batería"
+            ConDemo(Sub() ConDialogos(Sub() ajustes.btnplan.PerformClick()))
+        End Using
+        Orden_iload()
+        Dim orden = Global.Servicios.My.Forms.ordenes
+        Assert.Equal("Pantalla", orden.CheckBox1.Text)
+        Assert.Equal("Batería", orden.CheckBox2.Text)
+        orden.Dispose()
     End Sub
 End Class

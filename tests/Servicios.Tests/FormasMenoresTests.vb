@@ -47,10 +47,7 @@ Public Class FormasMenoresTests
         Dim principal = Global.Servicios.My.Forms.main
         principal.BloquearCTRL(True)
         ' The lock shows messages and asks for the key; they are closed unanswered.
-        Using cierre As New Timer With {.Interval = 300, .Enabled = True}
-            AddHandler cierre.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(v) v.Modal).ToList().ForEach(Sub(v) v.Close())
-            Acobro()
-        End Using
+        ConDialogos(AddressOf Acobro)
         Assert.Equal(sigueAbierto, principal.btncustomers.Enabled)
     End Sub
 

@@ -46,4 +46,31 @@ Public Class ImpresionTests
         Assert.False(New dPdf().PDFRecibo(archivo, "123" & vbTab & "15/12/2026"))
         Assert.False(File.Exists(archivo))
     End Sub
+
+    <Fact>
+    Public Sub ElLogoQueGuardaLaConfiguracionSaleEnElInforme()
+        Preparar()
+        Dim serv As String = RutaMain.ToString & Empfolder & "Serv\"
+        My.Computer.FileSystem.CreateDirectory(serv)
+        If File.Exists(serv & "logo.jpg") Then File.Delete(serv & "logo.jpg")
+        Dim origen As String = Path.Combine(Path.GetTempPath(), "logo_prueba.png")
+        Using rojo As New Bitmap(40, 40)
+            Graphics.FromImage(rojo).Clear(Color.Red)
+            rojo.Save(origen)
+        End Using
+        ' Saved as setup saves a chosen logo; setup's next opening puts it in place and shows it.
+        Assert.True(CambiarImagePr(origen, 135, 135, serv & "logo1.jpg"))
+        Using ajustes As New setup
+            ajustes.Show()
+            Assert.Equal(New Size(135, 135), ajustes.pboxlogo.Image.Size)
+        End Using
+        ' The header of the receipts and reports draws it 100 x 100 at MarginBounds.Width + 60.
+        Dim pagina As New Bitmap(850, 1100)
+        Using g As Graphics = Graphics.FromImage(pagina)
+            Dim hoja As New Printing.PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
+            Call New Impresiones().TituloReportes(hoja, 20, 20, 1)
+        End Using
+        Dim centro As Color = pagina.GetPixel(760, 70)
+        Assert.True(centro.R > 200 And centro.G < 60 And centro.B < 60, centro.ToString)
+    End Sub
 End Class

@@ -2,26 +2,30 @@ Public Class OrdenesTests
     <Fact>
     Public Sub NuevaOrdenSeGuardaYAbreElEquipo()
         Preparar()
-        Dim orden = Global.Servicios.My.Forms.ordenes
         Valor("INSERT INTO equipos(equipoid, eserial, eidcliente, estatus) VALUES(5, 'S-5', 3, 'SIN ORDENES')")
-        ' As NuevaOrden fills the form, with sequential numbers on and no lot.
         YesIUse = 1
-        LoteOrden.Length = 0
-        orden.lblorden.Text = "Usar Numero Secuencial"
-        orden.lbledquipo.Text = "5"
-        orden.lblidcliente.Text = "3"
-        orden.lblfecha.Text = "01/02/2025"
-        orden.Label16.Text = "NUEVA"
-        orden.TextBox6.Text = "NO ENCIENDE"
-        orden.CheckBox2.Checked = True
-        orden.CheckBox21.Checked = True
-        orden.TextBox1.Text = "RAYADO"
-        Assert.True(orden.GuardarOrden())
+        ' The equipment screen asks to confirm (closed unanswered, it goes on) and opens the order,
+        ' which is filled in and saved with its own button; its receipt's print dialog is closed.
+        Dim pantalla = Global.Servicios.My.Forms.equipos
+        pantalla.FindEquipo("S-5")
+        ConDialogos(Sub() pantalla.tlnuworden.PerformClick(),
+                    Function(v)
+                        Dim nueva = TryCast(v, ordenes)
+                        If nueva Is Nothing Then Return False
+                        nueva.TextBox6.Text = "NO ENCIENDE"
+                        nueva.CheckBox2.Checked = True
+                        nueva.CheckBox21.Checked = True
+                        nueva.TextBox1.Text = "RAYADO"
+                        nueva.BeginInvoke(Sub()
+                                              nueva.Button5.PerformClick()
+                                              nueva.Close()
+                                          End Sub)
+                        Return True
+                    End Function)
         YesIUse = 0
-        orden.Dispose()
 
         Assert.True(FindLocalOrden("1", 0))
-        orden = Global.Servicios.My.Forms.ordenes
+        Dim orden = Global.Servicios.My.Forms.ordenes
         Assert.Equal("NO ENCIENDE", orden.TextBox6.Text)
         Assert.Equal(CheckState.Unchecked, orden.CheckBox1.CheckState)
         Assert.Equal(CheckState.Checked, orden.CheckBox2.CheckState)
@@ -49,18 +53,14 @@ Public Class OrdenesTests
     Public Sub EntregarCierraLaOrdenYElEquipo()
         Preparar()
         Valor("INSERT INTO equipos(equipoid, eserial, estatus) VALUES(8, 'S-8', 'ORDEN ABIERTA'); INSERT INTO ordenes(otempc, oequipoid, ofecha) VALUES('88', 8, '01/02/2025')")
-        ' The 30-day demo, started as the activation screen starts it, lets Legaliza through.
-        Assert.True(New ParamOnlyDordaBex().MakeDeCositasNew("J000000010"))
         Assert.True(FindLocalOrden("88", 0))
         Dim entrega = Global.Servicios.My.Forms.entregar
         entrega.Label11.Text = "88"
         entrega.Show()
         entrega.NumericUpDown1.Value = 30
-        ' The demo notice, the closing message and the print dialog are closed unanswered.
-        Using cierre As New Timer With {.Interval = 300, .Enabled = True}
-            AddHandler cierre.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(v) v.Modal).ToList().ForEach(Sub(v) v.Close())
-            entrega.Button1.PerformClick()
-        End Using
+        ' The demo lets Legaliza through; its notice, the closing message and the print dialog are
+        ' closed unanswered.
+        ConDemo(Sub() ConDialogos(Sub() entrega.Button1.PerformClick()))
         Assert.Equal(1, CInt(Valor("select ostatus from ordenes where otempc='88'")))
         Assert.Equal(Today.ToShortDateString, Valor("select fechac from ordenes where otempc='88'"))
         Assert.Equal(Today.AddDays(30).ToShortDateString, Valor("select ogarantia from ordenes where otempc='88'"))
