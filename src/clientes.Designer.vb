@@ -332,9 +332,10 @@ Partial Class clientes
         '
         'txtsearch
         '
-        Me.txtsearch.AutoSize = False
         Me.txtsearch.Name = "txtsearch"
         Me.txtsearch.Size = New System.Drawing.Size(100, 39)
+        ' Mono sizes a toolbar text box by its text; the minimum keeps the empty box drawn.
+        Me.txtsearch.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'tlcuenta
         '
