@@ -3,6 +3,8 @@
 set -euo pipefail
 here=$(cd "$(dirname "$0")/.." && pwd)
 "$here/scripts/prepare-db.sh" >/dev/null
+# Mono's print preview needs an installed printer.
+"$here/scripts/prepare-printer.sh" >/dev/null
 export LANG=es_ES.UTF-8 MONO_IOMAP=all DOTNET_CLI_UI_LANGUAGE=en
 cd "$here/tests/Servicios.Tests"
 log=$(mktemp)

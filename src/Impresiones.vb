@@ -108,6 +108,7 @@ Public Class Impresiones
                         ' Print is synchronous and returns only after every page has been raised,
                         ' which is why the grid can be disposed right after the loop.
                         objPD.Print()
+                        RemoveHandler objPD.PrintPage, AddressOf RecibosCartaLote
                     Next
 
                 End If
@@ -200,6 +201,14 @@ Public Class Impresiones
 
                     End If
                     objPD.Print()
+                    ' Each pass adds its layout again, so the one just printed is taken off.
+                    RemoveHandler objPD.PrintPage, AddressOf RecibosHojaCarta
+                    RemoveHandler objPD.PrintPage, AddressOf RecibosHojaCarta1
+                    RemoveHandler objPD.PrintPage, AddressOf RecibosHojaCarta2
+                    RemoveHandler objPD.PrintPage, AddressOf RecibosHojaTicket
+                    RemoveHandler objPD.PrintPage, AddressOf RecibosTicketFull
+                    RemoveHandler objPD.PrintPage, AddressOf RecibosCartaLote
+                    RemoveHandler objPD.PrintPage, AddressOf RecibosHojaCartaDoble
                 Next
             End If
         Catch ex As Exception
@@ -992,6 +1001,9 @@ Public Class Impresiones
                         End If
 
                         objPD.Print()
+                        RemoveHandler objPD.PrintPage, AddressOf Informetecnico1
+                        RemoveHandler objPD.PrintPage, AddressOf informetecnicoticket
+                        RemoveHandler objPD.PrintPage, AddressOf InformetecnicoMedia
                     Next
 
                 End If

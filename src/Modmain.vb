@@ -47,11 +47,11 @@ Module Modmain
     Friend LoclAllSystesms As Boolean = False
     ''' <summary>
     ''' These server and user defaults are replaced by AsiggDats when the settings file supplies
-    ''' them.
+    ''' them. The default password is the ClaveBase setting of the program's App.config.
     ''' </summary>
     Friend Ser_localHost As String = "localhost"
     Friend UserDordabexRoot As String = "serv3_dordabex"
-    Friend PassDordabexRoot As String = "<DB_PASSWORD>"
+    Friend PassDordabexRoot As String = Configuration.ConfigurationManager.AppSettings("ClaveBase")
     Friend SiIserial, WhitoutSafe As Boolean
     Friend Ltrue As Boolean
     Friend LdemoX As Byte
@@ -1096,7 +1096,7 @@ Module Modmain
         ' separators match.
         bfind = Replace(Trim(bfind.ToUpper), ".", "")
         bfind = Replace(bfind, "-", "")
-        If ConectaLe3(Ser_localHost, "root_dordabex", "<CLIENTES_DB_PASSWORD>", "DORDABEX_DBASE") = False Then
+        If ConectaLe3(Ser_localHost, Configuration.ConfigurationManager.AppSettings("UsuarioClientes"), Configuration.ConfigurationManager.AppSettings("ClaveClientes"), "DORDABEX_DBASE") = False Then
             Return False
         End If
         MyData = New DataTable

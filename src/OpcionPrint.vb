@@ -231,7 +231,7 @@ Public Class OpcionPrint
 
             ' On the last page the totals line is drawn. The counters are reset and HasMorePages
             ' is cleared, so a later print of the same document starts again from row 0.
-            If Not ItemsImpresos < maximoTotal Then
+            If Not ItemsImpresos < maximoTotal + 1 Then
                 rresolution = 20
                 ItemsImpresos = 0
 

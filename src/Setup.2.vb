@@ -275,7 +275,8 @@ Partial Public Class setup
             End If
 
         Catch ex As Exception
-
+            CN_Close(CoN)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al cargar la configuración")
         End Try
 
 

@@ -365,6 +365,8 @@ Public Class Tecnicos
             Return True
         Catch ex As Exception
             CN_Close(CoN)
+            Label2.Text = "No se pudieron buscar las Ordenes"
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al buscar Ordenes")
             Return False
         Finally
             CN_Close(CoN)

@@ -229,6 +229,7 @@ Public Class clientes
         db33.Columns(2).Visible = False
         Try
             db33.Rows.Clear()
+            slrow1 = 0
             ' Each lot file name starts with the customer id before the first dot, e.g.
             ' "12.A-B.sss" gives date "A/B", lot "12AB" and the hidden file name in column 2.
             For Each archivo As String In My.Computer.FileSystem.GetFiles(RutaMain.ToString & Empfolder & "Engines\", FileIO.SearchOption.SearchTopLevelOnly, New String() {"*.sss"})

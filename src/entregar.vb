@@ -23,8 +23,7 @@ Public Class entregar
 
 
                         If equipos.txtemail.Text <> "" Then
-                            If Val(ordenes.lblidcliente.Text) = 0 Then Exit Sub
-                            ordenes.enviarDatoaInternet(equipos.txtemail.Text)
+                            If Val(ordenes.lblidcliente.Text) <> 0 Then ordenes.enviarDatoaInternet(equipos.txtemail.Text)
                         End If
 
 

@@ -428,6 +428,7 @@ Public Class equipos
         MyAdapter.SelectCommand = MyCommand
         ' The grid is cleared before the query, so a failed query leaves it empty.
         db1.Rows.Clear()
+        slrow = 0
         Try
             MyAdapter.Fill(MyData)
             If MyData.Rows.Count = 0 Then

@@ -87,7 +87,7 @@ Public Class mantenido
 
         Try
             FileOpen(1, RutaMain.ToString & Empfolder & "data\smail1.dbf", OpenMode.Output)
-            PrintLine(1, "Ü" & what_save.ToLower)
+            PrintLine(1, "Ü" & what_save)
             FileClose(1)
             Return True
         Catch ex As Exception

@@ -32,12 +32,10 @@ Partial Public Class setup
                 lblmode.Text = Val(MyData.Rows(0).Item("hinv1").ToString)
                 cmbmodalidad.Text = Get_ModeWork(Val(lblmode.Text))
 
-                ' CheckState is set straight from the stored text, so the column must hold a
-                ' number such as 0, 1 or 2. Any other text raises an exception, the empty Catch
-                ' swallows it, and every field after this line stays unfilled.
-                chkexigevende.CheckState = MyData.Rows(0).Item("hvende").ToString
-                chkimprimealfinal.CheckState = MyData.Rows(0).Item("himprire").ToString
-                chkempty1.CheckState = MyData.Rows(0).Item("hvacio1").ToString
+                ' CheckState takes the stored number (0, 1 or 2); an empty or null value reads as 0.
+                chkexigevende.CheckState = Val(MyData.Rows(0).Item("hvende").ToString)
+                chkimprimealfinal.CheckState = Val(MyData.Rows(0).Item("himprire").ToString)
+                chkempty1.CheckState = Val(MyData.Rows(0).Item("hvacio1").ToString)
                 chkvalidar1.CheckState = Val(MyData.Rows(0).Item("hinv2").ToString)
                 cmbrif.Text = MyData.Rows(0).Item("hidpais").ToString
                 cmbmoneda.Text = MyData.Rows(0).Item("hfmone1").ToString

@@ -122,7 +122,7 @@ Public Class users
         Text1.Focus()
     End Sub
     Private Sub mnuexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuexit.Click
-        Me.Close() : Me.Dispose()
+        Me.Close() : If Not Me.Visible Then Me.Dispose()
     End Sub
     Private Sub Text1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text1.KeyPress
         ' Enter moves focus through user, password, repeat, level and then Aceptar.

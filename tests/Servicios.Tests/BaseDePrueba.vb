@@ -47,6 +47,16 @@ Friend Module BaseDePrueba
         End Using
     End Sub
 
+    ''' <summary>Runs an action as ConDialogos does and gives the titles of the dialogs it closed.</summary>
+    Friend Function TitulosDeDialogos(ByVal accion As Action) As List(Of String)
+        Dim titulos As New List(Of String)
+        ConDialogos(accion, Function(v)
+                                titulos.Add(v.Text)
+                                Return False
+                            End Function)
+        Return titulos
+    End Function
+
     ''' <summary>
     ''' Runs an action under a 30-day demo that starts today, begun as the activation screen begins
     ''' it for a RIF of its own; the demo file is removed afterwards.

@@ -1,5 +1,7 @@
+Imports System.Drawing.Printing
 Imports System.Net
 Imports System.Net.Sockets
+Imports System.Reflection
 
 Public Class CorreccionesTests
     <Fact>
@@ -136,5 +138,81 @@ Public Class CorreccionesTests
         Assert.Equal("Pantalla", orden.CheckBox1.Text)
         Assert.Equal("Batería", orden.CheckBox2.Text)
         orden.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ElLoteElegidoSeImprimeConTodasSusFilas()
+        Preparar()
+        Valor("INSERT INTO clientes (clienteid, crif, cnombre) VALUES (12, 'V12', 'ANA'), (13, 'V13', 'LUIS')")
+        Dim engines As String = RutaMain.ToString & Empfolder & "Engines\"
+        My.Computer.FileSystem.CreateDirectory(engines)
+        For Each viejo As String In Directory.GetFiles(engines, "*.sss")
+            File.Delete(viejo)
+        Next
+        Dim filas As String = "S1" & vbTab & "LAPTOP" & vbTab & "NO ENCIENDE" & vbTab & "NO" & vbTab & "" & vbTab & "" & vbNewLine &
+                              "S2" & vbTab & "MONITOR" & vbTab & "SIN IMAGEN" & vbTab & "NO" & vbTab & "" & vbTab & "" & vbNewLine
+        File.WriteAllText(engines & "12.14-12-2026.sss", filas)
+        File.WriteAllText(engines & "12.15-12-2026.sss", filas)
+        File.WriteAllText(engines & "13.15-12-2026.sss", filas)
+        ' Browse mode, as the main window opens it; the second lot of customer 12 is clicked.
+        Dim pantalla = Global.Servicios.My.Forms.clientes
+        pantalla.button1.Visible = False
+        pantalla.Show()
+        pantalla.FindCliente("12", 0)
+        pantalla.db33.CurrentCell = pantalla.db33.Item(0, 1)
+        Evento(pantalla.db33, GetType(DataGridView), "OnCellClick", New DataGridViewCellEventArgs(0, 1))
+        ' Customer 13 has one lot: its double-click previews it. Printed on pages that hold one row
+        ' each, the two rows take two pages.
+        pantalla.FindCliente("13", 0)
+        Dim paginas As Integer = 0
+        ConDialogos(Sub() Evento(pantalla.db33, GetType(Control), "OnDoubleClick", EventArgs.Empty),
+                    Function(v)
+                        Dim vista = TryCast(v, PrintPreviewDialog)
+                        If vista Is Nothing Then Return False
+                        vista.Document.DefaultPageSettings.PaperSize = New PaperSize("Pequeña", 300, 100)
+                        vista.Document.DefaultPageSettings.Margins = New Margins(10, 10, 10, 10)
+                        Dim controlador As New PreviewPrintController
+                        vista.Document.PrintController = controlador
+                        vista.Document.Print()
+                        paginas = controlador.GetPreviewPageInfo().Length
+                        Return False
+                    End Function)
+        pantalla.Dispose()
+        Assert.Equal(2, paginas)
+    End Sub
+
+    ''' <summary>Raises a control's event as a user's click does, through its protected On method.</summary>
+    Private Shared Sub Evento(ByVal control As Control, ByVal tipo As Type, ByVal metodo As String, ByVal args As EventArgs)
+        tipo.GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {args.GetType()}, Nothing).Invoke(control, New Object() {args})
+    End Sub
+
+    <Fact>
+    Public Sub LaConfiguracionCargaConBanderasVaciasYAvisaSiFalla()
+        Preparar()
+        ' A company row of an older database, its flag empty: the fields after it still load.
+        Valor("ALTER TABLE fijos MODIFY hvende TINYINT NULL; UPDATE fijos SET hvende = NULL, hfmone1 = 'Bs'")
+        Using ajustes As New setup
+            ajustes.Show()
+            Assert.Equal("Bs", ajustes.cmbmoneda.Text)
+        End Using
+        ' Without the table the settings screen says so.
+        Valor("DROP TABLE fijos")
+        Dim titulos = TitulosDeDialogos(Sub()
+                                            Using ajustes As New setup
+                                                ajustes.Show()
+                                            End Using
+                                        End Sub)
+        Assert.Contains("Error al cargar la configuración", titulos)
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDeTecnicosAvisaSiLaBusquedaFalla()
+        Preparar()
+        Valor("DROP TABLE ordenes")
+        Using informe As New Tecnicos
+            Dim hoy As String = Today.ToShortDateString
+            Dim titulos = TitulosDeDialogos(Sub() Assert.False(informe.BuscaporBusquedas(hoy, hoy, "HOY", "Todas", "")))
+            Assert.Contains("Error al buscar Ordenes", titulos)
+        End Using
     End Sub
 End Class

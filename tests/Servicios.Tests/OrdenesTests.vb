@@ -52,7 +52,8 @@ Public Class OrdenesTests
     <Fact>
     Public Sub EntregarCierraLaOrdenYElEquipo()
         Preparar()
-        Valor("INSERT INTO equipos(equipoid, eserial, estatus) VALUES(8, 'S-8', 'ORDEN ABIERTA'); INSERT INTO ordenes(otempc, oequipoid, ofecha) VALUES('88', 8, '01/02/2025')")
+        ' The equipment's customer has an e-mail; the order carries no customer id.
+        Valor("INSERT INTO clientes(clienteid, crif, cnombre, ccorreo) VALUES(4, 'V4', 'ANA', 'ana@example.com'); INSERT INTO equipos(equipoid, eserial, eidcliente, estatus) VALUES(8, 'S-8', 4, 'ORDEN ABIERTA'); INSERT INTO ordenes(otempc, oequipoid, ofecha) VALUES('88', 8, '01/02/2025')")
         Assert.True(FindLocalOrden("88", 0))
         Dim entrega = Global.Servicios.My.Forms.entregar
         entrega.Label11.Text = "88"
@@ -65,5 +66,7 @@ Public Class OrdenesTests
         Assert.Equal(Today.ToShortDateString, Valor("select fechac from ordenes where otempc='88'"))
         Assert.Equal(Today.AddDays(30).ToShortDateString, Valor("select ogarantia from ordenes where otempc='88'"))
         Assert.Equal("ORDEN CERRADA", Valor("select estatus from equipos where equipoid=8"))
+        ' The report's print dialog was offered and the delivery form closed itself.
+        Assert.True(entrega.IsDisposed)
     End Sub
 End Class
