@@ -207,6 +207,7 @@ Public Class BuscaEquipos
 
         Catch ex As Exception
             CN_Close(CoN)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error en la búsqueda")
 
         Finally
             CN_Close(CoN)

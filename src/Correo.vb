@@ -59,17 +59,18 @@ Public Class Correo
                 Dim attachment As New System.Net.Mail.Attachment(adjunto)
                 MyMailMessage.Attachments.Add(attachment)
             End If
-            Dim smtp As New System.Net.Mail.SmtpClient(servidor, puerto)
-            smtp.EnableSsl = secure
-            smtp.Credentials = New NetworkCredential(miuser, rc)
-            smtp.Send(MyMailMessage)
+            Using smtp As New System.Net.Mail.SmtpClient(servidor, puerto)
+                smtp.EnableSsl = secure
+                smtp.Credentials = New NetworkCredential(miuser, rc)
+                smtp.Send(MyMailMessage)
+            End Using
             Enviar_correo = True
         Catch ex As Exception
             Errores_locales(Err.Number, ex.Message, "Al enviar correo electronico")
             Enviar_correo = False
         Finally
-            ' Releases the attachment so the same file can be written and sent again.
-            If MyMailMessage IsNot Nothing Then MyMailMessage.Attachments.Dispose()
+            ' Releases the message and its attachment so the same file can be written and sent again.
+            If MyMailMessage IsNot Nothing Then MyMailMessage.Attachments.Dispose() : MyMailMessage.Dispose()
         End Try
 
     End Function

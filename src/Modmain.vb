@@ -925,31 +925,32 @@ Module Modmain
         End Try
     End Function
     ''' <summary>
-    ''' "a" to "d" select hsecuencia, hsecuencia1, hsecuencia2 and hsecuencia3. The value returned
-    ''' is read back in a separate query after the update, and every failure path yields 0.
+    ''' "a" to "d" select hsecuencia, hsecuencia1, hsecuencia2 and hsecuencia3. The update and the
+    ''' read back run as one batch on one connection, and LAST_INSERT_ID(expr) returns the value
+    ''' this connection stored, so two stations never get the same number. Every failure yields 0.
     ''' </summary>
     Public Function AumentarNumbers(iSec As Char) As Integer
         Dim smycode, myfids1, myfids2 As String
         smycode = Nothing : myfids1 = Nothing : myfids2 = Nothing
         If iSec = "a" Then
-            smycode = "hsecuencia = hsecuencia + 1"
+            smycode = "hsecuencia = LAST_INSERT_ID(hsecuencia + 1)"
             myfids1 = "hsecuencia"
         ElseIf iSec = "b" Then
-            smycode = "hsecuencia1 = hsecuencia1 + 1"
+            smycode = "hsecuencia1 = LAST_INSERT_ID(hsecuencia1 + 1)"
             myfids1 = "hsecuencia1"
         ElseIf iSec = "c" Then
-            smycode = "hsecuencia2 = hsecuencia2 + 1"
+            smycode = "hsecuencia2 = LAST_INSERT_ID(hsecuencia2 + 1)"
             myfids1 = "hsecuencia2"
         ElseIf iSec = "d" Then
-            smycode = "hsecuencia3 = hsecuencia3 + 1"
+            smycode = "hsecuencia3 = LAST_INSERT_ID(hsecuencia3 + 1)"
             myfids1 = "hsecuencia3"
         End If
-        If CrearVarios("UPDATE fijos SET " & smycode & " ;", 0) Then
+        If smycode <> Nothing Then
             '//////////////////// AQUI SELECCIONO DE NUEVO EL VALOR
             If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Return False
             MyData = New DataTable
             MyCommand.Connection = CoN
-            MyCommand.CommandText = "select " & myfids1 & " FROM FIJOS ;"
+            MyCommand.CommandText = "UPDATE fijos SET " & smycode & " ; select LAST_INSERT_ID() as " & myfids1 & " ;"
             MyAdapter.SelectCommand = MyCommand
             Dim Numerador As Integer
             Try
@@ -960,6 +961,7 @@ Module Modmain
             Catch ex As Exception
                 Numerador = 0
                 Call CN_Close(CoN)
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error en la base de datos")
                 Return Numerador
             End Try
         End If

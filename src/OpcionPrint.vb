@@ -274,8 +274,13 @@ Public Class OpcionPrint
             End If
             Return True
         Catch ex As Exception
-            ' Errors are swallowed here. Since HasMorePages has not been set, no further page
-            ' follows.
+            ' The error is shown and the job ends on this page. The counters are reset as on the
+            ' last page, so a later print of the same document starts again from row 0.
+            MessageBox.Show(ex.Message, "Error de Impresión " & Err.Number, _
+                        MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ItemsImpresos = 0
+            PAGE1 = 1
+            ev.HasMorePages = False
             Return False
         End Try
     End Function

@@ -54,6 +54,7 @@ Partial Public Class UsuariosF
             CN_Close(CoN)
         Catch ex As Exception
             CN_Close(CoN)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error en la base de datos")
             Exit Sub
         End Try
     End Sub

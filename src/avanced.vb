@@ -117,18 +117,24 @@ Public Class avanced
     End Sub
 
     ''' <summary>
-    ''' Deletes top-level files matching the pattern. The first exception stops the loop silently,
-    ''' leaving the remaining files.
+    ''' Deletes top-level files matching the pattern. A missing folder counts as nothing to delete.
+    ''' The first other exception stops the loop, leaving the remaining files; it is shown and
+    ''' False is returned.
     ''' </summary>
-    Sub borrar(ByVal diral As String, ByVal ext As String)
+    Function borrar(ByVal diral As String, ByVal ext As String) As Boolean
         Try
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(
             diral, FileIO.SearchOption.SearchTopLevelOnly, ext)
                 My.Computer.FileSystem.DeleteFile(foundFile)
             Next
+            Return True
+        Catch ex As IO.DirectoryNotFoundException
+            Return True
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error al eliminar archivos")
+            Return False
         End Try
-    End Sub
+    End Function
 
 
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
@@ -197,8 +203,9 @@ Public Class avanced
         cc = MsgBox("¿Seguro que desea Eliminar todos los reportes?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Avanzado de Base de Datos")
         If cc = vbNo Then Exit Sub
 
-        borrar(RutaMain.ToString + Empfolder + "Data\", "*.res")
-        MsgBox("¡Eliminado Satisfactoriamente!", MsgBoxStyle.Information, "Corregido")
+        If borrar(RutaMain.ToString + Empfolder + "Data\", "*.res") Then
+            MsgBox("¡Eliminado Satisfactoriamente!", MsgBoxStyle.Information, "Corregido")
+        End If
 
     End Sub
 
@@ -279,7 +286,8 @@ Public Class avanced
     End Sub
 
     ''' <summary>
-    ''' Deletes top-level files whose last-modified year equals lbfecha.
+    ''' Deletes top-level files whose last-modified year equals lbfecha. A missing folder counts as
+    ''' nothing to delete; any other failure is shown and counted in azucar.
     ''' </summary>
     Sub EBorrar(ByVal diral As String, ByVal ext As String, lbfecha As String)
         Try
@@ -293,7 +301,10 @@ Public Class avanced
                 End If
 
             Next
+        Catch ex As IO.DirectoryNotFoundException
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error al eliminar archivos")
+            azucar = azucar + 1
         End Try
     End Sub
 

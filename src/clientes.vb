@@ -68,6 +68,7 @@ Public Class clientes
                 End If
             Catch ex As Exception
                 CN_Close(CoN)
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error en la base de datos")
             End Try
         End If
     End Sub
@@ -480,7 +481,12 @@ Public Class clientes
         Dim vdig As Integer = CInt(Val(Label3.Text))
 
         cuantosregistros = VerificarIntegridadClientes(lblid.Text)
-        ' Deletion is refused while any equipos row references this customer.
+        ' Deletion is refused while any equipos row references this customer, or when the links
+        ' could not be counted.
+        If cuantosregistros < 0 Then
+            MsgBox("¡No se pudo verificar si el Cliente está vinculado a Equipos o Trabajos!", MsgBoxStyle.Exclamation, "Error en la base de datos")
+            Exit Sub
+        End If
         If cuantosregistros > 0 Then
             MsgBox("¡Este Cliente aparece registrado en " & cuantosregistros & " Equipos o Trabajos, No se puede Eliminar mientras aparezca vinculado a los mismos!", MsgBoxStyle.Exclamation, "Vinculo Existente")
             Exit Sub
@@ -494,11 +500,10 @@ Public Class clientes
     End Sub
 
     ''' <summary>
-    ''' Counts equipos rows linked to the customer. A failed connection or query also returns 0, the
-    ''' same as no links.
+    ''' Counts equipos rows linked to the customer. A failed connection or query returns -1.
     ''' </summary>
     Private Function VerificarIntegridadClientes(sel_cmd As Integer) As Integer
-        If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Return 0
+        If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Return -1
         MyData = New DataTable
         MyCommand.Connection = CoN
         MyCommand.CommandText = "select eidcliente from equipos where eidcliente='" & sel_cmd & "';"
@@ -510,7 +515,7 @@ Public Class clientes
             Return cuantos
         Catch ex As Exception
             CN_Close(CoN)
-            Return 0
+            Return -1
         End Try
     End Function
 End Class

@@ -151,6 +151,7 @@ Public Class equipos
 
         Catch ex As Exception
             CN_Close(CoN)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error en la base de datos")
         End Try
     End Sub
     ''' <summary>

@@ -261,7 +261,7 @@ Public Class model
                 If txtsearch.Text = "" Then Call TipoEquipo("select tipo, tipoid  from tipos order by tipo asc;")
                 Call TipoEquipo("select tipo, tipoid  from tipos where tipo LIKE'" & Replace(txtsearch.Text, "'", "") & "%' order by tipo asc;")
             Case 1 'CONSULTA LA MARCA DEL EQUIPO
-                If txtsearch.Text = "" Then Call TipoEquipo("select MARCA, marcaid  from marcas order by tipo asc;")
+                If txtsearch.Text = "" Then Call TipoEquipo("select MARCA, marcaid  from marcas order by marca asc;")
                 Call TipoEquipo("select marca, marcaid  from marcas where marca LIKE'" & Replace(txtsearch.Text, "'", "") & "%' order by marca asc;")
             Case 2 'CONSULTA EL MODELO DEL EQUIPO
                 If txtsearch.Text = "" Then Call TipoEquipo("select modelo, modeloid  from modelos order by modelo asc;")

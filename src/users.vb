@@ -103,7 +103,7 @@ Public Class users
         ' click.
         If CrearVarios("DELETE FROM usuarios WHERE user ='" & SqlTexto(Label4.Text.ToLower) & "';", 0) Then MsgBox("Usuario Eliminado Satisfactoriamente", MsgBoxStyle.Information, "Usuarios")
         cargarUsers()
-        If LVw1.Items.Count > 1 Then
+        If LVw1.Items.Count > 0 Then
             Label4.Text = LCase(LVw1.Items.Item(0).Text)
             Text1.Text = LCase(LVw1.Items.Item(0).Text)
             cmbmasteR.Text = LVw1.Items.Item(0).SubItems(1).Text
