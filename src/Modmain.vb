@@ -828,6 +828,7 @@ Module Modmain
         Dim t_imgH As Integer = alto
         'Crear imagen (bitmap) desde la imagen
         OriginalBMP = New Bitmap(Placeholder)
+        Placeholder.Dispose()
         'Crear nuevo bitmap con el tamaño especificado
         Dim Thumbnail As New Bitmap(t_imgW, t_imgH)
         'Dibujar la imagen original en el thumbnail
@@ -868,6 +869,9 @@ Module Modmain
             Thumbnail.Dispose()
             Return True
         Catch ex As Exception
+            OriginalBMP.Dispose()
+            g.Dispose()
+            Thumbnail.Dispose()
             MsgBox(ex.Message)
             Return False
         End Try
@@ -900,7 +904,7 @@ Module Modmain
         End Try
     End Sub
     Public Function GenSerial() As String
-        If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Return False
+        If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Return ""
         MyData = New DataTable
         MyCommand.Connection = CoN
         MyCommand.CommandText = "select hprefijo, hsecuencia FROM FIJOS;"
@@ -915,7 +919,7 @@ Module Modmain
             CN_Close(CoN)
             ' This only previews the next number, stored sequence plus 1 (prefix "OS" with 41
             ' gives "OS42"). AumentarNumbers("a") is what stores it. A failed connection returns
-            ' the text "False".
+            ' an empty text.
             Return MyData.Rows(0).Item("hprefijo").ToString & idFijo + 1
         Catch ex As Exception
             Call CN_Close(CoN)
@@ -1128,42 +1132,44 @@ Module Modmain
     Friend Function Verilio() As String
         Dim Request As Net.WebRequest = Net.WebRequest.Create("http://www.sistemasweb.example/recursos/_exjkplataform6.1.lknasdf.xml")
         Try
-            Dim resp As Net.WebResponse = Request.GetResponse()
-            Dim ResponseData As IO.Stream = resp.GetResponseStream
-            'Now read the returned XML data
-            Dim xdoc As New Xml.XmlDocument
-            Dim xtrin As Xml.XmlTextReader = New Xml.XmlTextReader(ResponseData)
-            ' Setting XmlResolver to Nothing keeps the reader from fetching external entities.
-            xtrin.XmlResolver = Nothing
-            Dim xtekto As String = ""
-            ' Only the last text node is kept.
-            While xtrin.Read
-                Select Case xtrin.NodeType
-                    Case Xml.XmlNodeType.Text
-                        xtekto = xtrin.Value
-                End Select
-            End While
-            If xtekto <> "" Then
-                Dim ypusa As String = ""
-                Dim saux As Short
-                ' Each digit d is written as d+1 (so 9 becomes "10"), "Q" becomes 0, "i" becomes a
-                ' dot, and every other character is dropped. An empty result or any error yields
-                ' the loopback address.
-                For saux = 1 To xtekto.Length
-                    If IsNumeric(Mid(xtekto, saux, 1)) Then
-                        ypusa = ypusa & (Mid(xtekto, saux, 1) + 1)
+            Using resp As Net.WebResponse = Request.GetResponse()
+                Using ResponseData As IO.Stream = resp.GetResponseStream
+                    'Now read the returned XML data
+                    Dim xdoc As New Xml.XmlDocument
+                    Dim xtrin As Xml.XmlTextReader = New Xml.XmlTextReader(ResponseData)
+                    ' Setting XmlResolver to Nothing keeps the reader from fetching external entities.
+                    xtrin.XmlResolver = Nothing
+                    Dim xtekto As String = ""
+                    ' Only the last text node is kept.
+                    While xtrin.Read
+                        Select Case xtrin.NodeType
+                            Case Xml.XmlNodeType.Text
+                                xtekto = xtrin.Value
+                        End Select
+                    End While
+                    If xtekto <> "" Then
+                        Dim ypusa As String = ""
+                        Dim saux As Short
+                        ' Each digit d is written as d+1 (so 9 becomes "10"), "Q" becomes 0, "i" becomes a
+                        ' dot, and every other character is dropped. An empty result or any error yields
+                        ' the loopback address.
+                        For saux = 1 To xtekto.Length
+                            If IsNumeric(Mid(xtekto, saux, 1)) Then
+                                ypusa = ypusa & (Mid(xtekto, saux, 1) + 1)
+                            Else
+                                If Mid(xtekto, saux, 1) = "Q" Then
+                                    ypusa = ypusa & 0
+                                ElseIf Mid(xtekto, saux, 1) = "i" Then
+                                    ypusa = ypusa & "."
+                                End If
+                            End If
+                        Next
+                        Return ypusa
                     Else
-                        If Mid(xtekto, saux, 1) = "Q" Then
-                            ypusa = ypusa & 0
-                        ElseIf Mid(xtekto, saux, 1) = "i" Then
-                            ypusa = ypusa & "."
-                        End If
+                        Return "127.0.0.1"
                     End If
-                Next
-                Return ypusa
-            Else
-                Return "127.0.0.1"
-            End If
+                End Using
+            End Using
         Catch EX As Exception
             Return "127.0.0.1"
         End Try

@@ -97,11 +97,16 @@ Public Class OpcionPrint
                 ppvw.Document = objImpress
                 ppvw.ShowDialog()
             End If
+            MadeReportPrinted = True
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error de Impresión " & Err.Number, _
                         MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MadeReportPrinted = False
         End Try
+        ppvw.Dispose()
+        PrintDlg.Dispose()
+        objImpress.Dispose()
     End Function
 
     Friend Function ToPrintStaff(ByVal sender As System.Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) As Boolean
@@ -141,6 +146,7 @@ Public Class OpcionPrint
             ' A subtitle of one character or less is skipped. ititulo1 must not be Nothing.
             If ititulo1.Length > 1 Then
                 lresolution += drwfont.GetHeight(ev.Graphics) + 2
+                drwfont.Dispose()
                 drwfont = New System.Drawing.Font("Arial", 10, FontStyle.Bold)
                 rectfinal = New Rectangle(CInt(rresolution), CInt(lresolution),
                                           ev.MarginBounds.Width + 160, _
@@ -156,13 +162,16 @@ Public Class OpcionPrint
             'Obtine el Maximo de la UBOUND
             ii = UBound(matrices)
 
+            Drwfont10.Dispose()
             Drwfont10 = New System.Drawing.Font("Arial", nfontsize1, FontStyle.Bold)
 
             rresolution = 20
             If IC1 = True Then
                 rresolution = rresolution + 10
-                ev.Graphics.DrawString("#", New System.Drawing.Font("Arial", nfontsize1 - 2, FontStyle.Regular), _
+                Using fntnum As New System.Drawing.Font("Arial", nfontsize1 - 2, FontStyle.Regular)
+                    ev.Graphics.DrawString("#", fntnum, _
                                                  Brushes.Gray, rresolution, (lresolution + 1), cen)
+                End Using
             End If
 
             ' mcurrent is added cumulatively, so each entry is an offset from the previous column,
@@ -192,6 +201,7 @@ Public Class OpcionPrint
 
 
 
+            Drwfont10.Dispose()
             Drwfont10 = New System.Drawing.Font("Arial", nfontsize1, FontStyle.Regular)
 
             ' Rows are drawn until the y position comes within 20 units of the bottom margin or
@@ -202,8 +212,10 @@ Public Class OpcionPrint
                 If IC1 = True Then
                     rresolution = rresolution + 10
                     ' Row numbers are shown 1-based.
-                    ev.Graphics.DrawString(ItemsImpresos + 1, New System.Drawing.Font("Arial", nfontsize1 - 2, FontStyle.Regular), _
+                    Using fntnum As New System.Drawing.Font("Arial", nfontsize1 - 2, FontStyle.Regular)
+                        ev.Graphics.DrawString(ItemsImpresos + 1, fntnum, _
                                                      Brushes.Gray, rresolution, (lresolution + 1), cen)
+                    End Using
                 End If
 
                 For col = 0 To ii
@@ -251,8 +263,10 @@ Public Class OpcionPrint
                 rresolution = 20
                 lresolution += (Drwfont10.GetHeight(ev.Graphics) + 2)
                 lresolution += Drwfont10.GetHeight(ev.Graphics)
-                ev.Graphics.DrawString("Sistemas DordaBex - Servicios Versión 1.0.17 Soluciones Profesionales en Software Administrativo Comercial y Especializado.  Visitenos en www.dordabex.example", New System.Drawing.Font("Arial", 6, FontStyle.Regular), _
+                Using fntpie As New System.Drawing.Font("Arial", 6, FontStyle.Regular)
+                    ev.Graphics.DrawString("Sistemas DordaBex - Servicios Versión 1.0.17 Soluciones Profesionales en Software Administrativo Comercial y Especializado.  Visitenos en www.dordabex.example", fntpie, _
                                                      Brushes.Black, rresolution, (ev.MarginBounds.Bottom + 20))
+                End Using
                 ItemsImpresos = 0
                 PAGE1 = 1
                 ev.HasMorePages = False
@@ -265,13 +279,17 @@ Public Class OpcionPrint
                                                       Drwfont10, _
                                                       Brushes.Black, rresolution, lresolution)
                 lresolution += Drwfont10.GetHeight(ev.Graphics)
-                ev.Graphics.DrawString("Sistemas DordaBex - Servicios Versión 1.0.17 Soluciones Profesionales en Software Administrativo Comercial y Especializado.  Visitenos en www.dordabex.example", New System.Drawing.Font("Arial", 6, FontStyle.Regular), _
+                Using fntpie As New System.Drawing.Font("Arial", 6, FontStyle.Regular)
+                    ev.Graphics.DrawString("Sistemas DordaBex - Servicios Versión 1.0.17 Soluciones Profesionales en Software Administrativo Comercial y Especializado.  Visitenos en www.dordabex.example", fntpie, _
                                                      Brushes.Black, rresolution, (ev.MarginBounds.Bottom + 20))
+                End Using
                 ' Rows continue on the next page from ItemsImpresos.
                 PAGE1 += 1
 
                 ev.HasMorePages = True
             End If
+            drwfont.Dispose()
+            Drwfont10.Dispose()
             Return True
         Catch ex As Exception
             ' Errors are swallowed here. Since HasMorePages has not been set, no further page

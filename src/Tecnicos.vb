@@ -70,18 +70,20 @@ Public Class Tecnicos
         ev.Graphics.DrawString(db1.Columns(6).HeaderText, New Font("Arial", 7, FontStyle.Bold), Brushes.Black, 620, cory)
 
         cory = cory + 20
+        Dim fntfila As New Font("Arial", 6, FontStyle.Regular)
         While itemsActuales < maxItems And ItemsImpresos <= maximoTotal
-            ev.Graphics.DrawString(Strings.Left(db1(0, ItemsImpresos).Value, 15), New Font("Arial", 6, FontStyle.Regular), Brushes.Black, 20, cory)
-            ev.Graphics.DrawString(Strings.Left(db1(1, ItemsImpresos).Value, 12), New Font("Arial", 6, FontStyle.Regular), Brushes.Black, 120, cory)
-            ev.Graphics.DrawString(Strings.Left(db1(2, ItemsImpresos).Value, 80), New Font("Arial", 6, FontStyle.Regular), Brushes.Black, 200, cory)
-            ev.Graphics.DrawString(Strings.Left(db1(3, ItemsImpresos).Value, 10), New Font("Arial", 6, FontStyle.Regular), Brushes.Black, 300, cory)
-            ev.Graphics.DrawString(Strings.Left(db1(4, ItemsImpresos).Value, 10), New Font("Arial", 6, FontStyle.Regular), Brushes.Black, 500, cory, myformat)
-            ev.Graphics.DrawString(db1(5, ItemsImpresos).Value, New Font("Arial", 6, FontStyle.Regular), Brushes.Black, 520, cory)
-            ev.Graphics.DrawString(db1(6, ItemsImpresos).Value, New Font("Arial", 6, FontStyle.Regular), Brushes.Black, 620, cory)
+            ev.Graphics.DrawString(Strings.Left(db1(0, ItemsImpresos).Value, 15), fntfila, Brushes.Black, 20, cory)
+            ev.Graphics.DrawString(Strings.Left(db1(1, ItemsImpresos).Value, 12), fntfila, Brushes.Black, 120, cory)
+            ev.Graphics.DrawString(Strings.Left(db1(2, ItemsImpresos).Value, 80), fntfila, Brushes.Black, 200, cory)
+            ev.Graphics.DrawString(Strings.Left(db1(3, ItemsImpresos).Value, 10), fntfila, Brushes.Black, 300, cory)
+            ev.Graphics.DrawString(Strings.Left(db1(4, ItemsImpresos).Value, 10), fntfila, Brushes.Black, 500, cory, myformat)
+            ev.Graphics.DrawString(db1(5, ItemsImpresos).Value, fntfila, Brushes.Black, 520, cory)
+            ev.Graphics.DrawString(db1(6, ItemsImpresos).Value, fntfila, Brushes.Black, 620, cory)
             ItemsImpresos += 1
             itemsActuales += 1
             cory = cory + 15
         End While
+        fntfila.Dispose()
         If ItemsImpresos > maximoTotal Then
             ev.Graphics.DrawString("Sistemas DordaBex - Servicios  Impreso el " & Today.Date, New Font("Arial", 7, FontStyle.Regular), Brushes.Black, 20, 1020)
             ItemsImpresos = 0

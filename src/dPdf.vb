@@ -407,9 +407,9 @@ Public Class dPdf
                     content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Pagina " & pagina, 490, totalpaginas, 0)
                     totalpaginas = totalpaginas - 20
                     content.SetFontAndSize(myFont18, 8)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Cantidad", 50, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", 65, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", 130, totalpaginas, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Cantidad", 55, totalpaginas, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", 70, totalpaginas, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", 140, totalpaginas, 0)
                     content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Precio " & Mone.ToString, 450, totalpaginas, 0)
                     content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Sub Total " & Mone.ToString, 520, totalpaginas, 0)
                     content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, IVAPAIS.ToString, 550, totalpaginas, 0)

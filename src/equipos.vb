@@ -501,13 +501,20 @@ Public Class equipos
         formato.FormatFlags = System.Drawing.StringFormatFlags.DirectionRightToLeft
         Dim y As Integer = 0                         ' Margen superior
 
-        ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString, New Font("ARIAL", 5, FontStyle.Regular), Brushes.Black, 10, y)
+        Using fntcab As New Font("ARIAL", 5, FontStyle.Regular)
+            ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString, fntcab, Brushes.Black, 10, y)
+        End Using
         y += 11
 
         Dim codigoenabla As New Code128_CharacterSetB
-        ev.Graphics.DrawImage(codigoenabla.Generate(txtserial.Text.ToUpper, True), 10, y, 180, 50)
+        Using imgcodigo As Image = codigoenabla.Generate(txtserial.Text.ToUpper, True)
+            ev.Graphics.DrawImage(imgcodigo, 10, y, 180, 50)
+        End Using
         y += 38
-        ev.Graphics.DrawString(txtserial.Text.ToUpper, New Font("ARIAL", 10, FontStyle.Bold), Brushes.Black, 10, y)
+        Using fntserial As New Font("ARIAL", 10, FontStyle.Bold)
+            ev.Graphics.DrawString(txtserial.Text.ToUpper, fntserial, Brushes.Black, 10, y)
+        End Using
+        formato.Dispose()
 
         ev.HasMorePages = False
     End Sub
@@ -622,7 +629,7 @@ Public Class equipos
         End If
         If txtidcliente.Text = "" Then
             MsgBox("¡Faltan los datos del Cliente!", 48 + 0, "Error en campo")
-            Button2.Focus()
+            Button4.Focus()
             Exit Sub
         End If
         If EsNuevo = 1 Then

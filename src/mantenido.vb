@@ -36,19 +36,20 @@ Public Class mantenido
 
         Try
 
-            Dim correo As MailMessage
             Dim adjun As Net.Mail.Attachment
 
-            correo = New MailMessage(De, para, asunto, ccuerpo)
-            If adjunto <> Nothing Then
-                adjun = New Net.Mail.Attachment(adjunto)
-                correo.Attachments.Add(adjun)
-            End If
+            Using correo As New MailMessage(De, para, asunto, ccuerpo)
+                If adjunto <> Nothing Then
+                    adjun = New Net.Mail.Attachment(adjunto)
+                    correo.Attachments.Add(adjun)
+                End If
 
-            Dim smtp As New SmtpClient(serv, puert)
-            smtp.UseDefaultCredentials = False
-            smtp.Credentials = New Net.NetworkCredential(mau, pss)
-            smtp.Send(correo)
+                Using smtp As New SmtpClient(serv, puert)
+                    smtp.UseDefaultCredentials = False
+                    smtp.Credentials = New Net.NetworkCredential(mau, pss)
+                    smtp.Send(correo)
+                End Using
+            End Using
 
             Return True
 
@@ -79,8 +80,12 @@ Public Class mantenido
 
         Try
             smtp.Send(correo) 'Enviamos el mensaje
+            email2 = True
         Catch ex As Exception
+            Errores_locales(Err.Number, ex.Message, "Al enviar correo electronico")
+            email2 = False
         End Try
+        correo.Dispose()
 
     End Function
     Friend Function Save_Correo(ByVal what_save As String) As Boolean

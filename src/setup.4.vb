@@ -268,14 +268,15 @@ ln1.ToString & vbTab &
         Me.opl1.Filter = "Imagenes (*.Jpg, Png, Gif, Bmp) |*.jpg; *.png; *.Gif; *.bmp"
         Try
             If Me.opl1.ShowDialog() = DialogResult.OK Then
+                If Me.pboxlogo.Image IsNot Nothing Then Me.pboxlogo.Image.Dispose()
                 Me.pboxlogo.Image = Nothing
-                ' Image.FromFile keeps the chosen file locked while the picture box holds the
-                ' image.
-                Me.pboxlogo.Image = Image.FromFile(Me.opl1.FileName)
+                ' The image is read from a copy in memory, so the chosen file is not locked.
+                Me.pboxlogo.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Me.opl1.FileName)))
 
                 ' The logo is copied to Serv\logo1.jpg at 135x135. If that fails, the preview
                 ' is cleared. A file that cannot be read as an image ends in the message below.
                 If Not CambiarImagePr(Me.opl1.FileName, 135, 135, RutaMain.ToString & Empfolder & "Serv\logo1.jpg") Then
+                    Me.pboxlogo.Image.Dispose()
                     Me.pboxlogo.Image = Nothing
                 End If
             End If
