@@ -250,6 +250,7 @@ Public Class OpcionPrint
                 ev.Graphics.DrawLine(Pens.Gray, rresolution, lresolution, ev.MarginBounds.Width + 160, lresolution)
                 lresolution += 2
 
+                Drwfont10.Dispose()
                 Drwfont10 = New System.Drawing.Font("Arial", nfontsize2, FontStyle.Bold)
                 ii = UBound(mtotales)
                 For col = 0 To ii
