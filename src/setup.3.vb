@@ -337,10 +337,10 @@ Partial Public Class setup
         Label30.Text = ""
         Dim Sfrom As String
 
-        ' Field layout is 0 sender, 1 server, 2 port, 3 user, 4 password, 5 recipient, and 6 to 8
-        ' the SSL state as 0 or 1. AbrirCF_CorreoLocal reads fields 0 to 6 by position, so the
+        ' Field layout is 0 user, 1 server, 2 port, 3 user, 4 password, 5 recipient, and 6 to 8
+        ' the SSL state as 0 or 1. AbrirCF_CorreoLocal reads fields 1 to 6 by position, so the
         ' order must stay the same in both places.
-        Sfrom = txtfrom.Text & "|" & txtstmp.Text & "|" & txtmailport.Text & "|" & txthostuser.Text & "|" & txthostpassword.Text & "|" & txtrecip.Text & "|" & chkssl.CheckState & "|" & chkssl.CheckState & "|" & chkssl.CheckState
+        Sfrom = txthostuser.Text & "|" & txtstmp.Text & "|" & txtmailport.Text & "|" & txthostuser.Text & "|" & txthostpassword.Text & "|" & txtrecip.Text & "|" & chkssl.CheckState & "|" & chkssl.CheckState & "|" & chkssl.CheckState
 
         If C.Save_Correo(Sfrom) = True Then
             MsgBox("¡Configuración almacenada Satisfactoriamente!", MsgBoxStyle.Information, "Configuración de Correo")
@@ -451,7 +451,9 @@ Partial Public Class setup
                 ' fewer than seven fields, the empty Catch leaves the later boxes with their
                 ' previous values.
                 extm = Split(Scmm, "|")
-                txtfrom.Text = extm(0)
+                ' The sender shown is field 3, the user name, because the saved string holds no
+                ' separate sender field.
+                txtfrom.Text = extm(3)
                 txtstmp.Text = extm(1)
                 txtmailport.Text = extm(2)
                 txthostuser.Text = extm(3)
