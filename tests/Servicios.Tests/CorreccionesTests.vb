@@ -104,11 +104,7 @@ Public Class CorreccionesTests
     Public Sub LaPestanaDeLotesListaLosLotesDelCliente()
         Preparar()
         Valor("INSERT INTO clientes (clienteid, crif, cnombre) VALUES (12, 'V12', 'ANA')")
-        Dim engines As String = RutaMain.ToString & Empfolder & "Engines\"
-        My.Computer.FileSystem.CreateDirectory(engines)
-        For Each viejo As String In Directory.GetFiles(engines, "*.sss")
-            File.Delete(viejo)
-        Next
+        Dim engines As String = CarpetaDeLotesVacia()
         File.WriteAllText(engines & "12.15-12-2026.sss", "")
         File.WriteAllText(engines & "13.15-12-2026.sss", "")
         Dim pantalla = Global.Servicios.My.Forms.clientes
@@ -118,6 +114,16 @@ Public Class CorreccionesTests
         Assert.Equal("12.15-12-2026.sss", pantalla.db33.Item(2, 0).Value)
         pantalla.Dispose()
     End Sub
+
+    ''' <summary>The company's lot folder (Engines), made when missing, with no lot files in it.</summary>
+    Private Shared Function CarpetaDeLotesVacia() As String
+        Dim engines As String = RutaMain.ToString & Empfolder & "Engines\"
+        My.Computer.FileSystem.CreateDirectory(engines)
+        For Each viejo As String In Directory.GetFiles(engines, "*.sss")
+            File.Delete(viejo)
+        Next
+        Return engines
+    End Function
 
     <Fact>
     Public Sub LaPlantillaDeOrdenesConservaSusTextos()
@@ -144,11 +150,7 @@ Public Class CorreccionesTests
     Public Sub ElLoteElegidoSeImprimeConTodasSusFilas()
         Preparar()
         Valor("INSERT INTO clientes (clienteid, crif, cnombre) VALUES (12, 'V12', 'ANA'), (13, 'V13', 'LUIS')")
-        Dim engines As String = RutaMain.ToString & Empfolder & "Engines\"
-        My.Computer.FileSystem.CreateDirectory(engines)
-        For Each viejo As String In Directory.GetFiles(engines, "*.sss")
-            File.Delete(viejo)
-        Next
+        Dim engines As String = CarpetaDeLotesVacia()
         Dim filas As String = "S1" & vbTab & "LAPTOP" & vbTab & "NO ENCIENDE" & vbTab & "NO" & vbTab & "" & vbTab & "" & vbNewLine &
                               "S2" & vbTab & "MONITOR" & vbTab & "SIN IMAGEN" & vbTab & "NO" & vbTab & "" & vbTab & "" & vbNewLine
         File.WriteAllText(engines & "12.14-12-2026.sss", filas)
