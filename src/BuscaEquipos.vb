@@ -16,24 +16,24 @@ Public Class BuscaEquipos
         Me.Dispose()
     End Sub
 
-    Private Sub Busqueda_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub BuscaEquipos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Column widths are saved on every close, including closes through Button3 and Salir.
         Local_Cierra()
 
     End Sub
 
-    Private Sub busqueda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BuscaEquipos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Mode 1 is the jobs view. Any other value sets up the equipment view.
         If ModoTrabajo = 1 Then
 
             Me.Text = "Consulta de Trabajos"
-            Label2.Text = "( " & 0 & " ) Trabajos Encontrados"
+            Label2.Text = "( 0 ) Trabajos Encontrados"
             mnumarca.Text = "Departamento"
             mnumodelo.Text = "Caracteristicas"
         Else
             Me.Text = "Busqueda de Equipos"
-            Label2.Text = "( " & 0 & " ) Equipos Encontrados"
+            Label2.Text = "( 0 ) Equipos Encontrados"
             mnumarca.Text = "Marca"
             mnumodelo.Text = "Modelo"
         End If
@@ -123,28 +123,28 @@ Public Class BuscaEquipos
 
         MyData = New DataTable
         MyCommand.Connection = CoN
-        Dim bcromado As String = ""
+        Dim clausula As String = ""
         ' The field is picked by the label text. Marca and modelo are compared against the menu
         ' texts because mode 1 renames those menus to Departamento and Caracteristicas. A label
-        ' matching none of these leaves bcromado empty, so the select runs with no where clause.
+        ' matching none of these leaves clausula empty, so the select runs with no where clause.
         If todos = 1 Then
             If lblopcionbuscar.Text = "Tipo" Then
-                bcromado = "where etipo = @bfind order by etipo asc;"
+                clausula = "where etipo = @bfind order by etipo asc;"
             ElseIf lblopcionbuscar.Text = "ID Cliente" Then
 
-                bcromado = "where eidcliente = @bfind order by eidcliente asc;"
+                clausula = "where eidcliente = @bfind order by eidcliente asc;"
             ElseIf lblopcionbuscar.Text = "Serial" Then
-                bcromado = "where eserial = @bfind order by eserial asc;"
+                clausula = "where eserial = @bfind order by eserial asc;"
             ElseIf lblopcionbuscar.Text = mnumodelo.Text Then
-                bcromado = "where emodelo = @bfind order by emodelo asc;"
+                clausula = "where emodelo = @bfind order by emodelo asc;"
             ElseIf lblopcionbuscar.Text = mnumarca.Text Then
-                bcromado = "where emarca = @bfind order by emarca asc;"
+                clausula = "where emarca = @bfind order by emarca asc;"
             End If
         Else
-            bcromado = " order by etipo asc;"
+            clausula = " order by etipo asc;"
         End If
 
-        MyCommand.CommandText = "select equipoid, eserial, etipo, etipoid, emarca, emarcaid, emodelo, emodeloid, eotros, eidcliente, efecha, estatus, efechaent, efechawarranty FROM equipos " & bcromado
+        MyCommand.CommandText = "select equipoid, eserial, etipo, etipoid, emarca, emarcaid, emodelo, emodeloid, eotros, eidcliente, efecha, estatus, efechaent, efechawarranty FROM equipos " & clausula
         MyCommand.Parameters.Clear()
         ' Only the search value goes in as a parameter. The clause text itself always comes from
         ' the fixed strings above.
@@ -342,7 +342,7 @@ Public Class BuscaEquipos
         lblsel.Text = db1.Item(3, slrow).Value
     End Sub
 
-    Private Sub Busqueda_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub BuscaEquipos_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Label2.Text = Nothing
         TextBox1.Focus()
     End Sub
@@ -471,7 +471,7 @@ Public Class BuscaEquipos
         ' Once every row is printed, the counters go back to zero so the next print starts from
         ' the first row.
         If ItemsImpresos > maximoTotal Then
-            ev.Graphics.DrawString("Sistemas DordaBex - Servicios  Impreso el " & Today.Date, New Font("Arial", 7, FontStyle.Regular), Brushes.Black, _
+            ev.Graphics.DrawString(SoftName & "  Impreso el " & Today.Date, New Font("Arial", 7, FontStyle.Regular), Brushes.Black, _
                          20, 1020)
 
             ItemsImpresos = 0
@@ -483,7 +483,7 @@ Public Class BuscaEquipos
             cory = cory + 20
             ev.Graphics.DrawString("Continua en la siguiente pagina ... ", New Font("Arial", 7, FontStyle.Regular), Brushes.Black, _
                       20, cory)
-            ev.Graphics.DrawString("Sistemas DordaBex - Servicios  Impreso el " & Today.Date, New Font("Arial", 7, FontStyle.Regular), Brushes.Black, _
+            ev.Graphics.DrawString(SoftName & "  Impreso el " & Today.Date, New Font("Arial", 7, FontStyle.Regular), Brushes.Black, _
                          20, 1020)
             ' Only the per-page count is reset. ItemsImpresos carries the position over to the
             ' next page.
@@ -500,7 +500,6 @@ Public Class BuscaEquipos
         ' through to the default widths.
         Dim Result() As String = New String(20) {}
         Dim st As Integer
-        Dim sta As String
 
         ' Without a saved file, the grid keeps its automatic widths.
         If My.Computer.FileSystem.FileExists(RutaLocal.ToString & "B1S1LI.DAT") = False Then
@@ -514,8 +513,7 @@ Public Class BuscaEquipos
             FileOpen(1, RutaLocal.ToString & "B1S1LI.DAT", OpenMode.Input)
             Do Until EOF(1)
 
-                sta = LineInput(1)
-                Result(st) = sta
+                Result(st) = LineInput(1)
                 st = st + 1
             Loop
             ' Widths are read by position: line n is column n. Only the first seven columns are

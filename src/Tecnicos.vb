@@ -85,7 +85,7 @@ Public Class Tecnicos
         End While
         fntfila.Dispose()
         If ItemsImpresos > maximoTotal Then
-            ev.Graphics.DrawString("Sistemas DordaBex - Servicios  Impreso el " & Today.Date, New Font("Arial", 7, FontStyle.Regular), Brushes.Black, 20, 1020)
+            ev.Graphics.DrawString(SoftName & "  Impreso el " & Today.Date, New Font("Arial", 7, FontStyle.Regular), Brushes.Black, 20, 1020)
             ItemsImpresos = 0
             itemsActuales = 0
             cory = 20
@@ -93,7 +93,7 @@ Public Class Tecnicos
         Else
             cory = cory + 20
             ev.Graphics.DrawString("Continua en la siguiente pagina ... ", New Font("Arial", 7, FontStyle.Regular), Brushes.Black, 20, cory)
-            ev.Graphics.DrawString("Sistemas DordaBex - Servicios  Impreso el " & Today.Date, New Font("Arial", 7, FontStyle.Regular), Brushes.Black, 20, 1020)
+            ev.Graphics.DrawString(SoftName & "  Impreso el " & Today.Date, New Font("Arial", 7, FontStyle.Regular), Brushes.Black, 20, 1020)
             itemsActuales = 0
             cory = 20
             ev.HasMorePages = True
@@ -230,10 +230,10 @@ Public Class Tecnicos
         cmbmoving.Text = "POR RANGO"
         seleccionar(False)
     End Sub
-    Private Sub seleccionar(Optional chispa As Boolean = False)
+    Private Sub seleccionar(Optional sinTitulo As Boolean = False)
         Dim MyFecha1 As Date
         MyFecha1 = date1.Value
-        If chispa = False Then
+        If sinTitulo = False Then
             lblopcione.Tag = "Informe de Ventas"
         Else
             lblopcione.Tag = ""
@@ -247,11 +247,11 @@ Public Class Tecnicos
                 lblopcione.Text = lblopcione.Tag & " " & "D" & cmbmoving.Text & " (" & date1.Text & ")"
                 date2.Text = date1.Text
             ElseIf cmbmoving.Text = "MES ACTUAL" Then
-                lblopcione.Text = lblopcione.Tag & " " & "Del Mes " & Dev_Mes(Val(MyFecha1.Month)) & " - " & MyFecha1.Year
+                lblopcione.Text = lblopcione.Tag & " " & "Del Mes " & Dev_Mes(MyFecha1.Month) & " - " & MyFecha1.Year
             ElseIf cmbmoving.Text = "MES ANTERIOR" Then
-                lblopcione.Text = lblopcione.Tag & " " & "Del Mes " & Dev_Mes(Val(MyFecha1.Month)) & " - " & MyFecha1.Year
+                lblopcione.Text = lblopcione.Tag & " " & "Del Mes " & Dev_Mes(MyFecha1.Month) & " - " & MyFecha1.Year
             ElseIf cmbmoving.Text = "MES" Then
-                lblopcione.Text = lblopcione.Tag & " " & "Del Mes " & Dev_Mes(Val(MyFecha1.Month)) & " - " & MyFecha1.Year
+                lblopcione.Text = lblopcione.Tag & " " & "Del Mes " & Dev_Mes(MyFecha1.Month) & " - " & MyFecha1.Year
                 date2.Text = date1.Text
             ElseIf cmbmoving.Text = "AÑO ACTUAL" Then
                 lblopcione.Text = lblopcione.Tag & " " & "Del Año " & MyFecha1.Year
@@ -289,10 +289,10 @@ Public Class Tecnicos
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         BuscaporBusquedas(date1.Text, date2.Text, cmbmoving.Text, lblopcionbuscar.Text, lbltotal1.Text)
     End Sub
-    Friend Function BuscaporBusquedas(ByVal fecha1 As String, ByVal fecha2 As String, ByVal MyOpcion1 As String, ByVal mYcriterio1 As String, ByVal otrotec As String) As Boolean
+    Friend Function BuscaporBusquedas(ByVal fecha1 As String, ByVal fecha2 As String, ByVal MyOpcion1 As String, ByVal mYcriterio1 As String, ByVal tecnico As String) As Boolean
         Dim myrango As String
         myrango = "ofecha ='" & fecha1 & "'"
-        Dim mYtodos As String
+        Dim filtroEstado As String
         If MyOpcion1 = "HOY" Or MyOpcion1 = "AYER" Or MyOpcion1 = "EL DIA" Then
             myrango = "ofecha ='" & fecha1 & "'"
         ElseIf MyOpcion1 = "MES ACTUAL" Or MyOpcion1 = "MES ANTERIOR" Or MyOpcion1 = "MES" Then
@@ -315,29 +315,29 @@ Public Class Tecnicos
         End If
         Select Case mYcriterio1
             Case "Todas"
-                mYtodos = ""
+                filtroEstado = ""
             Case "Cobradas"
-                mYtodos = " and ccheck = '1'"
+                filtroEstado = " and ccheck = '1'"
             Case "Por Cobrar"
-                mYtodos = " and ccheck ='0'"
+                filtroEstado = " and ccheck ='0'"
             Case "Pendientes"
-                mYtodos = " and ostatus = '0'"
+                filtroEstado = " and ostatus = '0'"
             Case "Terminadas"
-                mYtodos = " and ostatus = '1'"
+                filtroEstado = " and ostatus = '1'"
             Case Else
-                mYtodos = ""
+                filtroEstado = ""
         End Select
-        Dim suotro As String
+        Dim filtroTecnico As String
         If chkonly.CheckState = CheckState.Checked Then
-            suotro = " and otecnico ='" & otrotec & "'"
+            filtroTecnico = " and otecnico ='" & tecnico & "'"
         Else
-            suotro = ""
+            filtroTecnico = ""
         End If
         db1.Rows.Clear()
         If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Exit Function
         MyData = New DataTable
         MyCommand.Connection = CoN
-        MyCommand.CommandText = "select otempc, ofecha, ostatus, observa, otecnico, ccheck, oclienteid, ototal FROM ordenes where " & myrango & mYtodos & suotro & " order by ofecha asc;"
+        MyCommand.CommandText = "select otempc, ofecha, ostatus, observa, otecnico, ccheck, oclienteid, ototal FROM ordenes where " & myrango & filtroEstado & filtroTecnico & " order by ofecha asc;"
         Try
             MyAdapter.SelectCommand = MyCommand
             MyAdapter.Fill(MyData)
@@ -347,20 +347,20 @@ Public Class Tecnicos
                 Return False
             End If
             Dim mystatus As String
-            Dim py As String
+            Dim pagado As String
             Dim i As Integer
             For i = 0 To MyData.Rows.Count - 1
-                If Val(MyData.Rows(i)("ostatus").ToString()) = "1" Then
+                If Val(MyData.Rows(i)("ostatus").ToString()) = 1 Then
                     mystatus = "Cerrada"
                 Else
                     mystatus = "Abierta"
                 End If
-                If Val(MyData.Rows(i)("ccheck").ToString()) = "1" Then
-                    py = "Pagado"
+                If Val(MyData.Rows(i)("ccheck").ToString()) = 1 Then
+                    pagado = "Pagado"
                 Else
-                    py = "Sin Pagar"
+                    pagado = "Sin Pagar"
                 End If
-                db1.Rows.Add(MyData.Rows(i)("otempc").ToString, MyData.Rows(i)("ofecha").ToString.ToUpper, MyData.Rows(i)("observa").ToString.ToUpper, mystatus, MyData.Rows(i)("ototal").ToString, MyData.Rows(i)("otecnico").ToString, py)
+                db1.Rows.Add(MyData.Rows(i)("otempc").ToString, MyData.Rows(i)("ofecha").ToString.ToUpper, MyData.Rows(i)("observa").ToString.ToUpper, mystatus, MyData.Rows(i)("ototal").ToString, MyData.Rows(i)("otecnico").ToString, pagado)
             Next
             Label2.Text = "( " & i & " ) Ordenes Encontradas"
             CN_Close(CoN)
@@ -375,19 +375,19 @@ Public Class Tecnicos
         End Try
     End Function
 
-    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles rb1.CheckedChanged
+    Private Sub rb1_CheckedChanged(sender As Object, e As EventArgs) Handles rb1.CheckedChanged
         lblopcionbuscar.Text = "Todas"
     End Sub
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles rb2.CheckedChanged
+    Private Sub rb2_CheckedChanged(sender As Object, e As EventArgs) Handles rb2.CheckedChanged
         lblopcionbuscar.Text = "Cobradas"
     End Sub
-    Private Sub RadioButton3_CheckedChanged(sender As Object, e As EventArgs) Handles rb3.CheckedChanged
+    Private Sub rb3_CheckedChanged(sender As Object, e As EventArgs) Handles rb3.CheckedChanged
         lblopcionbuscar.Text = "Por Cobrar"
     End Sub
-    Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles rb4.CheckedChanged
+    Private Sub rb4_CheckedChanged(sender As Object, e As EventArgs) Handles rb4.CheckedChanged
         lblopcionbuscar.Text = "Pendientes"
     End Sub
-    Private Sub RadioButton5_CheckedChanged(sender As Object, e As EventArgs) Handles rb5.CheckedChanged
+    Private Sub rb5_CheckedChanged(sender As Object, e As EventArgs) Handles rb5.CheckedChanged
         lblopcionbuscar.Text = "Terminadas"
     End Sub
     Private itemsActuales As Integer

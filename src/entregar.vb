@@ -15,7 +15,7 @@ Public Class entregar
 
                     ' Quotes are dropped and the fault and repair texts are cut to 250 characters
                     ' before escaping.
-                    If CrearVarios("UPDATE equipos SET estatus ='ORDEN CERRADA', eulfall ='" & MySqlHelper.EscapeString(Strings.Left(Replace(ordenes.TextBox6.Text, "'", "", 1), 250)) & "', eulfix = '" & MySqlHelper.EscapeString(Strings.Left(Replace(ordenes.textbox7.Text, "'", "", 1), 250)) & "', efechaent ='" & txtemite.Text & "', efechawarranty ='" & txtgarantia.Text & "' WHERE equipoid ='" & Val(ordenes.lbledquipo.text) & "' ;", 0) = True Then
+                    If CrearVarios("UPDATE equipos SET estatus ='ORDEN CERRADA', eulfall ='" & MySqlHelper.EscapeString(Strings.Left(Replace(ordenes.TextBox6.Text, "'", ""), 250)) & "', eulfix = '" & MySqlHelper.EscapeString(Strings.Left(Replace(ordenes.textbox7.Text, "'", ""), 250)) & "', efechaent ='" & txtemite.Text & "', efechawarranty ='" & txtgarantia.Text & "' WHERE equipoid ='" & Val(ordenes.lbledquipo.text) & "' ;", 0) = True Then
                         equipos.FindEquipo(ordenes.lbledquipo.Text, 1)
 
 
@@ -60,7 +60,7 @@ Public Class entregar
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
         ' Warranty date is the delivery date plus the chosen days (0 to 365), e.g. 30 days from 1
         ' March gives 31 March.
-        txtgarantia.Value = DateAdd(DateInterval.Day, Val(NumericUpDown1.Value), txtemite.Value)
+        txtgarantia.Value = DateAdd(DateInterval.Day, NumericUpDown1.Value, txtemite.Value)
     End Sub
 
     Private Sub entregar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

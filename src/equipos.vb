@@ -59,16 +59,16 @@ Public Class equipos
     ''' cu selects the catalog: 0 tipos, 1 marcas, 2 modelos. Returns "" when the connection fails
     ''' or no row is found, and Nothing when the query throws.
     ''' </summary>
-    Private Function ToshelAll(ByVal sel_cmd As String, ByVal cu As Int16) As String
+    Private Function NombreCatalogo(ByVal id As String, ByVal cu As Int16) As String
         If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Return ""
         MyData = New DataTable
         MyCommand.Connection = CoN
         If cu = 0 Then
-            MyCommand.CommandText = "select tipo from tipos where tipoid ='" & SqlText(sel_cmd) & "' ;"
+            MyCommand.CommandText = "select tipo from tipos where tipoid ='" & SqlText(id) & "' ;"
         ElseIf cu = 1 Then
-            MyCommand.CommandText = "select marca from marcas where marcaid ='" & SqlText(sel_cmd) & "' ;"
+            MyCommand.CommandText = "select marca from marcas where marcaid ='" & SqlText(id) & "' ;"
         ElseIf cu = 2 Then
-            MyCommand.CommandText = "select modelo from modelos where modeloid ='" & SqlText(sel_cmd) & "' ;"
+            MyCommand.CommandText = "select modelo from modelos where modeloid ='" & SqlText(id) & "' ;"
         End If
         MyAdapter.SelectCommand = MyCommand
         Try
@@ -116,12 +116,11 @@ Public Class equipos
             MyAdapter.Fill(MyData)
             If MyData.Rows.Count = 0 Then
                 CN_Close(CoN)
-                ' 32 + 4 is a question icon with Yes/No buttons.
-                If MsgBox("¡El Serial " & bfind.ToUpper & ", Solicitado no existe!" & vbCrLf & "¿Desea crear este Serial?", 32 + 4, "Nuevo Equipo o Trabajo") = MsgBoxResult.Yes Then
+                If MsgBox("¡El Serial " & bfind.ToUpper & ", Solicitado no existe!" & vbCrLf & "¿Desea crear este Serial?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Nuevo Equipo o Trabajo") = MsgBoxResult.Yes Then
                     EsNuevo = 1
                     ' Blanking the fields clears txtserial, so the serial is set after this call.
                     mi_carga(False)
-                    txtserial.Text = Replace(bfind.ToUpper, "'", "")
+                    txtserial.Text = bfind.ToUpper
                     BloqControles(False, 1)
 
                     ' Opens the type picker straight away to start the new item's data.
@@ -142,9 +141,9 @@ Public Class equipos
                 CN_Close(CoN)
                 ' Val turns the id text into a number, which is passed on as text; for example
                 ' "07" becomes "7".
-                If Val(txttipoid.Text) > 0 Then txttipo.Text = ToshelAll(Val(txttipoid.Text), 0)
-                If Val(txtmarcaid.Text) > 0 Then txtmarca.Text = ToshelAll(Val(txtmarcaid.Text), 1)
-                If Val(txtmodeloid.Text) > 0 Then txtmodelo.Text = ToshelAll(Val(txtmodeloid.Text), 2)
+                If Val(txttipoid.Text) > 0 Then txttipo.Text = NombreCatalogo(Val(txttipoid.Text), 0)
+                If Val(txtmarcaid.Text) > 0 Then txtmarca.Text = NombreCatalogo(Val(txtmarcaid.Text), 1)
+                If Val(txtmodeloid.Text) > 0 Then txtmodelo.Text = NombreCatalogo(Val(txtmodeloid.Text), 2)
                 If Val(txtidcliente.Text) > 0 Then FindlocalCliente(Val(txtidcliente.Text))
                 FindOrdenes(lblidequipo.Text)
             End If
@@ -268,12 +267,12 @@ Public Class equipos
     Private Sub NuevasOrdenesAca()
 
         If lblstatus.Text = "ORDEN ABIERTA" Then
-            MsgBox("¡Existe una Orden Abierta Aun!" & vbCrLf & "Para Crear una Orden Nueva debe Finalizar la anterior", 48 + 0, "Orden Abierta")
+            MsgBox("¡Existe una Orden Abierta Aun!" & vbCrLf & "Para Crear una Orden Nueva debe Finalizar la anterior", MsgBoxStyle.Exclamation, "Orden Abierta")
         Else
             Dim addTM As Boolean = True
             If lblunique.Text <> "Equipos Por Lote" Then
-                Dim iride As Int16 = MsgBox("¿Desea Crear una Nueva Orden al Equipo o Servicio " & vbCrLf & txtserial.Text.ToUpper & "?", 32 + 4, "Nueva Orden")
-                If iride = MsgBoxResult.No Then
+                Dim pr As Int16 = MsgBox("¿Desea Crear una Nueva Orden al Equipo o Servicio " & vbCrLf & txtserial.Text.ToUpper & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Nueva Orden")
+                If pr = MsgBoxResult.No Then
                     Exit Sub
                 Else
                     addTM = False
@@ -287,7 +286,7 @@ Public Class equipos
     End Sub
     Private Sub SalirToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SalirToolStripMenuItem.Click
         If tlsave.Enabled = True Then
-            MsgBox("¡No puede salir hasta finalizar la Operación!", 48 + 0, "Cerrar Programa")
+            MsgBox("¡No puede salir hasta finalizar la Operación!", MsgBoxStyle.Exclamation, "Cerrar Programa")
         Else
             Me.Close()
         End If
@@ -299,7 +298,7 @@ Public Class equipos
         Else
             model.Text = "Tipo de Trabajo"
         End If
-        ' Same 0/1/2 codes as ToshelAll: 0 tipo, 1 marca, 2 modelo.
+        ' Same 0/1/2 codes as NombreCatalogo: 0 tipo, 1 marca, 2 modelo.
         model.Label3.Text = 0
         model.TipoEquipo("select tipo, tipoid  from tipos order by tipo asc;")
         model.txtsearch.Focus()
@@ -340,7 +339,7 @@ Public Class equipos
     ''' </summary>
     Private Sub equipos_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If tlsave.Enabled = True Then
-            MsgBox("¡No puede salir hasta finalizar la Operación!", 48 + 0, "Cerrar Programa")
+            MsgBox("¡No puede salir hasta finalizar la Operación!", MsgBoxStyle.Exclamation, "Cerrar Programa")
             e.Cancel = True
         Else
             e.Cancel = False
@@ -405,14 +404,14 @@ Public Class equipos
     ''' </summary>
     Private Sub EditarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditarToolStripMenuItem.Click
         If tlsave.Enabled = True Then
-            MsgBox("¡Hay una Edición actual!", 48 + 0, "Proceso No Disponible")
+            MsgBox("¡Hay una Edición actual!", MsgBoxStyle.Exclamation, "Proceso No Disponible")
             Exit Sub
         End If
         If txtserial.Text = "" Then
-            MsgBox("¡No hay ningun equipo para editar!", 48 + 0, "Ningun equipo")
+            MsgBox("¡No hay ningun equipo para editar!", MsgBoxStyle.Exclamation, "Ningun equipo")
             Exit Sub
         End If
-        Dim pr As Int16 = MsgBox("¿Desea editar este Equipo Serial (" & txtserial.Text & ")?", 32 + 4, "Editar Equipo")
+        Dim pr As Int16 = MsgBox("¿Desea editar este Equipo Serial (" & txtserial.Text & ")?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Editar Equipo")
         If pr = MsgBoxResult.No Then Exit Sub
         Seguro(9, "Editando Datos de Equipo serial (" & txtserial.Text & ")")
         If HRespA = False Then Exit Sub
@@ -508,8 +507,8 @@ Public Class equipos
         End Using
         y += 11
 
-        Dim codigoenabla As New Code128_CharacterSetB
-        Using imgcodigo As Image = codigoenabla.Generate(txtserial.Text.ToUpper, True)
+        Dim codigoBarras As New Code128_CharacterSetB
+        Using imgcodigo As Image = codigoBarras.Generate(txtserial.Text.ToUpper, True)
             ev.Graphics.DrawImage(imgcodigo, 10, y, 180, 50)
         End Using
         y += 38
@@ -523,7 +522,7 @@ Public Class equipos
 
     Private Sub mnuasignar_Click(sender As Object, e As EventArgs) Handles mnuasignar.Click
         If SiIserial = False Then
-            MsgBox("¡Función deshabilitada por configuración!", 48, "Funciones adicionales")
+            MsgBox("¡Función deshabilitada por configuración!", MsgBoxStyle.Exclamation, "Funciones adicionales")
             Exit Sub
         End If
 
@@ -558,18 +557,18 @@ Public Class equipos
 
     Private Sub VerificarErroresDeOrdenesEnEsteEquipoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VerificarErroresDeOrdenesEnEsteEquipoToolStripMenuItem.Click
         If tlsave.Enabled = True Then
-            MsgBox("¡Hay una Edición actual!", 48 + 0, "Proceso No Disponible")
+            MsgBox("¡Hay una Edición actual!", MsgBoxStyle.Exclamation, "Proceso No Disponible")
             Exit Sub
         End If
         If txtserial.Text = "" Then
-            MsgBox("¡No hay ningun equipo para editar!", 48 + 0, "Ningun equipo")
+            MsgBox("¡No hay ningun equipo para editar!", MsgBoxStyle.Exclamation, "Ningun equipo")
             Exit Sub
         End If
-        Dim procesador As Integer
+        Dim errores As Integer
         ' An item marked "ORDEN ABIERTA" is flagged when it has no orders at all, or none whose
         ' column 3 reads "Abierta".
         If db1.RowCount = 0 And lblstatus.Text = "ORDEN ABIERTA" Then
-            procesador += 1
+            errores += 1
         End If
         If db1.RowCount > 0 And lblstatus.Text = "ORDEN ABIERTA" Then
 
@@ -581,19 +580,19 @@ Public Class equipos
                 End If
             Next
             If abiertas = 0 Then
-                procesador += 1
+                errores += 1
             End If
         End If
-        If procesador = 0 Then
+        If errores = 0 Then
             Exit Sub
         End If
 
-        Dim pr As Int16 = MsgBox("¿Desea corregir el error que indica 'Orden Abierta' cuando no es así?", 32 + 4, "Corregir Estatus del equipo")
+        Dim pr As Int16 = MsgBox("¿Desea corregir el error que indica 'Orden Abierta' cuando no es así?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Corregir Estatus del equipo")
         If pr = MsgBoxResult.No Then Exit Sub
 
         ' Val makes the id numeric. The item is reloaded afterwards to show the new status.
         If CrearVarios("UPDATE equipos SET estatus='ORDEN CERRADA' WHERE equipoid =" & Val(lblidequipo.Text) & ";", 0) = True Then
-            MsgBox("Equipo (" & txtserial.Text & ") Corregido Satisfactoriamente", 64, "Equipo Guardado")
+            MsgBox("Equipo (" & txtserial.Text & ") Corregido Satisfactoriamente", MsgBoxStyle.Information, "Equipo Guardado")
             FindEquipo(txtserial.Text, 0)
         End If
 
@@ -620,17 +619,17 @@ Public Class equipos
     Private Sub tlsave_Click(sender As Object, e As EventArgs) Handles tlsave.Click
         If txtserial.Text = Nothing Then Exit Sub
         If txttipo.Text = "" Then
-            MsgBox("¡Falta el Tipo de Equipo a crear!", 48 + 0, "Error en campo")
+            MsgBox("¡Falta el Tipo de Equipo a crear!", MsgBoxStyle.Exclamation, "Error en campo")
             Button2.Focus()
             Exit Sub
         End If
         If txtmarca.Text = "" Then
-            MsgBox("¡Falta la Marca del Equipo a crear!", 48 + 0, "Error en campo")
+            MsgBox("¡Falta la Marca del Equipo a crear!", MsgBoxStyle.Exclamation, "Error en campo")
             Button1.Focus()
             Exit Sub
         End If
         If txtidcliente.Text = "" Then
-            MsgBox("¡Faltan los datos del Cliente!", 48 + 0, "Error en campo")
+            MsgBox("¡Faltan los datos del Cliente!", MsgBoxStyle.Exclamation, "Error en campo")
             Button4.Focus()
             Exit Sub
         End If
@@ -652,7 +651,7 @@ Public Class equipos
             ' On update, an empty registration date becomes today.
             If txtfechar.Text = "" Then txtfechar.Text = Today.Date
             If CrearVarios("UPDATE equipos SET etipoid ='" & SqlText(txttipoid.Text) & "', emarcaid ='" & SqlText(txtmarcaid.Text) & "', emodeloid ='" & Val(txtmodeloid.Text) & "', eotros ='" & SqlText(Replace(txtothers.Text, "'", "")) & "', eidcliente ='" & SqlText(txtidcliente.Text) & "', etipo ='" & SqlText(txttipo.Text) & "', emarca ='" & SqlText(txtmarca.Text) & "', emodelo ='" & SqlText(txtmodelo.Text) & "', efecha ='" & SqlText(txtfechar.Text) & "' WHERE equipoid ='" & SqlText(lblidequipo.Text) & "' ;", 0) = True Then
-                MsgBox("Equipo (" & txtserial.Text & ") Modificado Satisfactoriamente", 64, "Equipo Guardado")
+                MsgBox("Equipo (" & txtserial.Text & ") Modificado Satisfactoriamente", MsgBoxStyle.Information, "Equipo Guardado")
                 BloqControles(True)
                 FindEquipo(txtserial.Text)
             Else
@@ -661,7 +660,7 @@ Public Class equipos
         End If
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles tlcancel.Click
+    Private Sub tlcancel_Click(sender As Object, e As EventArgs) Handles tlcancel.Click
         txtsearch.Text = ""
         BloqControles(True)
         mi_carga(False)
@@ -680,7 +679,7 @@ Public Class equipos
             FindEquipo(Trim(txtsearch.Text))
         End If
     End Sub
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles tlnuworden.Click
+    Private Sub tlnuworden_Click(sender As Object, e As EventArgs) Handles tlnuworden.Click
         If tlsave.Enabled = True Then
             Exit Sub
         End If

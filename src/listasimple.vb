@@ -7,9 +7,9 @@ Public Class listasimple
         Me.Close()
         Me.Dispose()
     End Sub
-    Friend Function Lista_Vendedores(ByVal decir As String) As Boolean
+    Friend Function Lista_Vendedores(ByVal titulo As String) As Boolean
 
-        Me.Text = decir
+        Me.Text = titulo
 
         Me.db1.Columns.Clear()
         Me.db1.Rows.Clear()
@@ -43,9 +43,9 @@ Public Class listasimple
         End Try
 
     End Function
-    Friend Function ListaUsers(ByVal decir As String) As Boolean
+    Friend Function ListaUsers(ByVal titulo As String) As Boolean
 
-        Me.Text = decir
+        Me.Text = titulo
 
         Me.db1.Columns.Clear()
         Me.db1.Rows.Clear()
@@ -76,9 +76,9 @@ Public Class listasimple
         End Try
 
     End Function
-    Friend Function ListaEquipos(ByVal decir As String) As Boolean
+    Friend Function ListaEquipos(ByVal titulo As String) As Boolean
 
-        Me.Text = decir
+        Me.Text = titulo
 
         Me.db1.Columns.Clear()
         Me.db1.Rows.Clear()
@@ -93,10 +93,9 @@ Public Class listasimple
             Me.db1.Rows.Clear()
             For Each foundFile As String In My.Computer.FileSystem.GetFiles _
                          (fold, FileIO.SearchOption.SearchTopLevelOnly, "*.ini")
-                Dim ima_file As IO.FileInfo = New IO.FileInfo(foundFile)
-                Dim nameima As String = ima_file.Name
+                Dim archivo As IO.FileInfo = New IO.FileInfo(foundFile)
 
-                Me.db1.Rows.Add(Replace(nameima.ToUpper, "_CON.INI", ""))
+                Me.db1.Rows.Add(Replace(archivo.Name.ToUpper, "_CON.INI", ""))
             Next
 
             If Me.db1.RowCount > 0 Then
@@ -110,9 +109,9 @@ Public Class listasimple
         End Try
 
     End Function
-    Friend Function Abrir_Correos(ByVal decir As String) As Boolean
+    Friend Function Abrir_Correos(ByVal titulo As String) As Boolean
 
-        Me.Text = decir
+        Me.Text = titulo
         Me.Width = 321
         Me.db1.Columns.Clear()
         Me.db1.Rows.Clear()

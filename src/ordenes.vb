@@ -52,7 +52,7 @@ Public Class ordenes
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         If Trim(TextBox6.Text) = "" Then
-            MsgBox("¡Falta la falla presentada!", 48 + 0, "Datos Incompletos")
+            MsgBox("¡Falta la falla presentada!", MsgBoxStyle.Exclamation, "Datos Incompletos")
             TextBox6.Focus()
             Exit Sub
         End If
@@ -193,7 +193,7 @@ Public Class ordenes
         End If
         Seguro(4, "Realizar Servicio Orden " & lblorden.Text)
         If HRespA = False Then Exit Sub
-        Label7.Text = Trim(Today.Date)
+        Label7.Text = Today.Date
         Label12.Text = UsuarioDiario & ""
         AbrirServicio(True)
     End Sub
@@ -235,7 +235,7 @@ Public Class ordenes
 
     Private Sub btnmail_Click(sender As Object, e As EventArgs) Handles btnmail.Click
         If LBLCLemail.Text = "" Then
-            MsgBox("¡El cliente no tiene correo electrónico!", 48 + 0, "Correo Electrónico")
+            MsgBox("¡El cliente no tiene correo electrónico!", MsgBoxStyle.Exclamation, "Correo Electrónico")
             Exit Sub
         End If
         enviarDatoaInternet(LBLCLemail.Text)
@@ -249,9 +249,9 @@ Public Class ordenes
         Dim pdf As New dPdf
         Dim envio As New Correo
         If pdf.PDFRecibo(archivo, DatosRecibo()) AndAlso envio.Enviar_correo(email, "Orden de Servicio N. " & lblorden.Text & " - " & NombreEmpresa.ToString, "<p>" & NombreEmpresa.ToString & "</p><p>Orden de Servicio N. " & lblorden.Text & ": " & lblequipop.Text & ", serial " & lblserial.Text & ".</p>", archivo) Then
-            MsgBox("¡Orden enviada a " & email & "!", 64, "Correo Electrónico")
+            MsgBox("¡Orden enviada a " & email & "!", MsgBoxStyle.Information, "Correo Electrónico")
         Else
-            MsgBox("¡No se pudo enviar la orden por correo!", 48 + 0, "Correo Electrónico")
+            MsgBox("¡No se pudo enviar la orden por correo!", MsgBoxStyle.Exclamation, "Correo Electrónico")
         End If
     End Sub
 End Class
