@@ -1,7 +1,7 @@
 Imports System.Text
 Imports MySql.Data.MySqlClient
 Module Modmain
-    Friend WhereIam As Boolean
+    Friend ServidorRemoto As Boolean
     Friend Const MyOwnCode As String = "2"
     '///////////////////////////////////////////////////////////////////// VERSIONADOR
     Friend Const SoftName As String = "Sistemas DordaBex - Servicios"
@@ -30,8 +30,8 @@ Module Modmain
     Friend RutaMain As New StringBuilder
     Friend RoutInCloud As New StringBuilder
     Friend RutaLocal As New StringBuilder
-    Friend Empfolder As String = "Ifold" & "\"
-    Friend DBGlobal As String = "d3services_"
+    Friend Empfolder As String = TnFold & "\"
+    Friend DBGlobal As String = TnDaBas
     Friend RutaBackup As New StringBuilder, RutaMysqlS As New StringBuilder
     Friend Quien_Es, UsuarioDiario As String
     Friend HRespA, NroInstancias As Boolean
@@ -125,7 +125,6 @@ Module Modmain
         Dim rutapath As String = RutaLocal.ToString & Tnfileinfo
         If My.Computer.FileSystem.FileExists(rutapath) Then
             Dim sbb As New StringBuilder
-            sbb.Length = 0
             Dim buffer As String
             Dim menT As Correo
             Try
@@ -158,7 +157,6 @@ Module Modmain
             Dim i As Integer, k As Integer = 0
             pull = Trim(sbb.ToString)
             cmp = Split(pull, "[/EMP]")
-            k = 0
             ' Split leaves one piece after the last "[/EMP]", so the loop stops one short and text
             ' after the final marker is ignored.
             For i = 0 To UBound(cmp) - 1
@@ -170,7 +168,7 @@ Module Modmain
                     ' first block is used.
                     If UBound(myconexionData) > 13 Then
                         Dim mypref As Double
-                        mypref = Val(Replace(myconexionData(9), "PREF=", "")) '(9)
+                        mypref = Val(Replace(myconexionData(9), "PREF=", ""))
                         If mypref = 1 Then
                             k = i
                         End If
@@ -234,9 +232,9 @@ Module Modmain
         End If
         ' Only TYPE=2 marks the server as remote.
         If Nwhereser1 = 2 Then
-            WhereIam = True
+            ServidorRemoto = True
         Else
-            WhereIam = False
+            ServidorRemoto = False
         End If
         ' A trailing backslash is forced so callers can append file names directly; an empty path
         ' therefore becomes "\". The cloud path is the only one left empty.
@@ -574,8 +572,7 @@ Module Modmain
                 Exit Function
             Else
                 Dim respuesta As Short = MsgBox("¡Quedará un registro almacenado de esta operación!" & vbNewLine & "¿Desea continuar con la eliminación?", vbInformation + vbYesNo, "Eliminar Base de Datos")
-                ' 7 is the No answer of a Yes/No message box.
-                If respuesta = 7 Then
+                If respuesta = MsgBoxResult.No Then
                     Exit Function
                 Else
                     avanced.Timer1.Enabled = True
@@ -593,8 +590,7 @@ Module Modmain
                 ' log.
                 LOGss = "Funciones avanzadas de Base de Datos"
                 Dim respuesta As Short = MsgBox("¿Esta seguro que desea ingresar a esta función?", vbYesNo + vbQuestion, "Avanzado de Base de Datos")
-                ' 6 is the Yes answer.
-                If respuesta = 6 Then
+                If respuesta = MsgBoxResult.Yes Then
                     avanced.ShowDialog()
                 End If
             End If
@@ -703,7 +699,7 @@ Module Modmain
         End Try
     End Sub
     Friend Function CheckMail(ByVal OB As Object) As Boolean
-        Dim tboxName As New TextBox
+        Dim tboxName As TextBox
         ' OB must be a TextBox; any other control fails the conversion here, outside any Try.
         tboxName = OB
         ' Fewer than 7 characters counts as missing. Commas are rejected because ";" is the
@@ -723,7 +719,7 @@ Module Modmain
             tboxName.Focus()
             Return False
         End If
-        tboxName.Text = tboxName.Text.ToLower.ToLower
+        tboxName.Text = tboxName.Text.ToLower
         Return True
     End Function
     Friend Function FindLocalOrden(ByVal bfind As String, ByVal etipo As Short) As Boolean
@@ -820,17 +816,15 @@ Module Modmain
             Return False
         End If
         Dim OriginalBMP As Bitmap
-        Dim Placeholder As Image
+        Dim imagenOrigen As Image
         ' Errors loading the source image are outside the Try and reach the caller.
-        Placeholder = System.Drawing.Image.FromFile(IMGNAME) 'Cargar la imagen
+        imagenOrigen = System.Drawing.Image.FromFile(IMGNAME) 'Cargar la imagen
         'Variables para el tamaño de la imagen de destino 
-        Dim t_imgW As Integer = ancho
-        Dim t_imgH As Integer = alto
         'Crear imagen (bitmap) desde la imagen
-        OriginalBMP = New Bitmap(Placeholder)
-        Placeholder.Dispose()
+        OriginalBMP = New Bitmap(imagenOrigen)
+        imagenOrigen.Dispose()
         'Crear nuevo bitmap con el tamaño especificado
-        Dim Thumbnail As New Bitmap(t_imgW, t_imgH)
+        Dim Thumbnail As New Bitmap(ancho, alto)
         'Dibujar la imagen original en el thumbnail
         Dim g As Graphics = Graphics.FromImage(Thumbnail)
         Try
@@ -934,8 +928,8 @@ Module Modmain
     ''' this connection stored, so two stations never get the same number. Every failure yields 0.
     ''' </summary>
     Public Function AumentarNumbers(iSec As Char) As Integer
-        Dim smycode, myfids1, myfids2 As String
-        smycode = Nothing : myfids1 = Nothing : myfids2 = Nothing
+        Dim smycode, myfids1 As String
+        smycode = Nothing : myfids1 = Nothing
         If iSec = "a" Then
             smycode = "hsecuencia = LAST_INSERT_ID(hsecuencia + 1)"
             myfids1 = "hsecuencia"
@@ -951,7 +945,7 @@ Module Modmain
         End If
         If smycode <> Nothing Then
             '//////////////////// AQUI SELECCIONO DE NUEVO EL VALOR
-            If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Return False
+            If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Return 0
             MyData = New DataTable
             MyCommand.Connection = CoN
             MyCommand.CommandText = "UPDATE fijos SET " & smycode & " ; select LAST_INSERT_ID() as " & myfids1 & " ;"
@@ -988,9 +982,9 @@ Module Modmain
         Try
             ' The probe file is written and then deleted. Success needs both steps; a probe
             ' missing after the write falls through to the default False.
-            Dim RutadeER As String = mdruta & "1.0.17.txt"
+            Dim RutadeER As String = mdruta & localVert & ".txt"
             FileSystem.FileOpen(1, RutadeER, OpenMode.Output)
-            PrintLine(1, NombreEmpresa.ToString & " " & Today.Date & "  " & mdruta & " 1.0.17")
+            PrintLine(1, NombreEmpresa.ToString & " " & Today.Date & "  " & mdruta & " " & localVert)
             FileClose(1)
             If My.Computer.FileSystem.FileExists(RutadeER) Then
                 Try
@@ -1033,21 +1027,20 @@ Module Modmain
             FileClose(1)
         End Try
     End Sub
-    Friend Sub AHist_tecnico(ByVal afech1 As String, ByVal ch1 As String)
+    Friend Sub AHist_tecnico(ByVal afech1 As String, ByVal tecnico As String)
         '/////////////////// ACUMULADAS POR TECNICOS EN LA TABLA ORDENES
         Try
             FileOpen(1, RutaMain.ToString & Empfolder & "Engines\" & Replace(Mid(afech1, 4, 7), "/", "") & ".pte", OpenMode.Input, OpenAccess.Read)
-            Dim cymnData As New Correo
             Pagados.db1.Rows.Clear()
             Do While Not EOF(1)
-                Dim caracs(10) As String
+                Dim caracs() As String
                 caracs = Split(LineInput(1), vbTab)
-                ' An empty ch1 loads every line; otherwise only lines whose sixth field matches. A
+                ' An empty tecnico loads every line; otherwise only lines whose sixth field matches. A
                 ' line with fewer than seven fields stops the read, keeping rows already added.
-                If ch1 = "" Then
+                If tecnico = "" Then
                     Pagados.db1.Rows.Add(caracs(0), caracs(1), caracs(2), caracs(3), caracs(4), caracs(5), caracs(6))
                 Else
-                    If caracs(5) = ch1 Then
+                    If caracs(5) = tecnico Then
                         Pagados.db1.Rows.Add(caracs(0), caracs(1), caracs(2), caracs(3), caracs(4), caracs(5), caracs(6))
                     End If
                 End If
@@ -1060,9 +1053,9 @@ Module Modmain
         End Try
 
     End Sub
-    Friend Function ExportarReporteS(ByVal subji As Object, ByVal titulos As String, ByVal nfile As String, ByVal FinalLine As String) As Boolean
+    Friend Function ExportarReporteS(ByVal grilla As Object, ByVal titulos As String, ByVal nfile As String, ByVal FinalLine As String) As Boolean
         '/////////////////////////////////////////////////Grilla 
-        Dim yosubgrilla1 As DataGridView = subji
+        Dim yosubgrilla1 As DataGridView = grilla
         Try
             Dim rowsData As New StringBuilder
             Dim lncnt, colcnt As Integer
@@ -1096,7 +1089,7 @@ Module Modmain
             Return False
         End Try
     End Function
-    Friend Function FINDClienteGisin3(ByVal bfind As String, ByVal op As Boolean) As Boolean
+    Friend Function FINDClienteGisin3(ByVal bfind As String, ByVal porRif As Boolean) As Boolean
         If bfind = "" Then Return False
         ' Dots and dashes are removed here and in the SQL on crif, so ids typed with or without
         ' separators match.
@@ -1109,7 +1102,7 @@ Module Modmain
         MyCommandsUS.Connection = CoNsus
         MyCommandsUS.Parameters.Clear()
         MyCommandsUS.Parameters.AddWithValue("@bfind", bfind)
-        If op = True Then
+        If porRif = True Then
             MyCommandsUS.CommandText = "select cid, crif, cnombre, cdireccion, ctelefono, ccorreo  from clientes where replace(replace(crif,'-',''),'.','') = @bfind;"
         Else
             MyCommandsUS.CommandText = "select cid, crif, cnombre, ctelefono, ccorreo from clientes where cid = @bfind;"
@@ -1232,7 +1225,7 @@ Module Modmain
         Else
             DeteneryBloquear(True)
         End If
-        If WhereIam = True Then
+        If ServidorRemoto = True Then
             MsgBox("¡Conectado Satisfactoriamente con Servidor Remoto!", vbInformation, "Servidor: " & Ser_localHost)
         End If
         Acobro()
@@ -1241,7 +1234,7 @@ Module Modmain
         UsuarioDiario = Nothing
         UserOnline = Nothing
         If NroInstancias = True Then
-            UsuarioWin = System.Environment.UserName.ToString
+            UsuarioWin = System.Environment.UserName
         Else
             UsuarioWin = ""
         End If
@@ -1250,7 +1243,7 @@ Module Modmain
         If LoclAllSystesms = True Then
             DeteneryBloquear(True)
         End If
-        main.Text = "Sistemas DordaBex - Servicios Ver. " & " " & localVert & "  " & Left(NombreEmpresa.ToString, 70) & ".. Usuario: (" & UsuarioDiario & ").."
+        main.Text = SoftName & " Ver. " & " " & localVert & "  " & Left(NombreEmpresa.ToString, 70) & ".. Usuario: (" & UsuarioDiario & ").."
     End Sub
     Friend Sub Acobro()
         Dim yosr1a = RutaMain.ToString & Empfolder & "Ventas\" & 10108 & ".co1"
@@ -1320,57 +1313,56 @@ Module Modmain
         End Try
     End Function
     ''' <summary>
-    ''' Returns True when chip parses and reads month-first in the current culture, False when it
+    ''' Returns True when fecha parses and reads month-first in the current culture, False when it
     ''' parses day-first, and True when it does not parse at all.
     ''' </summary>
-    Friend Function EF_fechas(ByVal chip As String) As Boolean
+    Friend Function EF_fechas(ByVal fecha As String) As Boolean
         Try
-            Dim gcaya As DateTime = chip
+            Dim fechaLeida As DateTime = fecha
             ' Comparing the text "01" with the Integer 1 converts the text to a number, so
             ' zero-padded parts still match.
-            If Left(chip, 2) = gcaya.Month And Mid(chip, 4, 2) = gcaya.Day Then
+            If Left(fecha, 2) = fechaLeida.Month And Mid(fecha, 4, 2) = fechaLeida.Day Then
                 Try
-                    gcaya = "12/28/2011"
+                    fechaLeida = "12/28/2011"
                 Catch ex As Exception
                     Return False
                 End Try
                 Return True
             Else
-                gcaya = "30/12/2011"
+                fechaLeida = "30/12/2011"
                 Return False
             End If
         Catch ex As Exception
-            Dim uyu As String = Mid(chip, 4, 2) & "/" & Left(chip, 2) & "/" & Mid(chip, 7, 4)
             Return True
         End Try
     End Function
     ''' <summary>
     ''' 1 to 12 give the Spanish month name; any other value gives an empty string.
     ''' </summary>
-    Friend Function Dev_Mes(ByVal tresse As Integer) As String
-        If tresse = 1 Then
+    Friend Function Dev_Mes(ByVal mes As Integer) As String
+        If mes = 1 Then
             Return "Enero"
-        ElseIf tresse = 2 Then
+        ElseIf mes = 2 Then
             Return "Febrero"
-        ElseIf tresse = 3 Then
+        ElseIf mes = 3 Then
             Return "Marzo"
-        ElseIf tresse = 4 Then
+        ElseIf mes = 4 Then
             Return "Abril"
-        ElseIf tresse = 5 Then
+        ElseIf mes = 5 Then
             Return "Mayo"
-        ElseIf tresse = 6 Then
+        ElseIf mes = 6 Then
             Return "Junio"
-        ElseIf tresse = 7 Then
+        ElseIf mes = 7 Then
             Return "Julio"
-        ElseIf tresse = 8 Then
+        ElseIf mes = 8 Then
             Return "Agosto"
-        ElseIf tresse = 9 Then
+        ElseIf mes = 9 Then
             Return "Septiembre"
-        ElseIf tresse = 10 Then
+        ElseIf mes = 10 Then
             Return "Octubre"
-        ElseIf tresse = 11 Then
+        ElseIf mes = 11 Then
             Return "Noviembre"
-        ElseIf tresse = 12 Then
+        ElseIf mes = 12 Then
             Return "Diciembre"
         Else
             Return ""
@@ -1461,10 +1453,10 @@ Module Modmain
         MoneSimb.Length = 0 : IDPAIS.Length = 0 : IVAPAIS.Length = 0 : ClienteSTR.Length = 0 : NombrePais.Length = 0
         ' CodigoCountryMain must already hold the value from FIJOS.hcountry; CargarSetupValues
         ' sets it before calling this.
-        Dim yosoiCls As New Prod_listados : Dim ynofunca As DataCountryIntegred = yosoiCls.Dev_Data_Integrated_Countries(CodigoCountryMain)
-        MyCodeCountry = Val(ynofunca.codigoNumPaisSTR)
-        MoneSimb.Append(ynofunca.monedaSimboloCortoPaisSTR) : IDPAIS.Append(ynofunca.nombreIdentificaPaisRifNitSTR)
-        IVAPAIS.Append(ynofunca.nombreIMpuestoSTR) : ClienteSTR.Append(ynofunca.nombreClienteSTR) : NombrePais.Append(ynofunca.nombrPaisSTR)
+        Dim listados As New Prod_listados : Dim datosPais As DataCountryIntegred = listados.Dev_Data_Integrated_Countries(CodigoCountryMain)
+        MyCodeCountry = Val(datosPais.codigoNumPaisSTR)
+        MoneSimb.Append(datosPais.monedaSimboloCortoPaisSTR) : IDPAIS.Append(datosPais.nombreIdentificaPaisRifNitSTR)
+        IVAPAIS.Append(datosPais.nombreIMpuestoSTR) : ClienteSTR.Append(datosPais.nombreClienteSTR) : NombrePais.Append(datosPais.nombrPaisSTR)
         '//////////////////CHEQUEAR CULTURE DEL PROGRAMA Y CONFIGURACION REGIONAL-INIT
         Dim ErrLoud As Short = 0
         ' newformat keeps the first three characters of the test date as the OS formats it. A
@@ -1472,8 +1464,7 @@ Module Modmain
         ' is rejected.
         Dim xdate As Date = "01/01/2020"
         Dim newformat As String = Replace(Replace(Left(xdate, 3), "/", "*"), "-", "*")
-        Dim secondErr As New Short
-        secondErr = 0
+        Dim secondErr As Short = 0
         ' Today's date must print as exactly 10 characters with three numeric parts split by "/"
         ' or "-"; anything else counts as a regional error.
         Dim largoFecha As Short = CStr(Today.Date).Length
@@ -1490,7 +1481,7 @@ Module Modmain
         End If
         If newformat = "1*1" Or secondErr > 0 Then
             Dim dateHN As String
-            If ynofunca.fechaIncorrectaFormatSTR = "MM/dd/yyyy" Then
+            If datosPais.fechaIncorrectaFormatSTR = "MM/dd/yyyy" Then
                 dateHN = "MM/dd/yyyy"
             Else
                 dateHN = "dd/MM/yyyy"
@@ -1499,14 +1490,14 @@ Module Modmain
             MsgBox("¡Ingrese en Panel de Control - Region - Opciones adicionales de fecha hora y región... - Cambiar formatos de fecha... - Configuración adicional - Fecha (Escriba el formato " & dateHN & ", luego Aplique los cambios)", MsgBoxStyle.Information, "Pasos para cambiar el formato de fecha y hora")
             ErrLoud += 1
         End If
-        If ynofunca.montoValorFormatoIncorrectoSTR = "1500,15" Then
+        If datosPais.montoValorFormatoIncorrectoSTR = "1500,15" Then
             ' Val always reads "." as the decimal point and returns 1500.15. CStr then formats
             ' with the current culture, so only a comma-decimal culture prints "1500,15".
             If CStr(Val("1500.15")) <> "1500,15" Then
                 MsgBox("¡La configuración Regional del programa es inadecuada, el Separador decimal debe ser (,) y el de miles (.)", vbCritical, "Configuración Regional (" & NombrePais.ToString & ")")
                 ErrLoud += 1
             End If
-        ElseIf ynofunca.montoValorFormatoIncorrectoSTR = "1500.15" Then
+        ElseIf datosPais.montoValorFormatoIncorrectoSTR = "1500.15" Then
         End If
         ' Any date or number format error ends the process here, after the messages, so
         ' CargarSetupValues never returns on that path.
@@ -1542,13 +1533,13 @@ Module Modmain
         Else : Return ""
         End If
     End Function
-    Friend Sub ColorearLineas(ByVal spp As DataGridView, ByVal nfilas As Integer, ByVal cosa1 As Color, ByVal cosa2 As Color)
+    Friend Sub ColorearLineas(ByVal spp As DataGridView, ByVal fila As Integer, ByVal colorFondo As Color, ByVal colorLetra As Color)
         Try
             Dim alin As Integer
             For alin = 0 To spp.ColumnCount - 1
-                ' nfilas is a row index; an index out of range is ignored silently.
-                spp(alin, nfilas).Style.BackColor = cosa1
-                spp(alin, nfilas).Style.ForeColor = cosa2
+                ' fila is a row index; an index out of range is ignored silently.
+                spp(alin, fila).Style.BackColor = colorFondo
+                spp(alin, fila).Style.ForeColor = colorLetra
             Next
         Catch ex As Exception
         End Try
@@ -1732,24 +1723,23 @@ Module Modmain
         End If
         UnEncryptStr = S2
     End Function
-    Friend Function IngresoSafeKeyPass(ByVal suer As String, ByVal ekey As String) As Boolean
+    Friend Function IngresoSafeKeyPass(ByVal suer As String, ByVal clave As String) As Boolean
         Call LimpiarINjection(suer)
-        If suer = "" Or ekey = "" Then
+        If suer = "" Or clave = "" Then
             Return False
         End If
-        Dim d3ServiceA9 As New Correo
         Dim stringConnec As New MySqlConnectionStringBuilder With
 {.Server = Ser_localHost,
 .Database = DBGlobal, .UserID = UserDordabexRoot, .Password = PassDordabexRoot,
 .ConnectionTimeout = 240}
-        Dim linkd As Boolean = False
+        Dim valido As Boolean = False
         Try
             Using con As New MySqlConnection(stringConnec.ToString)
                 con.Open()
                 Dim strs As String = "select permisos, logsg from usuarios where user=@usuario and password=SHA2(@clave, 256)"
                 Dim car As New MySqlCommand(strs, con)
                 car.Parameters.AddWithValue("@usuario", suer)
-                car.Parameters.AddWithValue("@clave", ekey)
+                car.Parameters.AddWithValue("@clave", clave)
                 Using rdr As MySqlDataReader = car.ExecuteReader()
                     ' The password is hashed by the server with SHA2 and compared there. With no
                     ' matching row, Quien_Es and UsuarioDiario keep their old values and the
@@ -1757,15 +1747,14 @@ Module Modmain
                     Do While rdr.Read()
                         Quien_Es = LCase(UsuariosF.DevPermiso(rdr.GetInt32("logsg")))
                         UsuarioDiario = suer.ToLower()
-                        linkd = True
+                        valido = True
                     Loop
                     con.Close()
                 End Using
             End Using
         Catch ex As Exception
-        Finally
         End Try
-        Return linkd
+        Return valido
     End Function
     Friend Function LimpiarINjection(ByVal Ndato As String) As String
         Dim rtnedata As String = Replace(Ndato, "'", "")
