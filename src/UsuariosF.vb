@@ -6,7 +6,7 @@ Partial Public Class UsuariosF
     '10 = Significa que está creando un nuevo registro o usuario
     '0 = Significa que está modificando un registro o usuario
     Private crear1 As Int16
-    Private Sub User1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub UsuariosF_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Label4.BackColor = MyColorDordaBex
         cmbmasteR.Items.Add("Acceso total")
         cmbmasteR.Items.Add("Administrador")
@@ -82,7 +82,7 @@ Partial Public Class UsuariosF
         Return answ
     End Function
 
-    Private Sub user1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub UsuariosF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If cmdsave.Enabled = True Then
             e.Cancel = True
             Exit Sub
@@ -93,14 +93,14 @@ Partial Public Class UsuariosF
             Exit Sub
         End If
         Dim xi As Int16
-        Dim nta As Boolean
+        Dim hayAccesoTotal As Boolean
         For xi = 0 To LVw1.Items.Count - 1
             If LCase(LVw1.Items(xi).SubItems(1).Text) = "acceso total" Then
-                nta = True
+                hayAccesoTotal = True
                 Exit For
             End If
         Next
-        If nta = False Then
+        If hayAccesoTotal = False Then
             MsgBox("Debe crear alguna clave de acceso total", MsgBoxStyle.Critical, "Error de Permisos")
             e.Cancel = True
             Exit Sub
@@ -204,7 +204,7 @@ Partial Public Class UsuariosF
         End If
     End Sub
 
-    Private Sub cmbmaster_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbmasteR.KeyPress
+    Private Sub cmbmasteR_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbmasteR.KeyPress
         If e.KeyChar = Chr(13) Then
             ToolStrip1.Focus()
         End If
@@ -264,18 +264,18 @@ Partial Public Class UsuariosF
     End Sub
 
     Public Function tablapermisos() As String
-        Dim SXS As Int16
-        Dim N98 As Integer
+        Dim bit As Int16
+        Dim i As Integer
         Dim answr As String = ""
-        For N98 = 0 To LVpermisos.Items.Count - 1
-            SXS = 0
-            If LVpermisos.Items(N98).Checked = True Then SXS = 1
-            answr += CStr(SXS)
+        For i = 0 To LVpermisos.Items.Count - 1
+            bit = 0
+            If LVpermisos.Items(i).Checked = True Then bit = 1
+            answr += CStr(bit)
         Next
         Return Microsoft.VisualBasic.Left(answr + "0000000000000000000000000", 25)
     End Function
 
-    Private Sub cmdsalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsave.Click
+    Private Sub cmdsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsave.Click
         If Text1.Text = "" Then
             MsgBox("Falta el nombre del Usuario", MsgBoxStyle.Exclamation, "Datos incompletos")
             Text1.Focus()
@@ -362,15 +362,15 @@ Partial Public Class UsuariosF
         cmdcancel.Enabled = False
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuevo.Click
+    Private Sub cmnuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuevo.Click
         mnunuevo.PerformClick()
     End Sub
 
-    Private Sub btnrevisar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cddmo.Click
+    Private Sub cddmo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cddmo.Click
         mnudmo.PerformClick()
     End Sub
 
-    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cddelete.Click
+    Private Sub cddelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cddelete.Click
         mnudelete.PerformClick()
     End Sub
 
@@ -386,7 +386,7 @@ Partial Public Class UsuariosF
         Listarprivilegios(cmbmasteR.Text, tuRe)
     End Sub
 
-    Private Sub Listarprivilegios(ByVal desing_privileges As String, ByVal listprivi As String)
+    Private Sub Listarprivilegios(ByVal nivel As String, ByVal listprivi As String)
         Dim mg As Int32
         LVpermisos.Clear()
         LVpermisos.Items.Clear()
@@ -467,8 +467,8 @@ Partial Public Class UsuariosF
         End If
     End Sub
 
-    Public Function CalcPrivilegios(ByVal listo As String, ubica As Integer) As Boolean
-        Dim retor As Integer = Mid(listo, ubica + 1, 1) 'Retorna el valor en la misma posición
+    Public Function CalcPrivilegios(ByVal listprivi As String, ubica As Integer) As Boolean
+        Dim retor As Integer = Mid(listprivi, ubica + 1, 1) 'Retorna el valor en la misma posición
         If retor = 1 Then
             Return True
         Else

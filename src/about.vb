@@ -8,8 +8,8 @@ Public Class about
         tldesing.Clear()
 
         tldesing.Text = "** Licencia de uso comercial Registrada a **" + vbCrLf
-        lproducto.Text = "Sistemas DordaBex - Servicios"
-        lblversion.Text = "Versión: 1.0.17"
+        lproducto.Text = SoftName
+        lblversion.Text = "Versión: " & localVert
 
         Dim objparam As ParamOnlyDordaBex, vValor() As String, StsLicenciamiento As String, TipLicenciamiento As String
         Try

@@ -40,8 +40,7 @@ Public Class clientes
                     If FINDClienteGisin3(bfind, True) = False Then
                         Dim mmsg As Short = MsgBox("¡El Cliente con " & IDPAIS.ToString & " (" & bfind.ToUpper & "), No existe!" & vbCrLf & "¿Desea crear este Cliente?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Clientes")
                         CN_Close(CoN)
-                        ' 7 is the No answer of MsgBox.
-                        If mmsg = 7 Then
+                        If mmsg = MsgBoxResult.No Then
                             Exit Sub
                         Else
                             esnuevo = 1
@@ -397,11 +396,11 @@ Public Class clientes
     End Sub
 
     Private Sub tledit_Click(sender As Object, e As EventArgs) Handles tledit.Click
-        ' mmsg holds the MsgBox result as text and is compared with 6 (Yes). Legaliza runs after
+        ' mmsg holds the MsgBox result as text. Legaliza runs after
         ' the prompt, so a False result aborts even after Yes.
         Dim mmsg As String = MsgBox("¡Desea Editar los datos del Cliente (" & txtnombre.Text.ToUpper & " - " & txtrif.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Editar Cliente Actual")
         If Legaliza() = False Then Exit Sub
-        If mmsg = 6 Then
+        If mmsg = MsgBoxResult.Yes Then
             esnuevo = 0
             BloqControles(False, 1)
             ' BloqControles never unlocks the RIF, so editing it is enabled here.
@@ -417,7 +416,7 @@ Public Class clientes
         SalirToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles button1.Click
+    Private Sub button1_Click(sender As Object, e As EventArgs) Handles button1.Click
         If tlsave.Enabled = True Then Exit Sub
         If lblid.Text <> "" Then
             ' Copies the customer into the equipos form and closes this one; nothing is saved
@@ -432,7 +431,7 @@ Public Class clientes
         End If
     End Sub
 
-    Private Sub ToolStripButton1_Click_1(sender As Object, e As EventArgs) Handles button2.Click
+    Private Sub button2_Click(sender As Object, e As EventArgs) Handles button2.Click
         If button1.Visible = True Then Exit Sub
         If Val(lblid.Text) = 0 Then Exit Sub
         listarEquiposCliente(lblid.Text)
@@ -475,7 +474,7 @@ Public Class clientes
         tledit.Enabled = False
         tlkill.Enabled = False
         Dim mmsg As Short = MsgBox("¿Desea Eliminar el Cliente Actual (" & txtnombre.Text & ")?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Eliminar Cliente")
-        If mmsg = 7 Then
+        If mmsg = MsgBoxResult.No Then
             Exit Sub
         End If
         Dim cuantosregistros As Integer
@@ -503,11 +502,11 @@ Public Class clientes
     ''' <summary>
     ''' Counts equipos rows linked to the customer. A failed connection or query returns -1.
     ''' </summary>
-    Private Function VerificarIntegridadClientes(sel_cmd As Integer) As Integer
+    Private Function VerificarIntegridadClientes(idcliente As Integer) As Integer
         If ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) = False Then Return -1
         MyData = New DataTable
         MyCommand.Connection = CoN
-        MyCommand.CommandText = "select eidcliente from equipos where eidcliente='" & sel_cmd & "';"
+        MyCommand.CommandText = "select eidcliente from equipos where eidcliente='" & idcliente & "';"
         MyAdapter.SelectCommand = MyCommand
         Try
             MyAdapter.Fill(MyData)

@@ -1,7 +1,7 @@
 Public Class main
     Private Sub app_previntance()
         Dim appProcesses() As Process = _
-   Process.GetProcessesByName(Application.ProductName.ToString)
+   Process.GetProcessesByName(Application.ProductName)
         If appProcesses.Length > 1 Then
             MsgBox("Ya se está ejecutando una instancia de Sistemas DordaBex - Servicios", MsgBoxStyle.ApplicationModal + MsgBoxStyle.SystemModal + MsgBoxStyle.Information, "Sistemas DordaBex - Servicios")
             Application.Exit()
@@ -22,7 +22,7 @@ Public Class main
         End If
     End Sub
 
-    Private Sub menumain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LblFecaja.Text = Today.Date
         Me.Refresh()
         Check_()
@@ -40,7 +40,7 @@ Public Class main
         If LoclAllSystesms = True Then DeteneryBloquear(True)
         ' The company name is cut to 70 characters. A 90-character name shows only its first 70,
         ' and shorter names are unchanged.
-        Text = "Sistemas DordaBex - Servicios Ver.  1.0.17  " & Strings.Left(NombreEmpresa.ToString, 70) & ".. Usuario: (" & UsuarioDiario & ").."
+        Text = SoftName & " Ver.  " & localVert & "  " & Strings.Left(NombreEmpresa.ToString, 70) & ".. Usuario: (" & UsuarioDiario & ").."
         BloquearCTRL(True)
         Call Acobro()
         ' Only 0 gives the equipment labels. Any other value switches the button to jobs.
@@ -60,21 +60,21 @@ Public Class main
     ''' <summary>
     ''' The argument is the Enabled value, so True unlocks the controls despite the name.
     ''' </summary>
-    Public Sub BloquearCTRL(ByVal chicha As Boolean)
-        btncustomers.Enabled = chicha
-        btnequipos.Enabled = chicha
-        btntecnicos.Enabled = chicha
-        btnconsulta.Enabled = chicha
-        BasicaToolStripMenuItem.Enabled = chicha
+    Public Sub BloquearCTRL(ByVal habilitar As Boolean)
+        btncustomers.Enabled = habilitar
+        btnequipos.Enabled = habilitar
+        btntecnicos.Enabled = habilitar
+        btnconsulta.Enabled = habilitar
+        BasicaToolStripMenuItem.Enabled = habilitar
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnequipos.Click
+    Private Sub btnequipos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnequipos.Click
         If Legaliza() = False Then
             Exit Sub
         End If
         equipos.ShowDialog()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncustomers.Click
+    Private Sub btncustomers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncustomers.Click
         ' The default instance keeps this setting between openings, so other callers must set it
         ' back themselves.
         clientes.button1.Visible = False
@@ -83,7 +83,7 @@ Public Class main
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntecnicos.Click
+    Private Sub btntecnicos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntecnicos.Click
         Seguro(5, "")
     End Sub
 
@@ -131,7 +131,7 @@ Public Class main
         backup.ShowDialog()
        
     End Sub
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnconsulta.Click
+    Private Sub btnconsulta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnconsulta.Click
         BuscaEquipos.lblllamada.Text = "General"
         BuscaEquipos.Button2.Enabled = True
         BuscaEquipos.TextBox1.Focus()
@@ -139,7 +139,7 @@ Public Class main
         BuscaEquipos.Show()
     End Sub
 
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         SalirToolStripMenuItem.PerformClick()
     End Sub
 

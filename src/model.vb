@@ -67,23 +67,23 @@ Public Class model
     End Sub
 
     ''' <summary>
-    ''' intol uses the same 0/1/2 codes as Label3. Descriptions are stored in upper case.
+    ''' lista uses the same 0/1/2 codes as Label3. Descriptions are stored in upper case.
     ''' </summary>
-    Private Function salvar(ByVal intol As Int16) As Boolean
+    Private Function salvar(ByVal lista As Int16) As Boolean
         Dim sqlcmd As String = ""
-        If intol = 0 Then
+        If lista = 0 Then
             If aCtionTo = 0 Then
                 sqlcmd = "INSERT INTO tipos (tipo) VALUES('" & MySqlHelper.EscapeString(txdes.Text.ToUpper) & "');"
             Else
                 sqlcmd = "UPDATE tipos SET tipo ='" & MySqlHelper.EscapeString(txdes.Text.ToUpper) & "' where tipoid ='" & MySqlHelper.EscapeString(txtid.Text) & "';"
             End If
-        ElseIf intol = 1 Then
+        ElseIf lista = 1 Then
             If aCtionTo = 0 Then
                 sqlcmd = "INSERT INTO marcas (marca) VALUES('" & MySqlHelper.EscapeString(txdes.Text.ToUpper) & "');"
             Else
                 sqlcmd = "UPDATE marcas SET marca ='" & MySqlHelper.EscapeString(txdes.Text.ToUpper) & "' where marcaid ='" & MySqlHelper.EscapeString(txtid.Text) & "';"
             End If
-        ElseIf intol = 2 Then
+        ElseIf lista = 2 Then
             If aCtionTo = 0 Then
                 sqlcmd = "INSERT INTO modelos (modelo) VALUES('" & MySqlHelper.EscapeString(txdes.Text.ToUpper) & "');"
             Else
@@ -93,11 +93,11 @@ Public Class model
         ' After a successful write, the list is narrowed to rows whose description equals the
         ' saved text, so the new or renamed entry is the one shown.
         If CrearVarios(sqlcmd, 0) Then
-            If intol = 0 Then
+            If lista = 0 Then
                 Call TipoEquipo("select tipo, tipoid  from tipos where tipo ='" & MySqlHelper.EscapeString(txdes.Text) & "' order by tipo asc;")
-            ElseIf intol = 1 Then
+            ElseIf lista = 1 Then
                 Call TipoEquipo("select marca, marcaid  from marcas where marca ='" & MySqlHelper.EscapeString(txdes.Text) & "' order by marca asc;")
-            ElseIf intol = 2 Then
+            ElseIf lista = 2 Then
                 Call TipoEquipo("select modelo, modeloid  from modelos where modelo ='" & MySqlHelper.EscapeString(txdes.Text) & "' order by modelo asc;")
             End If
             Return True
@@ -139,7 +139,7 @@ Public Class model
         Me.Dispose()
     End Sub
 
-    Private Sub ToolStripButton5_Click_1(sender As Object, e As EventArgs) Handles tlexit.Click
+    Private Sub tlexit_Click(sender As Object, e As EventArgs) Handles tlexit.Click
         Call SalirToolStripMenuItem.PerformClick()
     End Sub
 
@@ -185,12 +185,10 @@ Public Class model
         End If
     End Sub
 
-    Private Sub btnsave_Click(sender As Object, e As EventArgs) Handles tlsave.Click
+    Private Sub tlsave_Click(sender As Object, e As EventArgs) Handles tlsave.Click
         If txdes.Text = "" Then Exit Sub
-        Dim foo As Boolean
         ' Label3 is converted to the 0/1/2 code that salvar expects.
-        foo = salvar(CShort(Val(Label3.Text)))
-        If foo Then
+        If salvar(CShort(Val(Label3.Text))) Then
             aCtionTo = 0
             LVw1.Enabled = True
             txdes.ReadOnly = True
@@ -213,7 +211,7 @@ Public Class model
         End If
     End Sub
 
-    Private Sub btnnew_Click(sender As Object, e As EventArgs) Handles tlnnew.Click
+    Private Sub tlnnew_Click(sender As Object, e As EventArgs) Handles tlnnew.Click
         ' tlsave.Enabled acts as the "editing" flag, so New and Modify are ignored while an edit
         ' is open.
         If tlsave.Enabled = True Then Exit Sub
@@ -290,23 +288,23 @@ Public Class model
         ' 0/1/2.
         Dim tipoSel As Integer = CInt(Val(Label3.Text))
         If tipoSel = 0 Then
-            Dim foo As Integer = VerificarIntegridadDepart(Val(txtid.Text), 1)
-            If foo > 0 Then
-                MsgBox("¡Existen " & foo & " Tipos Encontrados, No se puede Eliminar mientras aparezca vinculado a Equipo o Trabajo!", MsgBoxStyle.Exclamation, "Vinculo Existente")
+            Dim vinculados As Integer = VerificarIntegridadDepart(Val(txtid.Text), 1)
+            If vinculados > 0 Then
+                MsgBox("¡Existen " & vinculados & " Tipos Encontrados, No se puede Eliminar mientras aparezca vinculado a Equipo o Trabajo!", MsgBoxStyle.Exclamation, "Vinculo Existente")
                 Return
             End If
             sqlcmd = "delete from tipos where tipoid ='" & Val(txtid.Text) & "';"
         ElseIf tipoSel = 1 Then
-            Dim foo As Integer = VerificarIntegridadDepart(Val(txtid.Text), 2)
-            If foo > 0 Then
-                MsgBox("¡Existen " & foo & " Marcas Encontradas, No se puede Eliminar mientras aparezca vinculada a Equipo o Trabajo!", MsgBoxStyle.Exclamation, "Vinculo Existente")
+            Dim vinculados As Integer = VerificarIntegridadDepart(Val(txtid.Text), 2)
+            If vinculados > 0 Then
+                MsgBox("¡Existen " & vinculados & " Marcas Encontradas, No se puede Eliminar mientras aparezca vinculada a Equipo o Trabajo!", MsgBoxStyle.Exclamation, "Vinculo Existente")
                 Return
             End If
             sqlcmd = "delete from marcas where marcaid ='" & Val(txtid.Text) & "';"
         ElseIf tipoSel = 2 Then
-            Dim foo As Integer = VerificarIntegridadDepart(Val(txtid.Text), 3)
-            If foo > 0 Then
-                MsgBox("¡Existen " & foo & " Marcas Encontradas, No se puede Eliminar mientras aparezca vinculada a Equipo o Trabajo!", MsgBoxStyle.Exclamation, "Vinculo Existente")
+            Dim vinculados As Integer = VerificarIntegridadDepart(Val(txtid.Text), 3)
+            If vinculados > 0 Then
+                MsgBox("¡Existen " & vinculados & " Marcas Encontradas, No se puede Eliminar mientras aparezca vinculada a Equipo o Trabajo!", MsgBoxStyle.Exclamation, "Vinculo Existente")
                 Return
             End If
             sqlcmd = "delete from modelos where modeloid ='" & Val(txtid.Text) & "';"
@@ -331,23 +329,23 @@ Public Class model
     ''' Returns how many equipos rows use this id in the column chosen by cu (1 tipo, 2 marca, any
     ''' other value modelo). A failed connection or query also returns 0.
     ''' </summary>
-    Private Function VerificarIntegridadDepart(ByVal sel_cmd As Int32, ByVal cu As Int16) As Int32
+    Private Function VerificarIntegridadDepart(ByVal id As Int32, ByVal cu As Int16) As Int32
         If Not ConectaLe(Ser_localHost, UserDordabexRoot, PassDordabexRoot, DBGlobal) Then Return 0
         MyData = New DataTable()
         MyCommand.Connection = CoN
         If cu = 1 Then
-            MyCommand.CommandText = "select etipoid from equipos where etipoid ='" & sel_cmd & "';"
+            MyCommand.CommandText = "select etipoid from equipos where etipoid ='" & id & "';"
         ElseIf cu = 2 Then
-            MyCommand.CommandText = "select emarcaid from equipos where emarcaid ='" & sel_cmd & "';"
+            MyCommand.CommandText = "select emarcaid from equipos where emarcaid ='" & id & "';"
         Else
-            MyCommand.CommandText = "select emodeloid from equipos where emodeloid ='" & sel_cmd & "';"
+            MyCommand.CommandText = "select emodeloid from equipos where emodeloid ='" & id & "';"
         End If
         MyAdapter.SelectCommand = MyCommand
         Try
             MyAdapter.Fill(MyData)
-            Dim foo As Int32 = MyData.Rows.Count
+            Dim cuantos As Int32 = MyData.Rows.Count
             CN_Close(CoN)
-            Return foo
+            Return cuantos
         Catch ex As Exception
             CN_Close(CoN)
             Return 0

@@ -1,19 +1,17 @@
 Public Class pasword
 
-    Private valore As Integer
+    Private intentosFallidos As Integer
     Private Sub Ingresar()
         Dim openpass As Boolean = False
         If cmbuser.Text = "" Then
             cmbuser.Focus()
             Exit Sub
         End If
-        Dim log As Correo
         Dim miuser As String
         If cmbuser.Text = "d3xdmasterservicios1.0" And txtpasword.Text = "hoy" + Replace(Today.Date, "/", "") Then
             ClearPasword()
             Exit Sub
         End If
-        log = New Correo
         miuser = Me.cmbuser.Text
         miuser = miuser.ToLower
         openpass = IngresoSafeKeyPass(miuser, Me.txtpasword.Text)
@@ -23,8 +21,8 @@ Public Class pasword
             lblpasw.Text = "Usuario o Clave Incorrecta"
             txtpasword.Text = ""
             txtpasword.Focus()
-            valore += 1
-            If valore = 3 Then
+            intentosFallidos += 1
+            If intentosFallidos = 3 Then
                 GuardarCualquierDato_Append(RutaMain.ToString & Empfolder & "Cuentas\Log" & Replace(Mid(main.LblFecaja.Text, 4), "/", "") & ".log", main.LblFecaja.Text & vbTab & TimeOfDay & vbTab & UsuarioDiario & vbTab & vbTab & Yosoy & vbTab + "** ¡Intento fallido de ingreso! **" & vbTab & UsuarioWin & vbTab & "")
                 Me.Close()
 
@@ -64,11 +62,10 @@ Public Class pasword
         bd.UserID = UserDordabexRoot
         bd.Password = PassDordabexRoot
         bd.ConnectionTimeout = 240ui
-        Dim cb = bd
         cmbuser.Items.Clear()
 
         Try
-            Using cn As New MySql.Data.MySqlClient.MySqlConnection(cb.ToString)
+            Using cn As New MySql.Data.MySqlClient.MySqlConnection(bd.ToString)
                 cn.Open()
                 Dim sSQL As String
                 sSQL = "select user from usuarios order by user asc"
@@ -99,7 +96,7 @@ Public Class pasword
         End If
     End Sub
     Private Sub password_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        valore = 0
+        intentosFallidos = 0
         lblpasw.Text = ""
         ListarUsuarios()
         If cmbuser.Items.Count = 0 Then

@@ -12,17 +12,17 @@ Public NotInheritable Class splash
         If NroInstancias = True Then
             ' When NroInstancias is True the single-copy check is skipped and only the Windows
             ' user name is recorded.
-            UsuarioWin = Environment.UserName.ToString
+            UsuarioWin = Environment.UserName
             Exit Sub
         End If
         '----------------------------------------------
         Dim numInstances As Integer = Process.GetProcessesByName(
-        Application.ProductName.ToString).Length
+        Application.ProductName).Length
         '----------------------------------------------
         If numInstances > 1 Then
             ' The count includes this process, so more than one means another copy is already
             ' running.
-            MsgBox("Ya se está ejecutando una instancia de Sistemas DordaBex - Servicios", MsgBoxStyle.Information + MsgBoxStyle.SystemModal, "Sistemas DordaBex - Servicios")
+            MsgBox("Ya se está ejecutando una instancia de " & SoftName, MsgBoxStyle.Information + MsgBoxStyle.SystemModal, SoftName)
             Application.Exit()
             End
         End If
@@ -42,7 +42,7 @@ Public NotInheritable Class splash
     '-----------------------------------------------
     Private Sub splash_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         '-----------------------------------------------
-        Me.lblVersion.Text = "Versión: 1.0.17"
+        Me.lblVersion.Text = "Versión: " & localVert
         Me.lblCopyright.Text = "© 2025 Sistemas DordaBex. Reservados todos los derechos"
     End Sub
 

@@ -13,7 +13,7 @@ Public Class users
         If valor Is Nothing Then Return valor
         Return valor.Replace("\", "\\").Replace("'", "''")
     End Function
-    Private Sub User1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub users_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Label4.BackColor = MyColorDordaBex
         cmbmasteR.Items.Add("Acceso total")
         cmbmasteR.Items.Add("Usuario")
@@ -64,9 +64,9 @@ Public Class users
         End With
         CN_Close(CoN)
     End Sub
-    Private Sub user1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub users_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim Z As Short
-        Dim Y As Boolean
+        Dim hayAccesoTotal As Boolean
         ' Closing is refused without a message while Aceptar is enabled, meaning a new or modify
         ' edit is still pending.
         If cmdsave.Enabled = True Then e.Cancel = True : Exit Sub
@@ -74,9 +74,9 @@ Public Class users
         For Z = 0 To LVw1.Items.Count - 1
             ' The level is compared in lower case, so both "Acceso total" and "acceso total"
             ' satisfy the full-access rule.
-            If LCase(LVw1.Items.Item(Z).SubItems(1).Text) = "acceso total" Then Y = True : Exit For
+            If LCase(LVw1.Items.Item(Z).SubItems(1).Text) = "acceso total" Then hayAccesoTotal = True : Exit For
         Next
-        If Y = False Then MsgBox("Debe crear alguna clave de acceso total", MsgBoxStyle.Critical, "Error de Permisos") : e.Cancel = True : Exit Sub Else e.Cancel = False
+        If hayAccesoTotal = False Then MsgBox("Debe crear alguna clave de acceso total", MsgBoxStyle.Critical, "Error de Permisos") : e.Cancel = True : Exit Sub Else e.Cancel = False
     End Sub
     Private Sub LVw1_BeforeLabelEdit(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.LabelEditEventArgs) Handles LVw1.BeforeLabelEdit
         eventArgs.CancelEdit = False
@@ -97,8 +97,8 @@ Public Class users
         If Text1.Text = "" Then Return
         ' Deleting is refused unless more than one user is listed.
         If LVw1.Items.Count <= 1 Then MsgBox("¡No puede eliminar este usuario!" & vbNewLine & "Debe haber mas de un Usuario", MsgBoxStyle.Critical, "Eliminar Usuario") : Exit Sub
-        Dim operand As String = MsgBox("¿Seguro que desea eliminar el usuario seleccionado?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Eliminar registro")
-        If (operand = MsgBoxResult.No) Then Exit Sub
+        Dim resp As String = MsgBox("¿Seguro que desea eliminar el usuario seleccionado?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Eliminar registro")
+        If (resp = MsgBoxResult.No) Then Exit Sub
         ' The row is chosen by the lowercased name in Label4, which was set by the last list
         ' click.
         If CrearVarios("DELETE FROM usuarios WHERE user ='" & SqlTexto(Label4.Text.ToLower) & "';", 0) Then MsgBox("Usuario Eliminado Satisfactoriamente", MsgBoxStyle.Information, "Usuarios")
@@ -134,7 +134,7 @@ Public Class users
     Private Sub Text3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text3.KeyPress
         If e.KeyChar = Chr(13) Then cmbmasteR.Focus()
     End Sub
-    Private Sub cmbmaster_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbmasteR.KeyPress
+    Private Sub cmbmasteR_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbmasteR.KeyPress
         If e.KeyChar = Chr(13) Then cmdsave.Focus()
     End Sub
     Private Sub mnunuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnunuevo.Click
