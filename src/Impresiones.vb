@@ -1,11 +1,11 @@
 ''' <summary>
 ''' Builds and prints the shop's documents through System.Drawing.Printing. Each print call stores a
-''' tab-separated detail string in VarIstrD and wires one PrintPage handler. The handler splits that
+''' tab-separated detail string in DatosImpresion and wires one PrintPage handler. The handler splits that
 ''' string again on every page, so the field order of the string is the contract between callers and
 ''' layouts.
 ''' </summary>
 Public Class Impresiones
-    Dim VarIstrD As New Text.StringBuilder '// contiene todos los datos de la impresión
+    Dim DatosImpresion As New Text.StringBuilder '// contiene todos los datos de la impresión
     Const Vcmts = 37.795275591
     ''' <summary>
     ''' This holds the lot rows for RecibosCartaLote. It is never shown on a form; it only stores
@@ -52,10 +52,9 @@ Public Class Impresiones
                 .Columns.Add(6, "Modelo")
                 .Columns.Add(7, "Modelo")
                 Do While Not EOF(1)
-                    Dim arreglo(16) As String
-                    ' Split returns a new array and replaces the 17-slot one, so the size is the
-                    ' number of fields in the line. A line with fewer than six fields makes
-                    ' arreglo(5) throw, and the Catch then ends the load with False.
+                    Dim arreglo() As String
+                    ' A line with fewer than six fields makes arreglo(5) throw, and the Catch then
+                    ' ends the load with False.
                     arreglo = Split(LineInput(1), vbTab)
                     ' Only fields 0-5 go into the grid. RecibosCartaLote reads columns 0-3 as
                     ' serial, equipment, reported fault and warranty.
@@ -71,10 +70,10 @@ Public Class Impresiones
     End Function
     ''' <summary>
     ''' Prints a lot reception list. FILANAME1 is the lot file under the Engines folder, and
-    ''' DETallesTodos is the tab-separated client header. chkuna = False asks for a printer and
+    ''' DETallesTodos is the tab-separated client header. vistaPrevia = False asks for a printer and
     ''' prints; True opens a preview instead. If the file cannot be loaded, nothing is shown.
     ''' </summary>
-    Function RecibOloTE(ByVal FILANAME1 As String, ByVal MYMODEL As String, ByVal DETallesTodos As String, Optional ByVal chkuna As Boolean = False) As Boolean
+    Function RecibOloTE(ByVal FILANAME1 As String, ByVal MYMODEL As String, ByVal DETallesTodos As String, Optional ByVal vistaPrevia As Boolean = False) As Boolean
         If OpenLote(FILANAME1) = False Then Exit Function
         ' Paging state is reset before any page is rendered, since the handler reads and advances
         ' these fields between PrintPage calls.
@@ -83,14 +82,13 @@ Public Class Impresiones
         page1 = 1
         ' Setting Length to 0 empties the builder, so fields from a previous job are not carried
         ' into this one.
-        VarIstrD.Length = 0
-        VarIstrD.Append(DETallesTodos)
+        DatosImpresion.Length = 0
+        DatosImpresion.Append(DETallesTodos)
         Dim objPD As New Printing.PrintDocument
         Dim PD As New Printing.PageSettings
         Dim custompaper As Printing.PaperKind
         custompaper = Printing.PaperKind.A4
-        If chkuna = False Then
-            Dim MYPDPreview As New PrintPreviewDialog
+        If vistaPrevia = False Then
             Dim PD_diag As New PrintDialog
             Dim PD_diaResp As DialogResult
             PD_diag.UseEXDialog = True
@@ -141,17 +139,14 @@ Public Class Impresiones
     ''' printed unless the printer dialog returns OK.
     ''' </summary>
     Function RecibO(ByVal MYMODEL As String, ByVal DETPAGO As String, ByVal nsizepaper As Boolean) As Boolean
-        VarIstrD.Length = 0
-        VarIstrD.Append(DETPAGO)
+        DatosImpresion.Length = 0
+        DatosImpresion.Append(DETPAGO)
         Dim PD As New Printing.PageSettings
-        Dim MYPDPreview As New PrintPreviewDialog
         Dim PD_diag As New PrintDialog
         Dim PD_diaResp As DialogResult
-        Dim custompaperminar As Printing.PaperKind
-        Dim custompaperdoble As Printing.PaperKind
+        Dim papelCarta As Printing.PaperKind
         PD_diag.UseEXDialog = True
-        custompaperminar = Printing.PaperKind.Letter
-        custompaperdoble = Printing.PaperKind.Legal
+        papelCarta = Printing.PaperKind.Letter
         page1 = 1
         Dim objPD As New Printing.PrintDocument
         objPD.DefaultPageSettings = PD
@@ -168,13 +163,13 @@ Public Class Impresiones
                 Dim contvar As Integer
                 For contvar = 0 To ncopias1
                     If MYMODEL = "Tipo I Media Carta" Then
-                        objPD.DefaultPageSettings.PaperSize.RawKind = custompaperminar
+                        objPD.DefaultPageSettings.PaperSize.RawKind = papelCarta
                         AddHandler objPD.PrintPage, AddressOf RecibosHojaCarta
                     ElseIf MYMODEL = "Tipo II Carta" Then
-                        objPD.DefaultPageSettings.PaperSize.RawKind = custompaperminar
+                        objPD.DefaultPageSettings.PaperSize.RawKind = papelCarta
                         AddHandler objPD.PrintPage, AddressOf RecibosHojaCarta1
                     ElseIf MYMODEL = "Tipo III Carta" Then
-                        objPD.DefaultPageSettings.PaperSize.RawKind = custompaperminar
+                        objPD.DefaultPageSettings.PaperSize.RawKind = papelCarta
                         AddHandler objPD.PrintPage, AddressOf RecibosHojaCarta2
 
                     ElseIf MYMODEL = "Tipo IV Ticket" Then
@@ -190,13 +185,13 @@ Public Class Impresiones
                     ElseIf MYMODEL = "Tipo Lotes" Then
                         ' The lot layout reads objGrid, ItemsImpresos and maximoTotal, which only
                         ' RecibOloTE loads and resets. RecibO sets none of them.
-                        objPD.DefaultPageSettings.PaperSize.RawKind = custompaperminar
+                        objPD.DefaultPageSettings.PaperSize.RawKind = papelCarta
                         AddHandler objPD.PrintPage, AddressOf RecibosCartaLote
 
                     Else
                         ' Any MYMODEL text not matched above falls back to the
                         ' two-copies-per-sheet layout.
-                        objPD.DefaultPageSettings.PaperSize.RawKind = custompaperminar
+                        objPD.DefaultPageSettings.PaperSize.RawKind = papelCarta
                         AddHandler objPD.PrintPage, AddressOf RecibosHojaCartaDoble
 
                     End If
@@ -218,13 +213,11 @@ Public Class Impresiones
     End Function
     ''' <summary>
     ''' Draws the Letter receipt twice on one sheet, one copy under the other. It reads the receipt
-    ''' fields of VarIstrD: 0 order number, 1 order date, 2 client, 3 phone, 4 equipment, 5 serial,
+    ''' fields of DatosImpresion: 0 order number, 1 order date, 2 client, 3 phone, 4 equipment, 5 serial,
     ''' 6 reported fault, 7 component summary, 8-14 the seven conditions, and 16 shown after the
     ''' client name. The string must split into at least 17 fields, or an index throws.
     ''' </summary>
     Private Sub RecibosHojaCartaDoble(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
-        Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
 
         ''*** DATOS AL CLIENTE
         Dim corey As Single = ev.MarginBounds.Top - 70
@@ -241,10 +234,7 @@ Public Class Impresiones
         Dim sdata() As String
 
         Dim ind As Integer
-        ' This ReDim is undone by Split on the next line, which returns its own array. The real
-        ' length is the number of fields in VarIstrD.
-        ReDim sdata(24)
-        sdata = Split(VarIstrD.ToString, vbTab)
+        sdata = Split(DatosImpresion.ToString, vbTab)
         ' Two passes give two identical copies. corey keeps growing, so the second copy starts
         ' where the first copy's closing rule plus 60 ended.
         For ind = 0 To 1
@@ -329,7 +319,7 @@ Public Class Impresiones
             corey += 5
             ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, corex + 10, corey)
             corey += 10
-            ev.Graphics.DrawString("Sistemas DordaBex - Servicios1.0.17", New Font("Arial", 5, FontStyle.Regular), Brushes.Gray, corex + 10, corey)
+            ev.Graphics.DrawString(SoftName & localVert, New Font("Arial", 5, FontStyle.Regular), Brushes.Gray, corex + 10, corey)
             corey += 15
             ev.Graphics.DrawLine(Pens.Gray, corex + 10, corey, 800, corey)
             ' This is the gap between the first copy's footer and the second copy's header.
@@ -346,8 +336,6 @@ Public Class Impresiones
     ''' RecibosHojaCartaDoble. A change to one layout is not carried to the other.
     ''' </summary>
     Private Sub RecibosHojaCarta(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
-        Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
 
         ''*** DATOS AL CLIENTE
         Dim corey As Single = ev.MarginBounds.Top - 70
@@ -361,8 +349,7 @@ Public Class Impresiones
         corey = TituloReportes(ev, corey, corex, page1)
         corey += 10
         Dim sdata() As String
-        ReDim sdata(24)
-        sdata = Split(VarIstrD.ToString, vbTab)
+        sdata = Split(DatosImpresion.ToString, vbTab)
         ev.Graphics.DrawString("Fecha de Orden: " & sdata(1), New Font("Arial", 8, FontStyle.Regular), Brushes.Black, 650, corey, sFormat)
         corey += 20
         ev.Graphics.DrawString("Orden de Servicio  Nº " & Format(Val(sdata(0)), "000000"), New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 650, corey, sFormat)
@@ -429,7 +416,7 @@ Public Class Impresiones
         corey += 5
         ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, corex + 10, corey)
         corey += 10
-        ev.Graphics.DrawString("Sistemas DordaBex - Servicios1.0.17", New Font("Arial", 5, FontStyle.Regular), Brushes.Gray, corex + 10, corey)
+        ev.Graphics.DrawString(SoftName & localVert, New Font("Arial", 5, FontStyle.Regular), Brushes.Gray, corex + 10, corey)
         corey += 15
         ev.Graphics.DrawLine(Pens.Gray, corex + 10, corey, 800, corey)
         corey += 60
@@ -444,8 +431,6 @@ Public Class Impresiones
     ''' with field 16 labelled by IDPAIS.
     ''' </summary>
     Private Sub RecibosHojaCarta1(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
-        Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
 
         ''*** DATOS AL CLIENTE
         Dim corey As Single = ev.MarginBounds.Top - 70
@@ -459,8 +444,7 @@ Public Class Impresiones
         corey = TituloReportes(ev, corey, corex, page1)
         corey += 10
         Dim sdata() As String
-        ReDim sdata(24)
-        sdata = Split(VarIstrD.ToString, vbTab)
+        sdata = Split(DatosImpresion.ToString, vbTab)
         ev.Graphics.DrawLine(Pens.Black, 140, corey, 800, corey)
         corey += 10
         ev.Graphics.DrawString("Orden de Servicio # ", New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 140, corey)
@@ -559,7 +543,7 @@ Public Class Impresiones
         corey += 100
         ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, New Font("Arial", 7, FontStyle.Regular), Brushes.Gray, 50, corey)
         corey += 10
-        ev.Graphics.DrawString("Sistemas DordaBex - Servicios1.0.17", New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, 50, corey)
+        ev.Graphics.DrawString(SoftName & localVert, New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, 50, corey)
         corey += 15
         ev.Graphics.DrawLine(Pens.Gray, 50, corey, 800, corey)
 
@@ -573,8 +557,6 @@ Public Class Impresiones
     ''' Plain Letter receipt without barcodes, using the same field order as the other receipts.
     ''' </summary>
     Private Sub RecibosHojaCarta2(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
-        Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
         ' With the default margins of 100 (one inch), MarginBounds.Top - 70 starts drawing at 30.
         ' TituloReportes then returns the y just below the header.
         Dim corey As Single = ev.MarginBounds.Top - 70
@@ -589,8 +571,7 @@ Public Class Impresiones
         corey = TituloReportes(ev, corey, corex, page1)
         corey += 10
         Dim sdata() As String
-        ReDim sdata(24)
-        sdata = Split(VarIstrD.ToString, vbTab)
+        sdata = Split(DatosImpresion.ToString, vbTab)
         ev.Graphics.DrawString("Fecha: " & sdata(1), New Font("Arial", 8, FontStyle.Regular), Brushes.Black, 20, corey)
         ev.Graphics.DrawString("Orden de Servicio # " & Format(Val(sdata(0)), "000000"), New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 700, corey, sFormat)
         corey += 30
@@ -654,7 +635,7 @@ Public Class Impresiones
         corey += 60
         ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, New Font("Arial", 7, FontStyle.Regular), Brushes.Gray, 50, corey)
         corey += 10
-        ev.Graphics.DrawString("Sistemas DordaBex - Servicios1.0.17", New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, 50, corey)
+        ev.Graphics.DrawString(SoftName & localVert, New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, 50, corey)
         corey += 15
         ev.HasMorePages = False
 
@@ -667,7 +648,7 @@ Public Class Impresiones
     Private Sub RecibosCartaLote(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
 
         Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
+        Dim fuente As New Font("Arial", 8, FontStyle.Bold)
         Dim corey As Single = ev.MarginBounds.Top - 70
         Dim corex As Single = 20
         Dim sFormat As New StringFormat
@@ -681,8 +662,8 @@ Public Class Impresiones
         ' The lot header uses its own field order: 2 client name, 3 the ID shown after IDPAIS, 4
         ' phone, 6 e-mail and 7 other. Field 5 is not shown. The detail string needs at least 8
         ' fields.
-        Dim sdata(15) As String
-        sdata = Split(VarIstrD.ToString, vbTab)
+        Dim sdata() As String
+        sdata = Split(DatosImpresion.ToString, vbTab)
 
         ' The width MarginBounds.Width + 160 runs past the right margin. On Letter portrait with
         ' 1-inch margins, that is 650 + 160 = 810, spanning x = 20 to 830.
@@ -692,83 +673,83 @@ Public Class Impresiones
         ' Labels are right-aligned to end at x + 150, and values start at x + 160, with the gray
         ' rule at x + 155 between them. The right column does the same at 500, 505 and 510.
         ev.Graphics.DrawLine(Pens.Gray, corex + 155, corey, corex + 155, corey + 55)
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Nombre Cliente:", Elfilename, Brushes.Black, corex + 150, corey, sFormat)
-        Elfilename = New Font("Arial", 10, FontStyle.Bold)
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Nombre Cliente:", fuente, Brushes.Black, corex + 150, corey, sFormat)
+        fuente = New Font("Arial", 10, FontStyle.Bold)
         ev.Graphics.DrawString(sdata(2).ToUpper, New Font("Arial", 10, FontStyle.Bold), Brushes.Black, corex + 160, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 5
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString(IDPAIS.ToString & " ", Elfilename, Brushes.Black, corex + 150, corey, sFormat)
-        Elfilename = New Font("Arial", 9, FontStyle.Bold)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 5
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString(IDPAIS.ToString & " ", fuente, Brushes.Black, corex + 150, corey, sFormat)
+        fuente = New Font("Arial", 9, FontStyle.Bold)
         ev.Graphics.DrawString(sdata(3).ToUpper, New Font("Arial", 10, FontStyle.Bold), Brushes.Black, corex + 160, corey)
 
         ev.Graphics.DrawLine(Pens.Gray, corex + 505, corey, corex + 505, corey + 35)
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Teléfono", Elfilename, Brushes.Black, corex + 500, corey, sFormat)
-        Elfilename = New Font("Arial", 10, FontStyle.Bold)
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Teléfono", fuente, Brushes.Black, corex + 500, corey, sFormat)
+        fuente = New Font("Arial", 10, FontStyle.Bold)
         ev.Graphics.DrawString(sdata(4), New Font("Arial", 10, FontStyle.Bold), Brushes.Black, corex + 510, corey)
 
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 5
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Correo Electrónico", Elfilename, Brushes.Black, corex + 150, corey, sFormat)
-        Elfilename = New Font("Arial", 9, FontStyle.Bold)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 5
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Correo Electrónico", fuente, Brushes.Black, corex + 150, corey, sFormat)
+        fuente = New Font("Arial", 9, FontStyle.Bold)
         ev.Graphics.DrawString(sdata(6), New Font("Arial", 10, FontStyle.Bold), Brushes.Black, corex + 160, corey)
 
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Otros", Elfilename, Brushes.Black, corex + 500, corey, sFormat)
-        Elfilename = New Font("Arial", 9, FontStyle.Bold)
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Otros", fuente, Brushes.Black, corex + 500, corey, sFormat)
+        fuente = New Font("Arial", 9, FontStyle.Bold)
         ev.Graphics.DrawString(sdata(7), New Font("Arial", 10, FontStyle.Bold), Brushes.Black, corex + 510, corey)
 
 
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 5
+        corey = corey + fuente.GetHeight(ev.Graphics) + 5
         ev.Graphics.DrawLine(Pens.Gray, corex, corey, ev.MarginBounds.Width + 160, corey)
-        Elfilename = New Font("Arial", 9, FontStyle.Bold)
+        fuente = New Font("Arial", 9, FontStyle.Bold)
 
-        corey = corey + Elfilename.GetHeight(ev.Graphics)
+        corey = corey + fuente.GetHeight(ev.Graphics)
 
         ' The column x positions 0, 150, 400 and 650 must match the row drawing below.
-        ev.Graphics.DrawString("Serial", Elfilename, Brushes.Black, corex, corey)
-        ev.Graphics.DrawString("Equipo", Elfilename, Brushes.Black, corex + 150, corey)
-        ev.Graphics.DrawString("Falla Especificada", Elfilename, Brushes.Black, corex + 400, corey)
-        ev.Graphics.DrawString("Garantia", Elfilename, Brushes.Black, corex + 650, corey)
+        ev.Graphics.DrawString("Serial", fuente, Brushes.Black, corex, corey)
+        ev.Graphics.DrawString("Equipo", fuente, Brushes.Black, corex + 150, corey)
+        ev.Graphics.DrawString("Falla Especificada", fuente, Brushes.Black, corex + 400, corey)
+        ev.Graphics.DrawString("Garantia", fuente, Brushes.Black, corex + 650, corey)
 
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
-        Elfilename = New Font("Arial", 9, FontStyle.Regular)
-        Dim realmenteimprimio As Boolean
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
+        fuente = New Font("Arial", 9, FontStyle.Regular)
+        Dim finDePagina As Boolean
         ' Do ... Loop While tests after the body, so at least one row prints on every page, even
         ' when the header already reaches the bottom margin.
         Do
             ' Serial and warranty are cut to 15 characters, while equipment and fault are laid out
             ' in 240-wide rectangles.
-            ev.Graphics.DrawString(Microsoft.VisualBasic.Left(objGrid.Item(0, ItemsImpresos).Value, 15), Elfilename, Brushes.Black, corex, corey)
-            Dim rec As New Rectangle(corex + 150, corey, 240, Elfilename.GetHeight(ev.Graphics))
-            ev.Graphics.DrawString(objGrid.Item(1, ItemsImpresos).Value, Elfilename, Brushes.Black, rec, sFormat2)
-            Dim rec1 As New Rectangle(corex + 405, corey, 240, Elfilename.GetHeight(ev.Graphics))
-            ev.Graphics.DrawString(objGrid.Item(2, ItemsImpresos).Value, Elfilename, Brushes.Black, rec1, sFormat2)
-            ev.Graphics.DrawString(Microsoft.VisualBasic.Left(objGrid.Item(3, ItemsImpresos).Value, 15), Elfilename, Brushes.Black, corex + 650, corey)
+            ev.Graphics.DrawString(Microsoft.VisualBasic.Left(objGrid.Item(0, ItemsImpresos).Value, 15), fuente, Brushes.Black, corex, corey)
+            Dim rec As New Rectangle(corex + 150, corey, 240, fuente.GetHeight(ev.Graphics))
+            ev.Graphics.DrawString(objGrid.Item(1, ItemsImpresos).Value, fuente, Brushes.Black, rec, sFormat2)
+            Dim rec1 As New Rectangle(corex + 405, corey, 240, fuente.GetHeight(ev.Graphics))
+            ev.Graphics.DrawString(objGrid.Item(2, ItemsImpresos).Value, fuente, Brushes.Black, rec1, sFormat2)
+            ev.Graphics.DrawString(Microsoft.VisualBasic.Left(objGrid.Item(3, ItemsImpresos).Value, 15), fuente, Brushes.Black, corex + 650, corey)
             ' This advances per row, before the bottom test, so the next page resumes at the first
             ' row not yet drawn.
             ItemsImpresos = ItemsImpresos + 1
-            corey += Elfilename.GetHeight(ev.Graphics)
+            corey += fuente.GetHeight(ev.Graphics)
 
             ' The loop stops when corey reaches the bottom margin or once row maximoTotal has been
             ' drawn.
-            realmenteimprimio = (corey >= ev.MarginBounds.Bottom OrElse (ItemsImpresos >= maximoTotal + 1))
-        Loop While realmenteimprimio = False
+            finDePagina = (corey >= ev.MarginBounds.Bottom OrElse (ItemsImpresos >= maximoTotal + 1))
+        Loop While finDePagina = False
         ' This branch treats the lot as finished: it prints the footer with today's date and ends
         ' the job.
         If ItemsImpresos >= maximoTotal Then
-            corey = corey + Elfilename.GetHeight(ev.Graphics)
-            ev.Graphics.DrawString("Sistemas DordaBex - Servicios1.0.17" & ", Impreso el " & Today.Date, Elfilename, Brushes.Black, corex, corey)
+            corey = corey + fuente.GetHeight(ev.Graphics)
+            ev.Graphics.DrawString(SoftName & localVert & ", Impreso el " & Today.Date, fuente, Brushes.Black, corex, corey)
             ' This reset lets a second rendering of the same document, such as printing from the
             ' preview, start again from row 0.
             ItemsImpresos = 0
             ev.HasMorePages = False
         Else
-            corey = corey + Elfilename.GetHeight(ev.Graphics)
-            ev.Graphics.DrawString("Continua en la siguiente pagina ... ", Elfilename, Brushes.Black, corex, corey)
-            corey = corey + Elfilename.GetHeight(ev.Graphics)
-            ev.Graphics.DrawString("Sistemas DordaBex - Servicios1.0.17" & ", Impreso el " & Today.Date, Elfilename, Brushes.Black, corex, corey)
+            corey = corey + fuente.GetHeight(ev.Graphics)
+            ev.Graphics.DrawString("Continua en la siguiente pagina ... ", fuente, Brushes.Black, corex, corey)
+            corey = corey + fuente.GetHeight(ev.Graphics)
+            ev.Graphics.DrawString(SoftName & localVert & ", Impreso el " & Today.Date, fuente, Brushes.Black, corex, corey)
             ' The next page's header shows the following page number.
             page1 += 1
             ' True makes the PrintDocument raise PrintPage again for another page, which continues
@@ -782,8 +763,7 @@ Public Class Impresiones
     ''' order (0-14 and 16).
     ''' </summary>
     Private Sub RecibosHojaTicket(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
-        Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
+        Dim fuente As New Font("Arial", 8, FontStyle.Bold)
         ''*** DATOS AL CLIENTE
         Dim corey As Single = ev.MarginBounds.Top - 70
         Dim sFormat As New StringFormat
@@ -791,8 +771,7 @@ Public Class Impresiones
         sFormat1.Alignment = StringAlignment.Near
         sFormat.Alignment = StringAlignment.Far
         Dim sdata() As String
-        ReDim sdata(24)
-        sdata = Split(VarIstrD.ToString, vbTab)
+        sdata = Split(DatosImpresion.ToString, vbTab)
 
         ' This overrides the margin-based start, so the ticket begins 20 units from the top edge.
         corey = 20
@@ -810,50 +789,50 @@ Public Class Impresiones
         corey += 15
         ev.Graphics.DrawString(TelEmpresa.ToString, New Font("Arial", 8, FontStyle.Regular), Brushes.Black, 0, corey)
         corey += 30
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Fecha: " & sdata(1), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("Orden de Servicio # " & Format(Val(sdata(0)), "000000"), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        ev.Graphics.DrawString("DATOS DEL CLIENTE: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Cliente:  " & sdata(2), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        ev.Graphics.DrawString(IDPAIS.ToString & ": " & sdata(16), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        ev.Graphics.DrawString("Teléfono:  " & sdata(3), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("DATOS DEL EQUIPO: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString(ReplaceModo(ReplaceModo("Equipo")) & sdata(4), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
-        ev.Graphics.DrawString("Serial: " & sdata(5), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(ReplaceModo("Falla Reportada"), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Fecha: " & sdata(1), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("Orden de Servicio # " & Format(Val(sdata(0)), "000000"), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        ev.Graphics.DrawString("DATOS DEL CLIENTE: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Cliente:  " & sdata(2), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        ev.Graphics.DrawString(IDPAIS.ToString & ": " & sdata(16), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        ev.Graphics.DrawString("Teléfono:  " & sdata(3), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("DATOS DEL EQUIPO: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString(ReplaceModo(ReplaceModo("Equipo")) & sdata(4), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 10, FontStyle.Regular)
+        ev.Graphics.DrawString("Serial: " & sdata(5), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(ReplaceModo("Falla Reportada"), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
         ' With the 302-wide ticket and default 100 margins, MarginBounds.Width + 180 is 102 + 180
         ' = 282, so the box runs from x = 0 to 282. corey advances by the fixed height 40, not by
         ' the text height, and NoClip lets longer text show beyond the box.
         Dim rec As New Rectangle(0, corey, ev.MarginBounds.Width + 180, 40)
-        ev.Graphics.DrawString(sdata(6), Elfilename, Brushes.Black, rec, sFormat1)
+        ev.Graphics.DrawString(sdata(6), fuente, Brushes.Black, rec, sFormat1)
         corey += rec.Height + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("RESUMEN DE COMPONENTES: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("RESUMEN DE COMPONENTES: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
         Dim rec1 As New Rectangle(0, corey, ev.MarginBounds.Width + 180, 40)
-        ev.Graphics.DrawString(sdata(7), Elfilename, Brushes.Black, rec1, sFormat1)
+        ev.Graphics.DrawString(sdata(7), fuente, Brushes.Black, rec1, sFormat1)
         corey += rec1.Height + 4
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("CONDICIONES", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("CONDICIONES", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
         Dim rec2 As New Rectangle(0, corey, ev.MarginBounds.Width + 180, 140)
         ' The seven conditions are joined with line breaks into one 140-high box in 6 point,
         ' instead of one DrawString per line as in the Letter layouts.
@@ -874,8 +853,7 @@ Public Class Impresiones
     ''' which is 30 with default margins.
     ''' </summary>
     Private Sub RecibosTicketFull(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
-        Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
+        Dim fuente As New Font("Arial", 8, FontStyle.Bold)
         ''*** DATOS AL CLIENTE
         Dim corey As Single = ev.MarginBounds.Top - 70
         Dim sFormat As New StringFormat
@@ -883,8 +861,7 @@ Public Class Impresiones
         sFormat1.Alignment = StringAlignment.Near
         sFormat.Alignment = StringAlignment.Far
         Dim sdata() As String
-        ReDim sdata(24)
-        sdata = Split(VarIstrD.ToString, vbTab)
+        sdata = Split(DatosImpresion.ToString, vbTab)
         '''''''''####IMAGEN LOGO######
         If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") Then
             ev.Graphics.DrawImage(Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(RutaMain.ToString & Empfolder & "Serv\logo.jpg"))), 0, corey, 100, 100)
@@ -903,52 +880,52 @@ Public Class Impresiones
         corey += 15
         ev.Graphics.DrawString(TelEmpresa.ToString, New Font("Arial", 8, FontStyle.Regular), Brushes.Black, 0, corey)
         corey += 30
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Fecha: " & sdata(1), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("Orden de Servicio # " & Format(Val(sdata(0)), "000000"), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Fecha: " & sdata(1), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("Orden de Servicio # " & Format(Val(sdata(0)), "000000"), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
         Dim Code128 As New Code128_CharacterSetB
         ' The barcode is 180 x 50, and corey moves 60 to clear it.
         ev.Graphics.DrawImage(Code128.Generate(Val(sdata(0)), True), 0, corey, 180, 50)
         corey += 60
-        ev.Graphics.DrawString("DATOS DEL CLIENTE: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Cliente:  " & sdata(2), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        ev.Graphics.DrawString(IDPAIS.ToString & ": " & sdata(16), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        ev.Graphics.DrawString("Teléfono:  " & sdata(3), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("DATOS DEL EQUIPO: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString(ReplaceModo(ReplaceModo("Equipo")) & sdata(4), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
+        ev.Graphics.DrawString("DATOS DEL CLIENTE: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Cliente:  " & sdata(2), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        ev.Graphics.DrawString(IDPAIS.ToString & ": " & sdata(16), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        ev.Graphics.DrawString("Teléfono:  " & sdata(3), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("DATOS DEL EQUIPO: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString(ReplaceModo(ReplaceModo("Equipo")) & sdata(4), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
 
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
-        ev.Graphics.DrawString("Serial: " & sdata(5), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(ReplaceModo("Falla Reportada"), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 10, FontStyle.Regular)
+        ev.Graphics.DrawString("Serial: " & sdata(5), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(ReplaceModo("Falla Reportada"), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
         Dim rec As New Rectangle(0, corey, ev.MarginBounds.Width + 180, 40)
-        ev.Graphics.DrawString(sdata(6), Elfilename, Brushes.Black, rec, sFormat1)
+        ev.Graphics.DrawString(sdata(6), fuente, Brushes.Black, rec, sFormat1)
         corey += rec.Height + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("RESUMEN DE COMPONENTES: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("RESUMEN DE COMPONENTES: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
         Dim rec1 As New Rectangle(0, corey, ev.MarginBounds.Width + 180, 40)
-        ev.Graphics.DrawString(sdata(7), Elfilename, Brushes.Black, rec1, sFormat1)
+        ev.Graphics.DrawString(sdata(7), fuente, Brushes.Black, rec1, sFormat1)
         corey += rec1.Height + 4
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("CONDICIONES", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("CONDICIONES", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
         Dim rec2 As New Rectangle(0, corey, ev.MarginBounds.Width + 180, 140)
         ev.Graphics.DrawString("1. " & sdata(8).ToUpper & vbCrLf & "2. " & sdata(9).ToUpper & vbCrLf & "3. " & sdata(10).ToUpper & vbCrLf & "4. " & sdata(11).ToUpper & vbCrLf & "5. " & sdata(12).ToUpper & vbCrLf & "6. " & sdata(13).ToUpper & vbCrLf & "7. " & sdata(14).ToUpper, New Font("Arial", 6, FontStyle.Regular), Brushes.Black, rec2, sFormat1)
         corey += rec2.Height + 10
@@ -963,17 +940,17 @@ Public Class Impresiones
 
     End Sub
     ''' <summary>
-    ''' Prints a technical service report. MYMODEL picks the layout, and CHKUNA = True opens a
+    ''' Prints a technical service report. MYMODEL picks the layout, and vistaPrevia = True opens a
     ''' preview instead of the printer dialog. No paper size is set here, so every layout, the
     ''' ticket included, uses the paper from the printer settings.
     ''' </summary>
-    Function Informetecnico(ByVal MYMODEL As String, ByVal DETPAGO As String, Optional ByVal CHKUNA As Boolean = False) As Boolean
-        VarIstrD.Length = 0
-        VarIstrD.Append(DETPAGO)
+    Function Informetecnico(ByVal MYMODEL As String, ByVal DETPAGO As String, Optional ByVal vistaPrevia As Boolean = False) As Boolean
+        DatosImpresion.Length = 0
+        DatosImpresion.Append(DETPAGO)
         Dim objPD As New Printing.PrintDocument
         Dim PD As New Printing.PageSettings
         page1 = 1
-        If CHKUNA = False Then
+        If vistaPrevia = False Then
             Try
                 Dim PD_diag As New PrintDialog
                 Dim PD_diaResp As DialogResult
@@ -1036,13 +1013,13 @@ Public Class Impresiones
 
     End Function
     ''' <summary>
-    ''' Full-page technical report. It reads the report fields of VarIstrD: 0 order number, 1 order
+    ''' Full-page technical report. It reads the report fields of DatosImpresion: 0 order number, 1 order
     ''' date, 2 service date, 3 warranty end, 4 equipment, 5 serial, 6 client, 7 reported fault, 8
     ''' service performed, 9 technician. The string needs at least 10 fields.
     ''' </summary>
     Private Sub Informetecnico1(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
         Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
+        Dim fuente As New Font("Arial", 8, FontStyle.Bold)
 
         ''*** DATOS AL CLIENTE
         Dim corey As Single = ev.MarginBounds.Top - 70
@@ -1055,69 +1032,67 @@ Public Class Impresiones
         sFormat.Alignment = StringAlignment.Far
         corey = TituloReportes(ev, corey, corex, page1)
         corey += 10
-        ' Split replaces the 13-slot array, so its size is set by the data, not by this
-        ' declaration.
-        Dim sdata(12) As String
-        sdata = Split(VarIstrD.ToString, vbTab)
+        Dim sdata() As String
+        sdata = Split(DatosImpresion.ToString, vbTab)
         Dim rect1 As New Rectangle(corex, corey, ev.MarginBounds.Width + 110, 20)
 
         ev.Graphics.DrawString("INFORME TECNICO", TITLEFONT, Brushes.Blue, rect1, sFormat1)
         corey = corey + TITLEFONT.GetHeight(ev.Graphics) + 10
 
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
+        fuente = New Font("Arial", 10, FontStyle.Regular)
 
-        ev.Graphics.DrawString("Numero de Orden:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 10, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(0), Elfilename, Brushes.Black, corex + 190, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
+        ev.Graphics.DrawString("Numero de Orden:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 10, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(0), fuente, Brushes.Black, corex + 190, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
+        fuente = New Font("Arial", 10, FontStyle.Regular)
 
-        ev.Graphics.DrawString("Fecha de Orden:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 10, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(1), Elfilename, Brushes.Black, corex + 190, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
+        ev.Graphics.DrawString("Fecha de Orden:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 10, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(1), fuente, Brushes.Black, corex + 190, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
+        fuente = New Font("Arial", 10, FontStyle.Regular)
 
-        ev.Graphics.DrawString("Cliente:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 10, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(6), Elfilename, Brushes.Black, corex + 190, corey)
+        ev.Graphics.DrawString("Cliente:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 10, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(6), fuente, Brushes.Black, corex + 190, corey)
 
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 5
+        corey = corey + fuente.GetHeight(ev.Graphics) + 5
 
         ev.Graphics.DrawRectangle(Pens.Gray, corex, corey, ev.MarginBounds.Width + 110, TITLEFONT.GetHeight(ev.Graphics) + 2)
         rect1 = New Rectangle(corex, corey, ev.MarginBounds.Width + 110, TITLEFONT.GetHeight(ev.Graphics))
         ev.Graphics.DrawString("DATOS DEL EQUIPO", TITLEFONT, Brushes.Black, rect1, sFormat1)
 
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 10
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
-        ev.Graphics.DrawString("Equipo:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 10, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(4), Elfilename, Brushes.Black, corex + 190, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
+        corey = corey + fuente.GetHeight(ev.Graphics) + 10
+        fuente = New Font("Arial", 10, FontStyle.Regular)
+        ev.Graphics.DrawString("Equipo:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 10, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(4), fuente, Brushes.Black, corex + 190, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
 
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
-        ev.Graphics.DrawString("Serial:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 10, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(5), Elfilename, Brushes.Black, corex + 190, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
-        ev.Graphics.DrawString("Fecha de Servicio:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        ev.Graphics.DrawString("Garantia Hasta:", Elfilename, Brushes.Black, corex + 480, corey, sFormat)
-        Elfilename = New Font("Arial", 10, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(2), Elfilename, Brushes.Black, corex + 190, corey)
-        ev.Graphics.DrawString(sdata(3), Elfilename, Brushes.Black, corex + 490, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 5
+        fuente = New Font("Arial", 10, FontStyle.Regular)
+        ev.Graphics.DrawString("Serial:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 10, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(5), fuente, Brushes.Black, corex + 190, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
+        fuente = New Font("Arial", 10, FontStyle.Regular)
+        ev.Graphics.DrawString("Fecha de Servicio:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        ev.Graphics.DrawString("Garantia Hasta:", fuente, Brushes.Black, corex + 480, corey, sFormat)
+        fuente = New Font("Arial", 10, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(2), fuente, Brushes.Black, corex + 190, corey)
+        ev.Graphics.DrawString(sdata(3), fuente, Brushes.Black, corex + 490, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 5
 
 
         ev.Graphics.DrawRectangle(Pens.Gray, corex, corey, ev.MarginBounds.Width + 110, TITLEFONT.GetHeight(ev.Graphics) + 2)
         rect1 = New Rectangle(corex, corey, ev.MarginBounds.Width + 110, TITLEFONT.GetHeight(ev.Graphics))
         ev.Graphics.DrawString("FALLA REPORTADA", TITLEFONT, Brushes.Black, rect1, sFormat1)
         corey = corey + TITLEFONT.GetHeight(ev.Graphics) + 10
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
+        fuente = New Font("Arial", 10, FontStyle.Regular)
         ' The fault and service texts each get a fixed 200-high box, and corey advances by 200
         ' whatever the text length.
         rect1 = New Rectangle(corex, corey, ev.MarginBounds.Width + 110, 200)
-        ev.Graphics.DrawString(sdata(7), Elfilename, Brushes.Black, rect1, sFormat2)
+        ev.Graphics.DrawString(sdata(7), fuente, Brushes.Black, rect1, sFormat2)
 
         corey = corey + rect1.Height + 5
 
@@ -1127,24 +1102,24 @@ Public Class Impresiones
         ev.Graphics.DrawString("SERVICIO TECNICO REALIZADO", TITLEFONT, Brushes.Black, rect1, sFormat1)
         corey = corey + TITLEFONT.GetHeight(ev.Graphics) + 10
         rect1 = New Rectangle(corex, corey, ev.MarginBounds.Width + 110, 200)
-        ev.Graphics.DrawString(sdata(8), Elfilename, Brushes.Black, rect1, sFormat2)
+        ev.Graphics.DrawString(sdata(8), fuente, Brushes.Black, rect1, sFormat2)
         corey = corey + rect1.Height + 5
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
+        fuente = New Font("Arial", 10, FontStyle.Regular)
 
         ' The technician line is pinned 100 units above the bottom margin instead of following the
         ' content, so the footer always sits at the foot of the page. With 1-inch margins, that is
         ' 2 inches above the paper's bottom edge.
         corey = ev.MarginBounds.Bottom - 100
-        ev.Graphics.DrawString("Tecnico: " & sdata(9) & "   Entregado el " & Today.Date, Elfilename, Brushes.Black, 70, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
+        ev.Graphics.DrawString("Tecnico: " & sdata(9) & "   Entregado el " & Today.Date, fuente, Brushes.Black, 70, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
         ev.Graphics.DrawLine(Pens.Gray, corex, corey, ev.MarginBounds.Width + 110, corey)
-        Elfilename = New Font("Arial", 7, FontStyle.Regular)
-        ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, Elfilename, Brushes.Gray, corex, corey)
-        corey += Elfilename.GetHeight(ev.Graphics)
-        ev.Graphics.DrawString("Sistemas DordaBex - Servicios 1.0.17", New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, corex, corey)
-        corey += Elfilename.GetHeight(ev.Graphics)
+        fuente = New Font("Arial", 7, FontStyle.Regular)
+        ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, fuente, Brushes.Gray, corex, corey)
+        corey += fuente.GetHeight(ev.Graphics)
+        ev.Graphics.DrawString(SoftName & " " & localVert, New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, corex, corey)
+        corey += fuente.GetHeight(ev.Graphics)
         ev.Graphics.DrawLine(Pens.Gray, corex, corey, ev.MarginBounds.Width + 110, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
 
 
         ev.HasMorePages = False
@@ -1155,7 +1130,7 @@ Public Class Impresiones
     ''' </summary>
     Private Sub InformetecnicoMedia(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
         Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
+        Dim fuente As New Font("Arial", 8, FontStyle.Bold)
 
         ''*** DATOS AL CLIENTE
         Dim corey As Single = ev.MarginBounds.Top - 70
@@ -1168,64 +1143,64 @@ Public Class Impresiones
         sFormat.Alignment = StringAlignment.Far
         corey = TituloReportes(ev, corey, corex, page1)
         corey += 10
-        Dim sdata(12) As String
-        sdata = Split(VarIstrD.ToString, vbTab)
+        Dim sdata() As String
+        sdata = Split(DatosImpresion.ToString, vbTab)
         Dim rect1 As New Rectangle(corex, corey, ev.MarginBounds.Width + 110, 20)
         ev.Graphics.DrawString("INFORME TECNICO", TITLEFONT, Brushes.Blue, rect1, sFormat1)
         corey = corey + TITLEFONT.GetHeight(ev.Graphics) + 10
 
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 8, FontStyle.Regular)
 
-        ev.Graphics.DrawString("Numero de Orden:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(0), Elfilename, Brushes.Black, corex + 190, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Numero de Orden:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(0), fuente, Brushes.Black, corex + 190, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
+        fuente = New Font("Arial", 8, FontStyle.Regular)
 
-        ev.Graphics.DrawString("Fecha de Orden:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(1), Elfilename, Brushes.Black, corex + 190, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Fecha de Orden:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(1), fuente, Brushes.Black, corex + 190, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
+        fuente = New Font("Arial", 8, FontStyle.Regular)
 
-        ev.Graphics.DrawString("Cliente:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(6), Elfilename, Brushes.Black, corex + 190, corey)
+        ev.Graphics.DrawString("Cliente:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(6), fuente, Brushes.Black, corex + 190, corey)
 
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 5
+        corey = corey + fuente.GetHeight(ev.Graphics) + 5
 
         ev.Graphics.DrawRectangle(Pens.Gray, corex, corey, ev.MarginBounds.Width + 110, TITLEFONT.GetHeight(ev.Graphics) + 2)
         rect1 = New Rectangle(corex, corey, ev.MarginBounds.Width + 110, TITLEFONT.GetHeight(ev.Graphics))
         ev.Graphics.DrawString("DATOS DEL EQUIPO", TITLEFONT, Brushes.Black, rect1, sFormat1)
 
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 10
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Equipo:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(4), Elfilename, Brushes.Black, corex + 190, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
+        corey = corey + fuente.GetHeight(ev.Graphics) + 10
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Equipo:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(4), fuente, Brushes.Black, corex + 190, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
 
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Serial:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(5), Elfilename, Brushes.Black, corex + 190, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Fecha de Servicio:", Elfilename, Brushes.Black, corex + 180, corey, sFormat)
-        ev.Graphics.DrawString("Garantia Hasta:", Elfilename, Brushes.Black, corex + 480, corey, sFormat)
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(2), Elfilename, Brushes.Black, corex + 190, corey)
-        ev.Graphics.DrawString(sdata(3), Elfilename, Brushes.Black, corex + 490, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 5
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Serial:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(5), fuente, Brushes.Black, corex + 190, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Fecha de Servicio:", fuente, Brushes.Black, corex + 180, corey, sFormat)
+        ev.Graphics.DrawString("Garantia Hasta:", fuente, Brushes.Black, corex + 480, corey, sFormat)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(2), fuente, Brushes.Black, corex + 190, corey)
+        ev.Graphics.DrawString(sdata(3), fuente, Brushes.Black, corex + 490, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 5
 
 
         ev.Graphics.DrawRectangle(Pens.Gray, corex, corey, ev.MarginBounds.Width + 110, TITLEFONT.GetHeight(ev.Graphics) + 2)
         rect1 = New Rectangle(corex, corey, ev.MarginBounds.Width + 110, TITLEFONT.GetHeight(ev.Graphics))
         ev.Graphics.DrawString("FALLA REPORTADA", TITLEFONT, Brushes.Black, rect1, sFormat1)
         corey = corey + TITLEFONT.GetHeight(ev.Graphics) + 10
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 8, FontStyle.Regular)
         rect1 = New Rectangle(corex, corey, ev.MarginBounds.Width + 110, 80)
-        ev.Graphics.DrawString(sdata(7), Elfilename, Brushes.Black, rect1, sFormat2)
+        ev.Graphics.DrawString(sdata(7), fuente, Brushes.Black, rect1, sFormat2)
 
         corey = corey + rect1.Height + 5
 
@@ -1235,20 +1210,20 @@ Public Class Impresiones
         ev.Graphics.DrawString("SERVICIO TECNICO REALIZADO", TITLEFONT, Brushes.Black, rect1, sFormat1)
         corey = corey + TITLEFONT.GetHeight(ev.Graphics) + 10
         rect1 = New Rectangle(corex, corey, ev.MarginBounds.Width + 110, 80)
-        ev.Graphics.DrawString(sdata(8), Elfilename, Brushes.Black, rect1, sFormat2)
+        ev.Graphics.DrawString(sdata(8), fuente, Brushes.Black, rect1, sFormat2)
         corey = corey + rect1.Height + 5
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 8, FontStyle.Regular)
 
-        ev.Graphics.DrawString("Tecnico: " & sdata(9) & "   Entregado el " & Today.Date, Elfilename, Brushes.Black, 70, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
+        ev.Graphics.DrawString("Tecnico: " & sdata(9) & "   Entregado el " & Today.Date, fuente, Brushes.Black, 70, corey)
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
         ev.Graphics.DrawLine(Pens.Gray, corex, corey, ev.MarginBounds.Width + 110, corey)
-        Elfilename = New Font("Arial", 5, FontStyle.Regular)
-        ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, Elfilename, Brushes.Gray, corex, corey)
-        corey += Elfilename.GetHeight(ev.Graphics)
-        ev.Graphics.DrawString("Sistemas DordaBex - Servicios 1.0.17", New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, corex, corey)
-        corey += Elfilename.GetHeight(ev.Graphics)
+        fuente = New Font("Arial", 5, FontStyle.Regular)
+        ev.Graphics.DrawString(NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, fuente, Brushes.Gray, corex, corey)
+        corey += fuente.GetHeight(ev.Graphics)
+        ev.Graphics.DrawString(SoftName & " " & localVert, New Font("Arial", 6, FontStyle.Regular), Brushes.Gray, corex, corey)
+        corey += fuente.GetHeight(ev.Graphics)
         ev.Graphics.DrawLine(Pens.Gray, corex, corey, ev.MarginBounds.Width + 110, corey)
-        corey = corey + Elfilename.GetHeight(ev.Graphics) + 2
+        corey = corey + fuente.GetHeight(ev.Graphics) + 2
 
 
         ev.HasMorePages = False
@@ -1259,16 +1234,14 @@ Public Class Impresiones
     ''' Informetecnico gives it no ticket paper size, so box widths come from the printer's paper.
     ''' </summary>
     Private Sub informetecnicoticket(ByVal sender As Object, ByVal ev As Printing.PrintPageEventArgs)
-        Dim TITLEFONT As New Font("Arial", 12, FontStyle.Bold)
-        Dim Elfilename As New Font("Arial", 8, FontStyle.Bold)
+        Dim fuente As New Font("Arial", 8, FontStyle.Bold)
         Dim corey As Single = ev.MarginBounds.Top - 70
         Dim sFormat As New StringFormat
         Dim sFormat1 As New StringFormat(StringFormatFlags.NoClip)
         sFormat1.Alignment = StringAlignment.Near
         sFormat.Alignment = StringAlignment.Far
         Dim sdata() As String
-        ReDim sdata(24)
-        sdata = Split(VarIstrD.ToString, vbTab)
+        sdata = Split(DatosImpresion.ToString, vbTab)
 
         ' As in RecibosHojaTicket, the first line starts 20 units from the top edge.
         corey = 20
@@ -1284,58 +1257,58 @@ Public Class Impresiones
         corey += 15
         ev.Graphics.DrawString(TelEmpresa.ToString, New Font("Arial", 8, FontStyle.Regular), Brushes.Black, 0, corey)
         corey += 30
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Fecha: " & sdata(1), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("INFORME TECNICO", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        ev.Graphics.DrawString("DATOS DEL CLIENTE: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Cliente:  " & sdata(6), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("DATOS DEL EQUIPO: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        ev.Graphics.DrawString("Orden de Servicio # " & Format(Val(sdata(0)), "000000"), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Fecha de Orden: " & sdata(1), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        ev.Graphics.DrawString("Fecha de Servicio: " & sdata(2), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        ev.Graphics.DrawString("Garantia Hasta: " & sdata(3), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(sdata(4), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Serial: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 10, FontStyle.Regular)
-        ev.Graphics.DrawString(sdata(5), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString(ReplaceModo("Falla Reportada"), Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Fecha: " & sdata(1), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("INFORME TECNICO", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        ev.Graphics.DrawString("DATOS DEL CLIENTE: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Cliente:  " & sdata(6), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("DATOS DEL EQUIPO: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        ev.Graphics.DrawString("Orden de Servicio # " & Format(Val(sdata(0)), "000000"), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Fecha de Orden: " & sdata(1), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        ev.Graphics.DrawString("Fecha de Servicio: " & sdata(2), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        ev.Graphics.DrawString("Garantia Hasta: " & sdata(3), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(sdata(4), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Regular)
+        ev.Graphics.DrawString("Serial: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 10, FontStyle.Regular)
+        ev.Graphics.DrawString(sdata(5), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 6
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString(ReplaceModo("Falla Reportada"), fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
         Dim rec As New Rectangle(0, corey, ev.MarginBounds.Width + 180, 40)
-        ev.Graphics.DrawString(sdata(7), Elfilename, Brushes.Black, rec, sFormat1)
+        ev.Graphics.DrawString(sdata(7), fuente, Brushes.Black, rec, sFormat1)
         corey += rec.Height + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("SERVICIO REALIZADO: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("SERVICIO REALIZADO: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
         Dim rec1 As New Rectangle(0, corey, ev.MarginBounds.Width + 180, 40)
-        ev.Graphics.DrawString(sdata(8), Elfilename, Brushes.Black, rec1, sFormat1)
+        ev.Graphics.DrawString(sdata(8), fuente, Brushes.Black, rec1, sFormat1)
         corey += rec1.Height + 6
-        Elfilename = New Font("Arial", 8, FontStyle.Bold)
-        ev.Graphics.DrawString("Tecnico: ", Elfilename, Brushes.Black, 0, corey)
-        corey += Elfilename.GetHeight(ev.Graphics) + 1
-        Elfilename = New Font("Arial", 8, FontStyle.Regular)
+        fuente = New Font("Arial", 8, FontStyle.Bold)
+        ev.Graphics.DrawString("Tecnico: ", fuente, Brushes.Black, 0, corey)
+        corey += fuente.GetHeight(ev.Graphics) + 1
+        fuente = New Font("Arial", 8, FontStyle.Regular)
 
-        ev.Graphics.DrawString(sdata(9), Elfilename, Brushes.Black, 0, corey)
+        ev.Graphics.DrawString(sdata(9), fuente, Brushes.Black, 0, corey)
         corey += 50
 
         ev.Graphics.DrawString("Entrego por:", New Font("Arial", 8, FontStyle.Regular), Brushes.Gray, 0, corey)
@@ -1387,19 +1360,19 @@ Public Class Impresiones
         ' This is the right end of the blue rule and the anchor for the right-aligned date and
         ' page number. On Letter portrait with 1-inch margins it is 650 + 160 = 810, or 810 - 105
         ' = 705 when a logo is present. That stops the rule just left of the logo at 710.
-        Dim rectdai As Integer = ((ev.MarginBounds.Width + 160) - reduccion)
-        ev.Graphics.DrawLine(Pens.Blue, corex, corey, rectdai, corey)
+        Dim bordeDerecho As Integer = ((ev.MarginBounds.Width + 160) - reduccion)
+        ev.Graphics.DrawLine(Pens.Blue, corex, corey, bordeDerecho, corey)
         corey = corey + 1
         Elfilename = New Font("Arial", 6, FontStyle.Regular)
-        ev.Graphics.DrawString(DirEmpresa.ToString, Elfilename, Brushes.Black, CType(corex, Single), CType(corey, Single))
+        ev.Graphics.DrawString(DirEmpresa.ToString, Elfilename, Brushes.Black, corex, corey)
         corey = corey + Elfilename.GetHeight(ev.Graphics) + 1
         ' corey is not advanced after the phones, so the date shares this line at the right side.
-        ev.Graphics.DrawString("Teléfonos: " & TelEmpresa.ToString, Elfilename, Brushes.Black, CType(corex, Single), CType(corey, Single))
+        ev.Graphics.DrawString("Teléfonos: " & TelEmpresa.ToString, Elfilename, Brushes.Black, corex, corey)
         Elfilename = New Font("Arial", 8, FontStyle.Regular)
-        ev.Graphics.DrawString("Fecha: " & Today.Date, Elfilename, Brushes.Black, rectdai, corey, sFormat)
+        ev.Graphics.DrawString("Fecha: " & Today.Date, Elfilename, Brushes.Black, bordeDerecho, corey, sFormat)
         corey = corey + Elfilename.GetHeight(ev.Graphics)
         Elfilename = New Font("Arial", 9, FontStyle.Bold)
-        ev.Graphics.DrawString("Pagina: " & lapagina, Elfilename, Brushes.Black, rectdai, corey, sFormat)
+        ev.Graphics.DrawString("Pagina: " & lapagina, Elfilename, Brushes.Black, bordeDerecho, corey, sFormat)
         corey = corey + Elfilename.GetHeight(ev.Graphics)
         Return corey
 

@@ -20,7 +20,7 @@ Public Class OpcionPrint
     Private msizes() As Integer
     Private maligment() As Integer
     Private mcurrent() As Integer
-    Private IC1 As Boolean = False
+    Private VerNumeroFila As Boolean = False
 
     Private mtotales() As String
     Private mcurr_tot() As Integer
@@ -45,11 +45,7 @@ Public Class OpcionPrint
         Dim ppvw As New PrintPreviewDialog
         Dim PrintDlg As New PrintDialog
 
-        Dim objselPaper As Printing.PaperKind = Nothing
-        Dim ObjdefPaper As Printing.PaperKind = Nothing
         PrintDlg.UseEXDialog = True
-        objselPaper = Printing.PaperKind.Letter
-        ObjdefPaper = Printing.PaperKind.Legal
 
         Me.maximoTotal = MaximoA
         ' The counters are reset here so that each call starts at page 1, row 0.
@@ -61,7 +57,7 @@ Public Class OpcionPrint
         ititulo1 = titulb
         nfontsize1 = tamañoletra1
         nfontsize2 = tamañoletra2
-        IC1 = ncontadorFirst
+        VerNumeroFila = ncontadorFirst
         matrices = matrices1
         msizes = msizes1
         mcurrent = mcurrent1
@@ -87,12 +83,12 @@ Public Class OpcionPrint
                 If (result = DialogResult.OK) Then
                     ' A new PrintDocument is built on each call, so the handler is attached only
                     ' once per document.
-                    AddHandler objImpress.PrintPage, AddressOf ToPrintStaff
+                    AddHandler objImpress.PrintPage, AddressOf ImprimirPagina
                     objImpress.Print()
                 End If
 
             Else
-                AddHandler objImpress.PrintPage, AddressOf ToPrintStaff
+                AddHandler objImpress.PrintPage, AddressOf ImprimirPagina
 
                 ppvw.Document = objImpress
                 ppvw.ShowDialog()
@@ -109,28 +105,28 @@ Public Class OpcionPrint
         objImpress.Dispose()
     End Function
 
-    Friend Function ToPrintStaff(ByVal sender As System.Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) As Boolean
+    Friend Function ImprimirPagina(ByVal sender As System.Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) As Boolean
         Try
             Dim drwfont As New System.Drawing.Font("Arial", 12, FontStyle.Bold)
-            Dim Drwfont10 As New System.Drawing.Font("Arial", 8, FontStyle.Bold)
+            Dim fuenteTabla As New System.Drawing.Font("Arial", 8, FontStyle.Bold)
 
-            Dim lresolution As Single
-            Dim rresolution As Single
+            Dim posY As Single
+            Dim posX As Single
 
             ' Drawing starts 70 units above the top margin to leave room for the title block.
-            lresolution = ev.MarginBounds.Top - 70
-            rresolution = 20
-            Dim cen As New StringFormat()
-            Dim cen1 As New StringFormat(StringFormatFlags.NoClip)
-            Dim cen2 As New StringFormat(StringFormatFlags.NoClip)
+            posY = ev.MarginBounds.Top - 70
+            posX = 20
+            Dim fmtDerecha As New StringFormat()
+            Dim fmtCentro As New StringFormat(StringFormatFlags.NoClip)
+            Dim fmtIzquierda As New StringFormat(StringFormatFlags.NoClip)
 
-            cen1.Alignment = StringAlignment.Center
-            cen2.Alignment = StringAlignment.Near
-            cen.Alignment = StringAlignment.Far
+            fmtCentro.Alignment = StringAlignment.Center
+            fmtIzquierda.Alignment = StringAlignment.Near
+            fmtDerecha.Alignment = StringAlignment.Far
 
             Dim objimpresiones As New Impresiones
             ' TituloReportes returns the next free y position. Ten more units are added as a gap.
-            lresolution = objimpresiones.TituloReportes(ev, lresolution, rresolution, PAGE1) + 10
+            posY = objimpresiones.TituloReportes(ev, posY, posX, PAGE1) + 10
 
             ' Sizes below 6 are raised, nfontsize2 to 8. This also keeps nfontsize1 - 2 (used for
             ' the row-number font) at 4 or more.
@@ -138,23 +134,23 @@ Public Class OpcionPrint
             If nfontsize2 < 6 Then nfontsize2 = 8
 
             Dim rectfinal As Rectangle
-            rectfinal = New Rectangle(CInt(rresolution), CInt(lresolution),
+            rectfinal = New Rectangle(CInt(posX), CInt(posY),
                                       ev.MarginBounds.Width + 160, _
                                       CInt(drwfont.GetHeight(ev.Graphics)))
 
-            ev.Graphics.DrawString(ititulo.ToUpper, drwfont, Brushes.Blue, rectfinal, cen1)
+            ev.Graphics.DrawString(ititulo.ToUpper, drwfont, Brushes.Blue, rectfinal, fmtCentro)
             ' A subtitle of one character or less is skipped. ititulo1 must not be Nothing.
             If ititulo1.Length > 1 Then
-                lresolution += drwfont.GetHeight(ev.Graphics) + 2
+                posY += drwfont.GetHeight(ev.Graphics) + 2
                 drwfont.Dispose()
                 drwfont = New System.Drawing.Font("Arial", 10, FontStyle.Bold)
-                rectfinal = New Rectangle(CInt(rresolution), CInt(lresolution),
+                rectfinal = New Rectangle(CInt(posX), CInt(posY),
                                           ev.MarginBounds.Width + 160, _
                                           CInt(drwfont.GetHeight(ev.Graphics)))
-                ev.Graphics.DrawString(ititulo1.ToUpper, drwfont, Brushes.DarkGray, rectfinal, cen1)
-                lresolution += drwfont.GetHeight(ev.Graphics) + 5
+                ev.Graphics.DrawString(ititulo1.ToUpper, drwfont, Brushes.DarkGray, rectfinal, fmtCentro)
+                posY += drwfont.GetHeight(ev.Graphics) + 5
             Else
-                lresolution += drwfont.GetHeight(ev.Graphics) + 10
+                posY += drwfont.GetHeight(ev.Graphics) + 10
             End If
 
 
@@ -162,15 +158,15 @@ Public Class OpcionPrint
             'Obtine el Maximo de la UBOUND
             ii = UBound(matrices)
 
-            Drwfont10.Dispose()
-            Drwfont10 = New System.Drawing.Font("Arial", nfontsize1, FontStyle.Bold)
+            fuenteTabla.Dispose()
+            fuenteTabla = New System.Drawing.Font("Arial", nfontsize1, FontStyle.Bold)
 
-            rresolution = 20
-            If IC1 = True Then
-                rresolution = rresolution + 10
+            posX = 20
+            If VerNumeroFila = True Then
+                posX = posX + 10
                 Using fntnum As New System.Drawing.Font("Arial", nfontsize1 - 2, FontStyle.Regular)
                     ev.Graphics.DrawString("#", fntnum, _
-                                                 Brushes.Gray, rresolution, (lresolution + 1), cen)
+                                                 Brushes.Gray, posX, (posY + 1), fmtDerecha)
                 End Using
             End If
 
@@ -180,109 +176,109 @@ Public Class OpcionPrint
             ' aligns it right.
             For col = 0 To ii
 
-                rresolution += mcurrent(col)
-                rectfinal = New Rectangle(CInt(rresolution), CInt(lresolution),
+                posX += mcurrent(col)
+                rectfinal = New Rectangle(CInt(posX), CInt(posY),
                                           msizes(col), _
-                                          CInt(Drwfont10.GetHeight(ev.Graphics)))
+                                          CInt(fuenteTabla.GetHeight(ev.Graphics)))
 
                 If maligment(col) = 0 Then
-                    ev.Graphics.DrawString(Objjt.Columns(matrices(col)).HeaderText, Drwfont10, _
-                                        Brushes.Black, rectfinal, cen2)
+                    ev.Graphics.DrawString(Objjt.Columns(matrices(col)).HeaderText, fuenteTabla, _
+                                        Brushes.Black, rectfinal, fmtIzquierda)
                 Else
-                    ev.Graphics.DrawString(Objjt.Columns(matrices(col)).HeaderText, Drwfont10, _
-                                        Brushes.Black, rectfinal, cen)
+                    ev.Graphics.DrawString(Objjt.Columns(matrices(col)).HeaderText, fuenteTabla, _
+                                        Brushes.Black, rectfinal, fmtDerecha)
                 End If
 
             Next
-            rresolution = 20
-            lresolution += Drwfont10.GetHeight(ev.Graphics)
+            posX = 20
+            posY += fuenteTabla.GetHeight(ev.Graphics)
 
-            ev.Graphics.DrawLine(Pens.Gray, rresolution, lresolution, ev.MarginBounds.Width + 160, lresolution)
+            ev.Graphics.DrawLine(Pens.Gray, posX, posY, ev.MarginBounds.Width + 160, posY)
 
 
 
-            Drwfont10.Dispose()
-            Drwfont10 = New System.Drawing.Font("Arial", nfontsize1, FontStyle.Regular)
+            fuenteTabla.Dispose()
+            fuenteTabla = New System.Drawing.Font("Arial", nfontsize1, FontStyle.Regular)
 
             ' Rows are drawn until the y position comes within 20 units of the bottom margin or
             ' the row count passes maximoTotal. At least one row is drawn per page.
             Do
 
-                rresolution = 20
-                If IC1 = True Then
-                    rresolution = rresolution + 10
+                posX = 20
+                If VerNumeroFila = True Then
+                    posX = posX + 10
                     ' Row numbers are shown 1-based.
                     Using fntnum As New System.Drawing.Font("Arial", nfontsize1 - 2, FontStyle.Regular)
                         ev.Graphics.DrawString(ItemsImpresos + 1, fntnum, _
-                                                     Brushes.Gray, rresolution, (lresolution + 1), cen)
+                                                     Brushes.Gray, posX, (posY + 1), fmtDerecha)
                     End Using
                 End If
 
                 For col = 0 To ii
 
-                    rresolution += mcurrent(col)
-                    rectfinal = New Rectangle(CInt(rresolution), CInt(lresolution),
+                    posX += mcurrent(col)
+                    rectfinal = New Rectangle(CInt(posX), CInt(posY),
                                               msizes(col), _
-                                              CInt(Drwfont10.GetHeight(ev.Graphics)))
+                                              CInt(fuenteTabla.GetHeight(ev.Graphics)))
 
                     If maligment(col) = 0 Then
                         ' Item takes the column index first, then the row.
-                        ev.Graphics.DrawString(Objjt.Item(matrices(col), ItemsImpresos).Value, Drwfont10, _
-                                            Brushes.Black, rectfinal, cen2)
+                        ev.Graphics.DrawString(Objjt.Item(matrices(col), ItemsImpresos).Value, fuenteTabla, _
+                                            Brushes.Black, rectfinal, fmtIzquierda)
                     Else
-                        ev.Graphics.DrawString(Objjt.Item(matrices(col), ItemsImpresos).Value, Drwfont10, _
-                                          Brushes.Black, rectfinal, cen)
+                        ev.Graphics.DrawString(Objjt.Item(matrices(col), ItemsImpresos).Value, fuenteTabla, _
+                                          Brushes.Black, rectfinal, fmtDerecha)
                     End If
 
                 Next
                 ItemsImpresos += 1
-                lresolution += (Drwfont10.GetHeight(ev.Graphics) + 1)
+                posY += (fuenteTabla.GetHeight(ev.Graphics) + 1)
 
-            Loop Until lresolution >= ev.MarginBounds.Bottom - 20 _
+            Loop Until posY >= ev.MarginBounds.Bottom - 20 _
             OrElse Not ItemsImpresos < maximoTotal + 1
 
             ' On the last page the totals line is drawn. The counters are reset and HasMorePages
             ' is cleared, so a later print of the same document starts again from row 0.
             If Not ItemsImpresos < maximoTotal + 1 Then
-                rresolution = 20
+                posX = 20
                 ItemsImpresos = 0
 
-                ev.Graphics.DrawLine(Pens.Gray, rresolution, lresolution, ev.MarginBounds.Width + 160, lresolution)
-                lresolution += 2
+                ev.Graphics.DrawLine(Pens.Gray, posX, posY, ev.MarginBounds.Width + 160, posY)
+                posY += 2
 
-                Drwfont10.Dispose()
-                Drwfont10 = New System.Drawing.Font("Arial", nfontsize2, FontStyle.Bold)
+                fuenteTabla.Dispose()
+                fuenteTabla = New System.Drawing.Font("Arial", nfontsize2, FontStyle.Bold)
                 ii = UBound(mtotales)
                 For col = 0 To ii
                     ' mcurr_tot is also cumulative. With Far alignment and a point, each total
                     ' ends at that x.
-                    rresolution += mcurr_tot(col)
-                    ev.Graphics.DrawString(mtotales(col), Drwfont10, _
-                                            Brushes.Black, rresolution, lresolution, cen)
+                    posX += mcurr_tot(col)
+                    ev.Graphics.DrawString(mtotales(col), fuenteTabla, _
+                                            Brushes.Black, posX, posY, fmtDerecha)
                 Next
 
-                rresolution = 20
-                lresolution += (Drwfont10.GetHeight(ev.Graphics) + 2)
-                lresolution += Drwfont10.GetHeight(ev.Graphics)
+                posX = 20
+                posY += (fuenteTabla.GetHeight(ev.Graphics) + 2)
+                posY += fuenteTabla.GetHeight(ev.Graphics)
                 Using fntpie As New System.Drawing.Font("Arial", 6, FontStyle.Regular)
-                    ev.Graphics.DrawString("Sistemas DordaBex - Servicios Versión 1.0.17 Soluciones Profesionales en Software Administrativo Comercial y Especializado.  Visitenos en www.dordabex.example", fntpie, _
-                                                     Brushes.Black, rresolution, (ev.MarginBounds.Bottom + 20))
+                    ev.Graphics.DrawString(SoftName & " Versión " & localVert & " Soluciones Profesionales en Software Administrativo Comercial y Especializado.  Visitenos en www.dordabex.example", fntpie, _
+                                                     Brushes.Black, posX, (ev.MarginBounds.Bottom + 20))
                 End Using
                 ItemsImpresos = 0
                 PAGE1 = 1
                 ev.HasMorePages = False
 
             Else
-                rresolution = 20
-                lresolution += Drwfont10.GetHeight(ev.Graphics)
+                posX = 20
+                posY += fuenteTabla.GetHeight(ev.Graphics)
 
                 ev.Graphics.DrawString("Continua en la siguiente pagina ... ", _
-                                                      Drwfont10, _
-                                                      Brushes.Black, rresolution, lresolution)
-                lresolution += Drwfont10.GetHeight(ev.Graphics)
+                                                      fuenteTabla, _
+                                                      Brushes.Black, posX, posY)
+                posY += fuenteTabla.GetHeight(ev.Graphics)
                 Using fntpie As New System.Drawing.Font("Arial", 6, FontStyle.Regular)
-                    ev.Graphics.DrawString("Sistemas DordaBex - Servicios Versión 1.0.17 Soluciones Profesionales en Software Administrativo Comercial y Especializado.  Visitenos en www.dordabex.example", fntpie, _
-                                                     Brushes.Black, rresolution, (ev.MarginBounds.Bottom + 20))
+                    ev.Graphics.DrawString(SoftName & " Versión " & localVert & " Soluciones Profesionales en Software Administrativo Comercial y Especializado.  Visitenos en www.dordabex.example", fntpie, _
+                                                     Brushes.Black, posX, (ev.MarginBounds.Bottom + 20))
                 End Using
                 ' Rows continue on the next page from ItemsImpresos.
                 PAGE1 += 1
@@ -290,7 +286,7 @@ Public Class OpcionPrint
                 ev.HasMorePages = True
             End If
             drwfont.Dispose()
-            Drwfont10.Dispose()
+            fuenteTabla.Dispose()
             Return True
         Catch ex As Exception
             ' The error is shown and the job ends on this page. The counters are reset as on the

@@ -13,8 +13,8 @@ Public Class dPdf
         Dim myDocument As New Document(PageSize.A4, 0, 0, 0, 0)
         Dim myWriter As PdfWriter, salida As System.IO.FileStream
         Dim content As PdfContentByte
-        Dim myFont6 As BaseFont
-        Dim totalpaginas As Integer
+        Dim fuenteNormal As BaseFont
+        Dim posY As Integer
         Dim TotalReg As Integer ''Total de Registros por Pagina
         Dim DGV1 As System.Windows.Forms.DataGridView
 
@@ -44,100 +44,100 @@ Public Class dPdf
 
 
             TotalReg = 0
-            ' totalpaginas is the current y position in points, not a page count. It starts at the
-            ' A4 height of 842, and each line subtracts its own spacing before drawing.
-            totalpaginas = PageSize.A4.Height
+            ' posY is the current y position in points. It starts at the A4 height of 842, and each
+            ' line subtracts its own spacing before drawing.
+            posY = PageSize.A4.Height
 
 
             ' Only the BaseFont is kept. The size 12 here does not matter, because every
             ' SetFontAndSize call gives its own size.
-            myFont6 = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.NORMAL).BaseFont
+            fuenteNormal = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.NORMAL).BaseFont
 
 
-            content.SetFontAndSize(myFont6, 12)
+            content.SetFontAndSize(fuenteNormal, 12)
             content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
-            totalpaginas = totalpaginas - 20
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString, 20, totalpaginas, 0)
+            posY = posY - 20
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString, 20, posY, 0)
 
 
             If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") Then
                 Dim jpg As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(RutaMain.ToString & Empfolder & "Serv\logo.jpg")
                 ' The image is placed by its bottom-left corner. Here 822 - 60 = 762, and the
                 ' height is scaled to 80, so the logo reaches 842, the top edge.
-                jpg.SetAbsolutePosition(500, totalpaginas - 60)
+                jpg.SetAbsolutePosition(500, posY - 60)
                 jpg.ScaleAbsoluteHeight(80)
                 jpg.ScaleAbsoluteWidth(80)
                 myDocument.Add(jpg)
             End If
 
-            content.SetFontAndSize(myFont6, 7)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Pagina " & pagina, 490, totalpaginas, 0)
+            content.SetFontAndSize(fuenteNormal, 7)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Pagina " & pagina, 490, posY, 0)
 
-            totalpaginas = totalpaginas - 10
-            content.SetFontAndSize(myFont6, 7)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, RifEmpresa.ToString, 20, totalpaginas, 0)
+            posY = posY - 10
+            content.SetFontAndSize(fuenteNormal, 7)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, RifEmpresa.ToString, 20, posY, 0)
             ' Today.Date becomes text through an implicit conversion, so its format follows the
             ' current culture.
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Today.Date, 490, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Today.Date, 490, posY, 0)
 
-            totalpaginas = totalpaginas - 15
-            content.SetFontAndSize(myFont6, 6)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, DirEmpresa.ToString, 20, totalpaginas, 0)
-            totalpaginas = totalpaginas - 10
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, TelEmpresa.ToString, 20, totalpaginas, 0)
-            totalpaginas = totalpaginas - 30
+            posY = posY - 15
+            content.SetFontAndSize(fuenteNormal, 6)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, DirEmpresa.ToString, 20, posY, 0)
+            posY = posY - 10
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, TelEmpresa.ToString, 20, posY, 0)
+            posY = posY - 30
 
-            content.SetFontAndSize(myFont6, 10)
+            content.SetFontAndSize(fuenteNormal, 10)
             content.SetColorFill(iTextSharp.text.BaseColor.BLUE)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "LISTADO DE PRODUCTOS ", 20, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "LISTADO DE PRODUCTOS ", 20, posY, 0)
 
 
             content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
-            totalpaginas = totalpaginas - 20
-            content.SetFontAndSize(myFont6, 7)
+            posY = posY - 20
+            content.SetFontAndSize(fuenteNormal, 7)
 
             ' id1 to id7 are x positions in points for the seven columns. The first four are
             ' anchored at their left edge, and the last three at their right edge.
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", id1, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Ref.", id2, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", id3, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Departamentos", id4, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Precio", id5, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Stock", id6, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Tip", id7, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", id1, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Ref.", id2, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", id3, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Departamentos", id4, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Precio", id5, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Stock", id6, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Tip", id7, posY, 0)
 
-            totalpaginas = totalpaginas - 15
+            posY = posY - 15
 
-            content.SetFontAndSize(myFont6, 7)
+            content.SetFontAndSize(fuenteNormal, 7)
 
             For Rowsel = 0 To DGV1.RowCount - 1
 
                 ' The Left calls cut the text columns to fixed lengths so they do not run into the
                 ' next column. Price, stock and type are printed in full.
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(0, Rowsel).Value, 15), id1, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(0, Rowsel).Value, 15), id1, posY, 0)
 
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(1, Rowsel).Value, 12), id2, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(1, Rowsel).Value, 12), id2, posY, 0)
 
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(2, Rowsel).Value, 75), id3, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(2, Rowsel).Value, 75), id3, posY, 0)
 
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(3, Rowsel).Value, 15), id4, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(3, Rowsel).Value, 15), id4, posY, 0)
                 'Precio
-                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(7, Rowsel).Value), id5, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(7, Rowsel).Value), id5, posY, 0)
                 'Stock
-                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(6, Rowsel).Value), id6, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(6, Rowsel).Value), id6, posY, 0)
 
                 'Tip
-                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(12, Rowsel).Value), id7, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(12, Rowsel).Value), id7, posY, 0)
 
-                totalpaginas = totalpaginas - 10
+                posY = posY - 10
                 ' The check runs after the row is drawn and its line spacing is taken, so the row
                 ' that triggers the break stays on the current page. The "continues" line and
                 ' footer then go 20 and 40 points below it.
                 If TotalReg = 60 Then
 
-                    totalpaginas = totalpaginas - 20
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Continua en la siguiente pagina ... ", id1, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Gisin 3 - Sistemas DordaBex Versión Facturación,  Impreso el " & Today.Date, id1, totalpaginas - 20, 0)
+                    posY = posY - 20
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Continua en la siguiente pagina ... ", id1, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Gisin 3 - Sistemas DordaBex Versión Facturación,  Impreso el " & Today.Date, id1, posY - 20, 0)
                     content.EndText()
 
                     myDocument.NewPage()
@@ -147,59 +147,59 @@ Public Class dPdf
 
 
                     pagina = pagina + 1
-                    totalpaginas = PageSize.A4.Height
+                    posY = PageSize.A4.Height
 
 
                     ' Font and fill colour are set again after NewPage because the new page's
                     ' content starts without the previous text state.
-                    content.SetFontAndSize(myFont6, 12)
+                    content.SetFontAndSize(fuenteNormal, 12)
                     content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
-                    totalpaginas = totalpaginas - 20
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString, 20, totalpaginas, 0)
+                    posY = posY - 20
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString, 20, posY, 0)
 
 
                     If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") Then
                         Dim jpg As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(RutaMain.ToString & Empfolder & "Serv\logo.jpg")
-                        jpg.SetAbsolutePosition(500, totalpaginas - 60)
+                        jpg.SetAbsolutePosition(500, posY - 60)
                         jpg.ScaleAbsoluteHeight(80)
                         jpg.ScaleAbsoluteWidth(80)
                         myDocument.Add(jpg)
                     End If
 
-                    content.SetFontAndSize(myFont6, 7)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Pagina " & pagina, 490, totalpaginas, 0)
-                    totalpaginas = totalpaginas - 10
-                    content.SetFontAndSize(myFont6, 7)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, RifEmpresa.ToString, 20, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Today.Date, 490, totalpaginas, 0)
+                    content.SetFontAndSize(fuenteNormal, 7)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Pagina " & pagina, 490, posY, 0)
+                    posY = posY - 10
+                    content.SetFontAndSize(fuenteNormal, 7)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, RifEmpresa.ToString, 20, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Today.Date, 490, posY, 0)
 
-                    totalpaginas = totalpaginas - 15
-                    content.SetFontAndSize(myFont6, 6)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, DirEmpresa.ToString, 20, totalpaginas, 0)
-                    totalpaginas = totalpaginas - 10
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, TelEmpresa.ToString, 20, totalpaginas, 0)
-                    totalpaginas = totalpaginas - 30
+                    posY = posY - 15
+                    content.SetFontAndSize(fuenteNormal, 6)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, DirEmpresa.ToString, 20, posY, 0)
+                    posY = posY - 10
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, TelEmpresa.ToString, 20, posY, 0)
+                    posY = posY - 30
 
-                    content.SetFontAndSize(myFont6, 10)
+                    content.SetFontAndSize(fuenteNormal, 10)
                     content.SetColorFill(iTextSharp.text.BaseColor.BLUE)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "LISTADO DE PRODUCTOS ", 20, totalpaginas, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "LISTADO DE PRODUCTOS ", 20, posY, 0)
 
 
                     content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
-                    totalpaginas = totalpaginas - 20
-                    content.SetFontAndSize(myFont6, 7)
+                    posY = posY - 20
+                    content.SetFontAndSize(fuenteNormal, 7)
 
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", id1, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Ref.", id2, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", id3, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Departamentos", id4, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Precio", id5, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Stock", id6, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Tip", id7, totalpaginas, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", id1, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Ref.", id2, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", id3, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Departamentos", id4, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Precio", id5, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Stock", id6, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Tip", id7, posY, 0)
 
-                    totalpaginas = totalpaginas - 15
+                    posY = posY - 15
 
-                    content.SetFontAndSize(myFont6, 7)
+                    content.SetFontAndSize(fuenteNormal, 7)
 
                 End If
 
@@ -211,13 +211,13 @@ Public Class dPdf
             content.SetColorFill(iTextSharp.text.BaseColor.BLUE)
             ' The separator goes 20 points below the last row. The footer follows 10 points lower,
             ' because the cursor drops 10 and the footer also draws at -20.
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "  --------------------", id1, totalpaginas - 20, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "  --------------------", id1, posY - 20, 0)
 
 
-            totalpaginas = totalpaginas - 10
+            posY = posY - 10
             content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
 
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Gisin3 - Sistemas DordaBex Versión Facturación,  Impreso el " & Today.Date, id1, totalpaginas - 20, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Gisin3 - Sistemas DordaBex Versión Facturación,  Impreso el " & Today.Date, id1, posY - 20, 0)
 
             content.EndText()
             myWriter.Flush()
@@ -255,9 +255,9 @@ Public Class dPdf
         Dim myDocument As New Document(PageSize.A4, 0, 0, 0, 0)
         Dim myWriter As PdfWriter, salida As System.IO.FileStream
         Dim content As PdfContentByte
-        Dim myFont6 As BaseFont
-        Dim myFont18 As BaseFont
-        Dim totalpaginas As Integer
+        Dim fuenteNormal As BaseFont
+        Dim fuenteNegrita As BaseFont
+        Dim posY As Integer
         Dim TotalReg As Integer ''Total de Registros por Pagina
         Dim DGV1 As System.Windows.Forms.DataGridView
 
@@ -280,112 +280,112 @@ Public Class dPdf
 
 
             TotalReg = 0
-            totalpaginas = PageSize.A4.Height
+            posY = PageSize.A4.Height
 
-            myFont6 = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.NORMAL).BaseFont
-            myFont18 = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.BOLD).BaseFont
+            fuenteNormal = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.NORMAL).BaseFont
+            fuenteNegrita = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.BOLD).BaseFont
 
-            content.SetFontAndSize(myFont6, 12)
+            content.SetFontAndSize(fuenteNormal, 12)
             content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
-            totalpaginas = totalpaginas - 20
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString, 20, totalpaginas, 0)
+            posY = posY - 20
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString, 20, posY, 0)
 
 
             If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") Then
                 Dim jpg As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(RutaMain.ToString & Empfolder & "Serv\logo.jpg")
-                jpg.SetAbsolutePosition(500, totalpaginas - 60)
+                jpg.SetAbsolutePosition(500, posY - 60)
                 jpg.ScaleAbsoluteHeight(80)
                 jpg.ScaleAbsoluteWidth(80)
                 myDocument.Add(jpg)
             End If
 
-            content.SetFontAndSize(myFont6, 7)
-            totalpaginas = totalpaginas - 10
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, RifEmpresa.ToString, 20, totalpaginas, 0)
-            totalpaginas = totalpaginas - 12
-            content.SetFontAndSize(myFont6, 6)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, DirEmpresa.ToString, 20, totalpaginas, 0)
+            content.SetFontAndSize(fuenteNormal, 7)
+            posY = posY - 10
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, RifEmpresa.ToString, 20, posY, 0)
+            posY = posY - 12
+            content.SetFontAndSize(fuenteNormal, 6)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, DirEmpresa.ToString, 20, posY, 0)
 
-            totalpaginas = totalpaginas - 10
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, TelEmpresa.ToString, 20, totalpaginas, 0)
+            posY = posY - 10
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, TelEmpresa.ToString, 20, posY, 0)
 
-            totalpaginas = totalpaginas - 20
+            posY = posY - 20
 
-            content.SetFontAndSize(myFont18, 14)
+            content.SetFontAndSize(fuenteNegrita, 14)
             content.SetColorFill(iTextSharp.text.BaseColor.BLUE)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Presupuesto", 100, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Presupuesto", 100, posY, 0)
 
             content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
 
-            content.SetFontAndSize(myFont18, 7)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Fecha: " & FechaEmite, 490, totalpaginas, 0)
+            content.SetFontAndSize(fuenteNegrita, 7)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Fecha: " & FechaEmite, 490, posY, 0)
 
-            totalpaginas = totalpaginas - 15
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Pagina " & pagina, 490, totalpaginas, 0)
+            posY = posY - 15
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Pagina " & pagina, 490, posY, 0)
 
-            totalpaginas = totalpaginas - 15
+            posY = posY - 15
 
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Cliente:", 20, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, clinti, 80, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Cliente:", 20, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, clinti, 80, posY, 0)
 
-            totalpaginas = totalpaginas - 15
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, IDPAIS.ToString & ":", 20, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, cii, 80, totalpaginas, 0)
+            posY = posY - 15
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, IDPAIS.ToString & ":", 20, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, cii, 80, posY, 0)
 
 
             ' In VB, comparing a String with Nothing treats Nothing as "", so an empty telephone
             ' also skips the label.
             If tili <> Nothing Then
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Telefono:", 150, totalpaginas, 0)
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, tili, 210, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Telefono:", 150, posY, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, tili, 210, posY, 0)
             End If
 
 
             ' An empty or Nothing seller name omits the whole "Vendedor:" pair, because of the
             ' same Nothing-as-empty comparison.
             If vendedor <> Nothing Then
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Vendedor:", 350, totalpaginas, 0)
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, vendedor, 420, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Vendedor:", 350, posY, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, vendedor, 420, posY, 0)
             End If
 
-            totalpaginas = totalpaginas - 15
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Dirección:", 20, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, diri, 80, totalpaginas, 0)
+            posY = posY - 15
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Dirección:", 20, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, diri, 80, posY, 0)
 
-            totalpaginas = totalpaginas - 20
+            posY = posY - 20
 
-            content.SetFontAndSize(myFont18, 8)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Cantidad", 55, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", 70, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", 140, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Precio " & Mone.ToString, 450, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Sub Total " & Mone.ToString, 520, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, IVAPAIS.ToString, 550, totalpaginas, 0)
-            totalpaginas = totalpaginas - 15
+            content.SetFontAndSize(fuenteNegrita, 8)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Cantidad", 55, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", 70, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", 140, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Precio " & Mone.ToString, 450, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Sub Total " & Mone.ToString, 520, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, IVAPAIS.ToString, 550, posY, 0)
+            posY = posY - 15
 
-            content.SetFontAndSize(myFont6, 7)
+            content.SetFontAndSize(fuenteNormal, 7)
 
             For Rowsel = 0 To DGV1.RowCount - 1
 
-                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Left(DGV1.Item(0, Rowsel).Value, 15), 55, totalpaginas, 0)
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(1, Rowsel).Value, 12), 70, totalpaginas, 0)
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(2, Rowsel).Value, 75), 140, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Left(DGV1.Item(0, Rowsel).Value, 15), 55, posY, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(1, Rowsel).Value, 12), 70, posY, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(DGV1.Item(2, Rowsel).Value, 75), 140, posY, 0)
 
-                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(3, Rowsel).Value), 450, totalpaginas, 0)
-                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(4, Rowsel).Value), 520, totalpaginas, 0)
-                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(5, Rowsel).Value), 550, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(3, Rowsel).Value), 450, posY, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(4, Rowsel).Value), 520, posY, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, (DGV1.Item(5, Rowsel).Value), 550, posY, 0)
 
-                totalpaginas = totalpaginas - 10
+                posY = posY - 10
 
                 ' Quotation pages break after 30 rows. Continuation pages repeat only the date,
                 ' page number and column headings, not the company block or customer data.
                 If TotalReg = 30 Then
 
-                    totalpaginas = totalpaginas - 20
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Continua en la siguiente pagina ... ", 20, totalpaginas, 0)
+                    posY = posY - 20
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Continua en la siguiente pagina ... ", 20, posY, 0)
                     ' The footer goes 20 points under the "continues" line, near the bottom of a
                     ' full page.
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Gisin 3 - Sistemas DordaBex Versión Facturación,  Impreso el " & Today.Date, 20, totalpaginas - 20, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Gisin 3 - Sistemas DordaBex Versión Facturación,  Impreso el " & Today.Date, 20, posY - 20, 0)
                     content.EndText()
 
                     myDocument.NewPage()
@@ -395,27 +395,27 @@ Public Class dPdf
 
 
                     pagina = pagina + 1
-                    totalpaginas = PageSize.A4.Height
+                    posY = PageSize.A4.Height
 
 
                     content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
-                    totalpaginas = totalpaginas - 20
+                    posY = posY - 20
 
-                    content.SetFontAndSize(myFont18, 7)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Fecha: " & FechaEmite, 490, totalpaginas, 0)
-                    totalpaginas = totalpaginas - 15
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Pagina " & pagina, 490, totalpaginas, 0)
-                    totalpaginas = totalpaginas - 20
-                    content.SetFontAndSize(myFont18, 8)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Cantidad", 55, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", 70, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", 140, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Precio " & Mone.ToString, 450, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Sub Total " & Mone.ToString, 520, totalpaginas, 0)
-                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, IVAPAIS.ToString, 550, totalpaginas, 0)
-                    totalpaginas = totalpaginas - 15
+                    content.SetFontAndSize(fuenteNegrita, 7)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Fecha: " & FechaEmite, 490, posY, 0)
+                    posY = posY - 15
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Pagina " & pagina, 490, posY, 0)
+                    posY = posY - 20
+                    content.SetFontAndSize(fuenteNegrita, 8)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Cantidad", 55, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Codigo", 70, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Descripción", 140, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Precio " & Mone.ToString, 450, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, "Sub Total " & Mone.ToString, 520, posY, 0)
+                    content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, IVAPAIS.ToString, 550, posY, 0)
+                    posY = posY - 15
 
-                    content.SetFontAndSize(myFont6, 7)
+                    content.SetFontAndSize(fuenteNormal, 7)
 
                 End If
                 TotalReg = TotalReg + 1
@@ -425,21 +425,21 @@ Public Class dPdf
             ' rows push the totals lower. For example, 5 rows on page one leave the cursor at 625,
             ' and 625 - (25 * 15) = 250. A page filled to TotalReg = 30 adds no drop. With no rows
             ' at all, TotalReg is 0 and the drop is 450.
-            totalpaginas = totalpaginas - ((30 - TotalReg) * 15)
+            posY = posY - ((30 - TotalReg) * 15)
 
             ' Arithmetic binds tighter than &, so this prints RowCount minus one after the text.
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Total Items " & DGV1.RowCount - 1, 20, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Total Items " & DGV1.RowCount - 1, 20, posY, 0)
 
-            content.SetFontAndSize(myFont6, 9)
-            totalpaginas = totalpaginas - 20
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "SUB TOTAL: ", 250, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Format(SubTotal, "#,##0.00"), 550, totalpaginas, 0)
+            content.SetFontAndSize(fuenteNormal, 9)
+            posY = posY - 20
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "SUB TOTAL: ", 250, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Format(SubTotal, "#,##0.00"), 550, posY, 0)
 
-            totalpaginas = totalpaginas - 20
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "TOTAL EXENTO: ", 250, totalpaginas, 0)
-            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Format(bea, "#,##0.00"), 550, totalpaginas, 0)
+            posY = posY - 20
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "TOTAL EXENTO: ", 250, posY, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_RIGHT, Format(bea, "#,##0.00"), 550, posY, 0)
 
-            totalpaginas = totalpaginas - 20
+            posY = posY - 20
 
             content.EndText()
             myWriter.Flush()
@@ -471,21 +471,20 @@ Public Class dPdf
         Dim myDocument As New Document(PageSize.A4, 0, 0, 0, 0)
         Dim myWriter As PdfWriter, salida As System.IO.FileStream
         Dim content As PdfContentByte
-        Dim myFont6 As BaseFont
-        Dim myFont18 As BaseFont
-        Dim totalpaginas As Integer
+        Dim fuenteNormal As BaseFont
+        Dim fuenteNegrita As BaseFont
+        Dim posY As Integer
         Dim TotalReg As Integer ''Total de Registros por Pagina
         Dim im As iTextSharp.text.Image
 
 
         Dim pagina As Integer = 1
 
-        Dim Volv() As String
-        ReDim Volv(24)
-        ' Split replaces the array from the ReDim above, so Volv has exactly as many entries as
-        ' DETPAGO has tab-separated fields. Fields 0 to 16 are read below. With fewer fields the
-        ' indexing throws inside the Try, the partial file is deleted and False is returned.
-        Volv = Split(DETPAGO, Chr(9))
+        Dim campos() As String
+        ' campos has exactly as many entries as DETPAGO has tab-separated fields. Fields 0 to 16
+        ' are read below. With fewer fields the indexing throws inside the Try, the partial file
+        ' is deleted and False is returned.
+        campos = Split(DETPAGO, Chr(9))
         Try
             salida = New System.IO.FileStream(NombreArchivo, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.None)
             myWriter = PdfWriter.GetInstance(myDocument, salida)
@@ -498,156 +497,156 @@ Public Class dPdf
 
 
             TotalReg = 0
-            totalpaginas = PageSize.A4.Height
+            posY = PageSize.A4.Height
 
-            myFont6 = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.NORMAL).BaseFont
-            myFont18 = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.BOLD).BaseFont
+            fuenteNormal = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.NORMAL).BaseFont
+            fuenteNegrita = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.BOLD).BaseFont
 
-            content.SetFontAndSize(myFont18, 12)
+            content.SetFontAndSize(fuenteNegrita, 12)
             content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
-            totalpaginas = totalpaginas - 20
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString, 20, totalpaginas, 0)
+            posY = posY - 20
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString, 20, posY, 0)
 
             If My.Computer.FileSystem.FileExists(RutaMain.ToString & Empfolder & "Serv\logo.jpg") Then
                 Dim jpg As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(RutaMain.ToString & Empfolder & "Serv\logo.jpg")
                 ' This logo sits 70 below the name line: 822 - 70 = 752, so its 80-point height
                 ' tops out at 832.
-                jpg.SetAbsolutePosition(500, totalpaginas - 70)
+                jpg.SetAbsolutePosition(500, posY - 70)
                 jpg.ScaleAbsoluteHeight(80)
                 jpg.ScaleAbsoluteWidth(80)
                 myDocument.Add(jpg)
             End If
 
-            content.SetFontAndSize(myFont6, 7)
-            totalpaginas = totalpaginas - 10
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, IDPAIS.ToString & " " & RifEmpresa.ToString, 20, totalpaginas, 0)
-            totalpaginas = totalpaginas - 10
-            content.SetFontAndSize(myFont6, 6)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, DirEmpresa.ToString, 20, totalpaginas, 0)
+            content.SetFontAndSize(fuenteNormal, 7)
+            posY = posY - 10
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, IDPAIS.ToString & " " & RifEmpresa.ToString, 20, posY, 0)
+            posY = posY - 10
+            content.SetFontAndSize(fuenteNormal, 6)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, DirEmpresa.ToString, 20, posY, 0)
 
-            totalpaginas = totalpaginas - 10
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, TelEmpresa.ToString, 20, totalpaginas, 0)
+            posY = posY - 10
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, TelEmpresa.ToString, 20, posY, 0)
 
-            totalpaginas = totalpaginas - 20
+            posY = posY - 20
 
-            content.SetFontAndSize(myFont18, 14)
+            content.SetFontAndSize(fuenteNegrita, 14)
             content.SetColorFill(iTextSharp.text.BaseColor.BLUE)
-            totalpaginas = totalpaginas - 20
+            posY = posY - 20
             ' Val reads the leading number of field 0, and text with no leading digits gives 0.
             ' The "000000" format pads the result to six digits, so "42" prints as 000042.
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Orden de Servicio  Nº " & Format(Val(Volv(0)), "000000"), 30, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Orden de Servicio  Nº " & Format(Val(campos(0)), "000000"), 30, posY, 0)
             content.SetColorFill(iTextSharp.text.BaseColor.BLACK)
-            totalpaginas = totalpaginas - 30
-            content.SetFontAndSize(myFont18, 10)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Fecha de Orden: " & Volv(1), 30, totalpaginas, 0)
+            posY = posY - 30
+            content.SetFontAndSize(fuenteNegrita, 10)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Fecha de Orden: " & campos(1), 30, posY, 0)
 
-            totalpaginas = totalpaginas - 20
-            content.SetFontAndSize(myFont18, 10)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Cliente: ", 30, totalpaginas, 0)
+            posY = posY - 20
+            content.SetFontAndSize(fuenteNegrita, 10)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Cliente: ", 30, posY, 0)
 
-            totalpaginas = totalpaginas - 20
-            content.SetFontAndSize(myFont6, 8)
+            posY = posY - 20
+            content.SetFontAndSize(fuenteNormal, 8)
             ' Fields 2 and 16 are joined with a comma and cut to 100 characters so the line fits
             ' on the page.
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(Volv(2) & ", " & Volv(16), 100), 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 15
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Teléfono: " & Volv(3), 40, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(campos(2) & ", " & campos(16), 100), 40, posY, 0)
+            posY = posY - 15
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Teléfono: " & campos(3), 40, posY, 0)
 
-            totalpaginas = totalpaginas - 20
-            content.SetFontAndSize(myFont18, 10)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, ReplaceModo("Equipo"), 30, totalpaginas, 0)
-            totalpaginas = totalpaginas - 20
-            content.SetFontAndSize(myFont6, 8)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Volv(4), 40, totalpaginas, 0)
+            posY = posY - 20
+            content.SetFontAndSize(fuenteNegrita, 10)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, ReplaceModo("Equipo"), 30, posY, 0)
+            posY = posY - 20
+            content.SetFontAndSize(fuenteNormal, 8)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, campos(4), 40, posY, 0)
 
-            totalpaginas = totalpaginas - 20
-            content.SetFontAndSize(myFont18, 10)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Serial: ", 30, totalpaginas, 0)
-            totalpaginas = totalpaginas - 20
-            content.SetFontAndSize(myFont6, 8)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Volv(5), 40, totalpaginas, 0)
+            posY = posY - 20
+            content.SetFontAndSize(fuenteNegrita, 10)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Serial: ", 30, posY, 0)
+            posY = posY - 20
+            content.SetFontAndSize(fuenteNormal, 8)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, campos(5), 40, posY, 0)
 
-            totalpaginas = totalpaginas - 20
+            posY = posY - 20
 
-            totalpaginas = totalpaginas - 10
-            content.SetFontAndSize(myFont18, 10)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, ReplaceModo("Falla Reportada"), 30, totalpaginas, 0)
-            totalpaginas = totalpaginas - 20
-            content.SetFontAndSize(myFont6, 10)
+            posY = posY - 10
+            content.SetFontAndSize(fuenteNegrita, 10)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, ReplaceModo("Falla Reportada"), 30, posY, 0)
+            posY = posY - 20
+            content.SetFontAndSize(fuenteNormal, 10)
             ' The fault text gets two lines of 125 characters. Mid is 1-based, so position 126
             ' continues right after Left's 125 characters. Mid returns an empty line when the text
             ' is shorter, and anything past 250 characters is not shown.
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(Volv(6), 125), 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 15
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Mid(Volv(6), 126, 125), 40, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(campos(6), 125), 40, posY, 0)
+            posY = posY - 15
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Mid(campos(6), 126, 125), 40, posY, 0)
 
-            totalpaginas = totalpaginas - 15
-            content.SetFontAndSize(myFont18, 10)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, ReplaceModo("Resumen de Componentes, Accesorios, partes, etc."), 30, totalpaginas, 0)
-            totalpaginas = totalpaginas - 15
-            content.SetFontAndSize(myFont6, 8)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(Volv(7), 125), 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 15
+            posY = posY - 15
+            content.SetFontAndSize(fuenteNegrita, 10)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, ReplaceModo("Resumen de Componentes, Accesorios, partes, etc."), 30, posY, 0)
+            posY = posY - 15
+            content.SetFontAndSize(fuenteNormal, 8)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Left(campos(7), 125), 40, posY, 0)
+            posY = posY - 15
             ' The components text gets up to three lines of 125 characters. A line with no text
             ' left prints " * " instead, and anything past 375 characters is not shown.
-            If Volv(7).Length > 125 Then
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Mid(Volv(7), 126, 125), 40, totalpaginas, 0)
+            If campos(7).Length > 125 Then
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Mid(campos(7), 126, 125), 40, posY, 0)
             Else
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, " * ", 40, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, " * ", 40, posY, 0)
 
             End If
-            totalpaginas = totalpaginas - 15
-            If Volv(7).Length > 250 Then
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Mid(Volv(7), 251, 125), 40, totalpaginas, 0)
+            posY = posY - 15
+            If campos(7).Length > 250 Then
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, Mid(campos(7), 251, 125), 40, posY, 0)
             Else
-                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, " * ", 40, totalpaginas, 0)
+                content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, " * ", 40, posY, 0)
 
             End If
 
-            totalpaginas = totalpaginas - 20
-            content.SetFontAndSize(myFont18, 7)
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "CONDICIONES", 30, totalpaginas, 0)
+            posY = posY - 20
+            content.SetFontAndSize(fuenteNegrita, 7)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "CONDICIONES", 30, posY, 0)
 
-            totalpaginas = totalpaginas - 15
-            content.SetFontAndSize(myFont6, 7)
+            posY = posY - 15
+            content.SetFontAndSize(fuenteNormal, 7)
             ' Conditions 1 to 7 come from fields 8 to 14 and are always uppercased.
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "1. " & Volv(8).ToUpper, 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 12
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "2. " & Volv(9).ToUpper, 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 12
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "3. " & Volv(10).ToUpper, 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 12
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "4. " & Volv(11).ToUpper, 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 12
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "5. " & Volv(12).ToUpper, 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 12
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "6. " & Volv(13).ToUpper, 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 12
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "7. " & Volv(14).ToUpper, 40, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "1. " & campos(8).ToUpper, 40, posY, 0)
+            posY = posY - 12
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "2. " & campos(9).ToUpper, 40, posY, 0)
+            posY = posY - 12
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "3. " & campos(10).ToUpper, 40, posY, 0)
+            posY = posY - 12
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "4. " & campos(11).ToUpper, 40, posY, 0)
+            posY = posY - 12
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "5. " & campos(12).ToUpper, 40, posY, 0)
+            posY = posY - 12
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "6. " & campos(13).ToUpper, 40, posY, 0)
+            posY = posY - 12
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "7. " & campos(14).ToUpper, 40, posY, 0)
 
-            totalpaginas = totalpaginas - 20
+            posY = posY - 20
 
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Firma de Cliente:_____________________________________________/////", 60, totalpaginas, 0)
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Firma de Cliente:_____________________________________________/////", 60, posY, 0)
 
-            totalpaginas = totalpaginas - 15
+            posY = posY - 15
 
-            totalpaginas = totalpaginas - 5
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, 40, totalpaginas, 0)
-            totalpaginas = totalpaginas - 15
-            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, "Sistemas DordaBex - Servicios1.0.17", 40, totalpaginas, 0)
+            posY = posY - 5
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, NombreEmpresa.ToString & " - " & RifEmpresa.ToString & "  " & DirEmpresa.ToString & " - " & TelEmpresa.ToString, 40, posY, 0)
+            posY = posY - 15
+            content.ShowTextAligned(PdfContentByte.ALIGN_LEFT, SoftName & localVert, 40, posY, 0)
 
-            totalpaginas = totalpaginas - 15
+            posY = posY - 15
 
 
-            totalpaginas = totalpaginas - 40
+            posY = posY - 40
             Dim oCode128_CharacterSetB As New Code128_CharacterSetB
             ' The barcode uses the same Val of field 0 as the order number in the title. It is
             ' drawn as an image, positioned absolutely at x 30, below the footer lines.
             Dim codigoJpeg As New IO.MemoryStream
-            oCode128_CharacterSetB.Generate(Val(Volv(0)), True).Save(codigoJpeg, Imaging.ImageFormat.Jpeg)
+            oCode128_CharacterSetB.Generate(Val(campos(0)), True).Save(codigoJpeg, Imaging.ImageFormat.Jpeg)
             im = iTextSharp.text.Image.GetInstance(codigoJpeg.ToArray())
 
-            im.SetAbsolutePosition(30, totalpaginas - 20)
+            im.SetAbsolutePosition(30, posY - 20)
             myDocument.Add(im)
 
 
