@@ -15,7 +15,7 @@ Public Class Correo
         Dim servidor As String
         Dim puerto As Integer
         Dim miuser As String
-        Dim rc As String
+        Dim clave As String
         Dim dat As String
         Dim MyMailMessage As MailMessage
         Dim secure As Short
@@ -25,16 +25,16 @@ Public Class Correo
             servidor = "smtp.gmail.com"
             puerto = 587
             miuser = ""
-            rc = ""
+            clave = ""
             secure = 0
         Else
-            Dim mdat(8) As String
+            Dim mdat() As String
             mdat = Split(dat & "|" & 1, "|")
             f_desde = mdat(0)
             servidor = mdat(1)
             puerto = mdat(2)
             miuser = mdat(3)
-            rc = mdat(4)
+            clave = mdat(4)
             If para = "" Then
                 para = mdat(5)
             End If
@@ -61,7 +61,7 @@ Public Class Correo
             End If
             Using smtp As New System.Net.Mail.SmtpClient(servidor, puerto)
                 smtp.EnableSsl = secure
-                smtp.Credentials = New NetworkCredential(miuser, rc)
+                smtp.Credentials = New NetworkCredential(miuser, clave)
                 smtp.Send(MyMailMessage)
             End Using
             Enviar_correo = True

@@ -28,7 +28,7 @@ Partial Public Class setup
         Else
             Label20.Text = "Numero de Orden Integrado (IDDDMMYYYHHSSID)"
         End If
-        Label69.Text = "1.0.17"
+        Label69.Text = localVert
 
         cmbmodalidad.Items.Clear()
         cmbmodalidad.Items.Add("Modo Taller de Servicio")
@@ -109,15 +109,15 @@ Partial Public Class setup
 
     Private Sub CONF_LOCAL()
 
-        Dim arok As String = RutaMain.ToString & Empfolder & "Engines\" & Yosoy & "_con.ini"
+        Dim rutapath As String = RutaMain.ToString & Empfolder & "Engines\" & Yosoy & "_con.ini"
 
-        Dim fdead(30) As String
+        Dim ln(30) As String
 
         Dim numfi3 As Short = FreeFile()
-        Dim yow As Integer
+        Dim i As Integer
         Try
 
-            FileOpen(numfi3, arok, OpenMode.Input)
+            FileOpen(numfi3, rutapath, OpenMode.Input)
 
 
             ' The array holds 31 lines; a longer file throws inside the loop, so none of the
@@ -126,23 +126,23 @@ Partial Public Class setup
 
                 ' Mid from position 2 drops the leading "Ü" marker that CONF_LOCAL_closed writes
                 ' on every line, so a bare "Ü" line reads back as an empty string.
-                fdead(yow) = Mid(LineInput(numfi3), 2)
+                ln(i) = Mid(LineInput(numfi3), 2)
 
 
-                yow += 1
+                i += 1
             Loop
 
-            cmbrecibos.Text = fdead(0)
-            cmbinforme.Text = fdead(1)
+            cmbrecibos.Text = ln(0)
+            cmbinforme.Text = ln(1)
             ' The text is converted to the control's numeric Value; an empty, non-numeric or
             ' out-of-range value throws, which skips NucopiasInf while the two combo choices above
             ' stay applied.
-            nucopiaRec.Value = fdead(2)
-            NucopiasInf.Value = fdead(3)
+            nucopiaRec.Value = ln(2)
+            NucopiasInf.Value = ln(3)
 
             If cmbrecibos.Text = "" Then cmbrecibos.Text = "Tipo I Media Carta"
             If cmbinforme.Text = "" Then cmbinforme.Text = "Informe II Carta"
-            yow = 0
+            i = 0
 
 
             FileClose(numfi3)
@@ -155,12 +155,12 @@ Partial Public Class setup
 
     End Sub
     Private Sub CONF_LOCAL_closed()
-        Dim arok As String = RutaMain.ToString & Empfolder & "Engines\" & Yosoy & "_con.ini"
+        Dim rutapath As String = RutaMain.ToString & Empfolder & "Engines\" & Yosoy & "_con.ini"
         Try
 
 
             ' This uses the fixed file number 1 rather than FreeFile as CONF_LOCAL does.
-            FileOpen(1, arok, OpenMode.Output)
+            FileOpen(1, rutapath, OpenMode.Output)
 
 
 
@@ -223,16 +223,16 @@ Partial Public Class setup
 
         Dim xpos As New Prod_listados
 
-        Dim zipcURRNy As Integer = xpos.Dev_Code_Countries_IntegratedINT(nnombreCountry)
+        Dim codigoPais As Integer = xpos.Dev_Code_Countries_IntegratedINT(nnombreCountry)
 
-        RellenarDataCountry_ByID(zipcURRNy)
+        RellenarDataCountry_ByID(codigoPais)
 
     End Sub
-    Sub RellenarDataCountry_ByID(piasss As Integer)
+    Sub RellenarDataCountry_ByID(codigoPais As Integer)
 
         Dim xpos As New Prod_listados
         Dim xdata As DataCountryIntegred
-        xdata = xpos.Dev_Data_Integrated_Countries(piasss)
+        xdata = xpos.Dev_Data_Integrated_Countries(codigoPais)
         lblidcountry.Text = xdata.codigoNumPaisSTR
         cmbcountry.Text = xdata.nombrPaisSTR
     End Sub

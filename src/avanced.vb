@@ -11,7 +11,7 @@ Public Class avanced
     ''' <summary>
     ''' Counts failed deletes in PARAMETROS. Nothing shown here resets it.
     ''' </summary>
-    Dim azucar As Integer
+    Dim fallos As Integer
 
     Private Sub SalirToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalirToolStripMenuItem.Click
         ' A form opened with ShowDialog is only hidden by Close, so Dispose is what releases it.
@@ -214,25 +214,25 @@ Public Class avanced
     ''' on its own, so a missing year does not stop later ones.
     ''' </summary>
     Public Sub delete_folder()
-        Dim l2, k2 As Integer
-        l2 = Today.Year
-        For k2 = 2008 To l2
+        Dim anioActual, anio As Integer
+        anioActual = Today.Year
+        For anio = 2008 To anioActual
             Try
-                My.Computer.FileSystem.DeleteDirectory(RutaMain.ToString + Empfolder + "Ventas\" & k2, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                My.Computer.FileSystem.DeleteDirectory(RutaMain.ToString + Empfolder + "Ventas\" & anio, FileIO.DeleteDirectoryOption.DeleteAllContents)
             Catch ex1 As Exception
             End Try
         Next
     End Sub
 
     ''' <summary>
-    ''' chichas picks a category from 1 to 7; any other value only toggles Timer1. fechaA is
+    ''' categoria picks a category from 1 to 7; any other value only toggles Timer1. fechaA is
     ''' normalized with Val, so "abc" becomes "0".
     ''' </summary>
-    Private Sub PARAMETROS(chichas As String, fechaA As String)
+    Private Sub PARAMETROS(categoria As String, fechaA As String)
         'FechaA   = -----YEAR
         fechaA = Val(fechaA).ToString()
         Timer1.Enabled = True
-        If Val(chichas) = 1 Then
+        If Val(categoria) = 1 Then
             ' For a stored value like dd/mm/yyyy, SUBSTRING(col,7,11) yields the four year
             ' characters. Any trailing text prevents the match.
             If CrearVarios("delete from ventas where substring(fdate,7,11)='" & fechaA & "';", 0) Then
@@ -243,9 +243,9 @@ Public Class avanced
                 Catch ex1 As Exception
                 End Try
             Else
-                azucar = azucar + 1
+                fallos = fallos + 1
             End If
-        ElseIf Val(chichas) = 2 Then
+        ElseIf Val(categoria) = 2 Then
             ' lista_compras is deleted only if lbcompras succeeds. Files are removed only if both
             ' succeed.
             If CrearVarios("delete from lbcompras where substring(lbfecha,7,11)='" & fechaA & "';", 0) Then
@@ -253,31 +253,31 @@ Public Class avanced
                     EBorrar(RutaMain.ToString + Empfolder + "Servicios\", "*.dat", fechaA)
                 End If
             Else
-                azucar = azucar + 1
+                fallos = fallos + 1
             End If
-        ElseIf Val(chichas) = 3 Then
+        ElseIf Val(categoria) = 3 Then
             If CrearVarios("delete from lista_gastos where substring(gfecha,7,11)='" & fechaA & "';", 0) Then
                 EBorrar(RutaMain.ToString + Empfolder + "Ventas\", "*.dat", fechaA)
                 ' Category 3 also clears lbcompras for the year. A failure there is counted too.
                 If CrearVarios("delete from lbcompras where substring(lbfecha,7,11)='" & fechaA & "';", 0) = False Then
-                    azucar = azucar + 1
+                    fallos = fallos + 1
                 End If
             Else
-                azucar = azucar + 1
+                fallos = fallos + 1
             End If
-        ElseIf Val(chichas) = 4 Then
+        ElseIf Val(categoria) = 4 Then
             EBorrar(RutaMain.ToString + Empfolder + "Data\", "*.res", fechaA)
             EBorrar(RutaMain.ToString + Empfolder + "Cuentas\", "*.log", fechaA)
             EBorrar(RutaMain.ToString + Empfolder + "Cuentas\", "*.Ss1", fechaA)
-        ElseIf Val(chichas) = 5 Then
+        ElseIf Val(categoria) = 5 Then
             If CrearVarios("delete from vendido_vende where substring(vfecha1,7,11)='" & fechaA & "';", 0) = False Then
-                azucar = azucar + 1
+                fallos = fallos + 1
             End If
-        ElseIf Val(chichas) = 6 Then
+        ElseIf Val(categoria) = 6 Then
             EBorrar(RutaMain.ToString + Empfolder + "Servicios\cde\", "*.prc", fechaA)
-        ElseIf Val(chichas) = 7 Then
+        ElseIf Val(categoria) = 7 Then
             If CrearVarios("delete from traslados where substring(tras_fecha,7,11)='" & fechaA & "';", 0) = False Then
-                azucar = azucar + 1
+                fallos = fallos + 1
             Else
                 EBorrar(RutaMain.ToString + Empfolder + "Cuentas\Ar", "*.dat", fechaA)
             End If
@@ -287,7 +287,7 @@ Public Class avanced
 
     ''' <summary>
     ''' Deletes top-level files whose last-modified year equals lbfecha. A missing folder counts as
-    ''' nothing to delete; any other failure is shown and counted in azucar.
+    ''' nothing to delete; any other failure is shown and counted in fallos.
     ''' </summary>
     Sub EBorrar(ByVal diral As String, ByVal ext As String, lbfecha As String)
         Try
@@ -304,7 +304,7 @@ Public Class avanced
         Catch ex As IO.DirectoryNotFoundException
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error al eliminar archivos")
-            azucar = azucar + 1
+            fallos = fallos + 1
         End Try
     End Sub
 

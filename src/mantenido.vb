@@ -5,7 +5,7 @@ Imports System.Security.Cryptography
 Public Class mantenido
     Private patron_busqueda As String = "ABCDEFGHIJKLMNÑOPQRSTVWXYZabcdefghijklmnñopqrstvwxyz1234567890! Ü\#"
     Private Patron_encripta As String = "S4BjDkfEMF6GWOH7RIJKCALNÑ2PQTV1XYZia8bc0deg9hlmn3ñop5qrstvwzxy£Éçãø"
-    Public Function Enviar_correo(para As String, asunto As String, ccuerpo As String, Optional ByVal pio As Boolean = False, Optional ByVal adjunto As String = Nothing) As Boolean
+    Public Function Enviar_correo(para As String, asunto As String, ccuerpo As String, Optional ByVal usarDestinoGuardado As Boolean = False, Optional ByVal adjunto As String = Nothing) As Boolean
 
         Dim De As String
         Dim serv As String
@@ -22,7 +22,7 @@ Public Class mantenido
             pss = ""
         Else
 
-            Dim arrSplitstr(6) As String
+            Dim arrSplitstr() As String
             arrSplitstr = Split(decorreo, "¦")
 
             De = arrSplitstr(0)
@@ -30,7 +30,7 @@ Public Class mantenido
             puert = CInt(arrSplitstr(2))
             mau = arrSplitstr(3)
             pss = arrSplitstr(4)
-            If pio = True Then para = arrSplitstr(5)
+            If usarDestinoGuardado = True Then para = arrSplitstr(5)
 
         End If
 
@@ -103,14 +103,14 @@ Public Class mantenido
 
     End Function
     Friend Function Open_Correo() As String
-        Dim query As String = ""
+        Dim ldato As String = ""
         Try
             FileOpen(1, RutaMain.ToString & Empfolder & "data\smail1.dbf", OpenMode.Input)
             Do Until EOF(1)
-                query = Mid(LineInput(1), 2)
+                ldato = Mid(LineInput(1), 2)
             Loop
             FileClose(1)
-            Return query
+            Return ldato
         Catch ex As Exception
             FileClose(1)
             Return Nothing

@@ -101,8 +101,8 @@ Partial Public Class setup
     ''' 0 gives the service-workshop mode. Any other value, negative included, gives job-control
     ''' mode.
     ''' </summary>
-    Private Function Get_ModeWork(ByVal alum As Integer) As String
-        If alum = 0 Then
+    Private Function Get_ModeWork(ByVal modo As Integer) As String
+        If modo = 0 Then
             Return "Modo Taller de Servicio"
         Else
             Return "Modo Control de Trabajos"
@@ -166,9 +166,9 @@ Partial Public Class setup
         cmbmonedasimbolo.Enabled = True
         cmbmoneda.Enabled = True
         ' Loading the form sets Text on tx1, tx2, tx3, txtseriea and txtprefijo. That fires the
-        ' TextChanged handlers, which set eloi True, so unlocking clears the flag. Only later
+        ' TextChanged handlers, which set secuenciasCambiadas True, so unlocking clears the flag. Only later
         ' edits mark the form changed.
-        eloi = False
+        secuenciasCambiadas = False
     End Sub
 
 #End Region
@@ -273,11 +273,11 @@ Partial Public Class setup
     End Sub
 
     Private Sub OCONdiciones()
-        Dim Sct(12) As String
+        Dim Sct() As String
         ' An empty ln1 leaves the seven condition lines as they are.
         If ln1.ToString.Length < 1 Then Exit Sub
-        ' Split replaces the 13-slot array with one sized by the tab count. With fewer than seven
-        ' fields, the missing index is caught and the earlier lines are already set.
+        ' With fewer than seven fields, the missing index is caught and the earlier lines are
+        ' already set.
         Sct = Split(ln1.ToString, vbTab)
         Try
             txtlinea1.Text = Sct(0)
@@ -335,14 +335,14 @@ Partial Public Class setup
 
         Dim C As New Correo
         Label30.Text = ""
-        Dim Sfrom As String
+        Dim datosCorreo As String
 
         ' Field layout is 0 user, 1 server, 2 port, 3 user, 4 password, 5 recipient, and 6 to 8
         ' the SSL state as 0 or 1. AbrirCF_CorreoLocal reads fields 1 to 6 by position, so the
         ' order must stay the same in both places.
-        Sfrom = txthostuser.Text & "|" & txtstmp.Text & "|" & txtmailport.Text & "|" & txthostuser.Text & "|" & txthostpassword.Text & "|" & txtrecip.Text & "|" & chkssl.CheckState & "|" & chkssl.CheckState & "|" & chkssl.CheckState
+        datosCorreo = txthostuser.Text & "|" & txtstmp.Text & "|" & txtmailport.Text & "|" & txthostuser.Text & "|" & txthostpassword.Text & "|" & txtrecip.Text & "|" & chkssl.CheckState & "|" & chkssl.CheckState & "|" & chkssl.CheckState
 
-        If C.Save_Correo(Sfrom) = True Then
+        If C.Save_Correo(datosCorreo) = True Then
             MsgBox("¡Configuración almacenada Satisfactoriamente!", MsgBoxStyle.Information, "Configuración de Correo")
             ' The saved settings are reloaded into the form before the page header is written to
             ' the Servicios folder.
@@ -365,27 +365,27 @@ Partial Public Class setup
         Return ccs.ToString
     End Function
 
-    Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles tx3.TextChanged
+    Private Sub tx3_TextChanged(sender As Object, e As EventArgs) Handles tx3.TextChanged
         ' Any non-numeric text, including an empty box, becomes 0. Setting Text re-enters this
         ' handler once, and "0" passes the check.
         If IsNumeric(tx3.Text) = False Then tx3.Text = 0
-        eloi = True
+        secuenciasCambiadas = True
     End Sub
 
     Private Sub txtseriea_TextChanged(sender As Object, e As EventArgs) Handles txtseriea.TextChanged
         If IsNumeric(txtseriea.Text) = False Then txtseriea.Text = 0
-        eloi = True
+        secuenciasCambiadas = True
     End Sub
 
     Private Sub tx1_TextChanged(sender As Object, e As EventArgs) Handles tx1.TextChanged
         If IsNumeric(tx1.Text) = False Then tx1.Text = 0
-        eloi = True
+        secuenciasCambiadas = True
     End Sub
 
 
     Private Sub tx2_TextChanged(sender As Object, e As EventArgs) Handles tx2.TextChanged
         If IsNumeric(tx2.Text) = False Then tx2.Text = 0
-        eloi = True
+        secuenciasCambiadas = True
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
@@ -416,11 +416,11 @@ Partial Public Class setup
 
         Dim C As New Correo
 
-        Dim Sfrom As String
+        Dim datosCorreo As String
         ' Same field layout as the save link. The test message is sent only after the settings are
         ' stored.
-        Sfrom = txthostuser.Text & "|" & txtstmp.Text & "|" & txtmailport.Text & "|" & txthostuser.Text & "|" & txthostpassword.Text & "|" & txtrecip.Text & "|" & chkssl.CheckState & "|" & chkssl.CheckState & "|" & chkssl.CheckState
-        If C.Save_Correo(Sfrom) = True Then
+        datosCorreo = txthostuser.Text & "|" & txtstmp.Text & "|" & txtmailport.Text & "|" & txthostuser.Text & "|" & txthostpassword.Text & "|" & txtrecip.Text & "|" & chkssl.CheckState & "|" & chkssl.CheckState & "|" & chkssl.CheckState
+        If C.Save_Correo(datosCorreo) = True Then
             ' If saving the settings fails, no message is sent and nothing is shown.
             If C.Enviar_correo("", "Verificando Estado de Configuración Gisin3", "Correo enviado para prueba de: " & NombreEmpresa.ToString, "", "") = True Then
                 MsgBox("¡Correo enviado Satisfactoriamente!", MsgBoxStyle.Information, "Configuración de Correo")
@@ -446,10 +446,9 @@ Partial Public Class setup
                 txtrecip.Text = ""
                 chkssl.CheckState = CheckState.Unchecked
             Else
-                Dim extm(6) As String
-                ' Split returns its own array, so the declared size has no effect. If there are
-                ' fewer than seven fields, the empty Catch leaves the later boxes with their
-                ' previous values.
+                Dim extm() As String
+                ' If there are fewer than seven fields, the empty Catch leaves the later boxes with
+                ' their previous values.
                 extm = Split(Scmm, "|")
                 ' The sender shown is field 3, the user name, because the saved string holds no
                 ' separate sender field.
@@ -470,7 +469,7 @@ Partial Public Class setup
     End Sub
 
     Private Sub txtprefijo_TextChanged(sender As Object, e As EventArgs) Handles txtprefijo.TextChanged
-        eloi = True
+        secuenciasCambiadas = True
     End Sub
 
 End Class

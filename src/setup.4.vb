@@ -142,7 +142,7 @@ ln1.ToString & vbTab &
         End If
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles TlSoporte.Click
+    Private Sub TlSoporte_Click(sender As Object, e As EventArgs) Handles TlSoporte.Click
         PartnerKey.ShowDialog()
         ' The support panel opens only when SopDeclneNot is set after the PartnerKey dialog
         ' closes.
@@ -173,13 +173,13 @@ ln1.ToString & vbTab &
         CONF_LOCAL_closed()
 
         Dim corre As New Correo
-        Dim IsSQLconsult As String
+        Dim sqlFijos As String
 
         ' Name, registration and address lose their single quotes before escaping. Every other
         ' text field is only escaped. Check boxes are written as their numeric CheckState value,
         ' where 0 is unchecked and 1 is checked.
-        IsSQLconsult = "UPDATE fijos SET " &
-                    "hempresaf='" & SqlTexto(Replace(UCase(Me.txtnameenpresa.Text.ToUpper()), "'", "")) & "'," &
+        sqlFijos = "UPDATE fijos SET " &
+                    "hempresaf='" & SqlTexto(Replace(Me.txtnameenpresa.Text.ToUpper(), "'", "")) & "'," &
                     "hregistro ='%" & SqlTexto(corre.EncriptarCadena(Replace(Me.txtrifempresa.Text.ToUpper(), "'", ""))) & "'," &
                     "hdireccion ='" & SqlTexto(Replace(Me.txtdireccione.Text, "'", "")) & "'," &
                     "htelefono ='" & SqlTexto(Me.txttelefonoe.Text) & "'," &
@@ -196,15 +196,15 @@ ln1.ToString & vbTab &
                     "hyesido =" & Me.chkorden1.CheckState & "," &
                     "hidpais ='" & SqlTexto(Me.cmbrif.Text) & "' , " &
                     "hcountry =" & Val(Me.lblidcountry.Text) & ","
-        IsSQLconsult = IsSQLconsult & "hfmone1 ='" & SqlTexto(Me.cmbmoneda.Text) & "' , " &
+        sqlFijos = sqlFijos & "hfmone1 ='" & SqlTexto(Me.cmbmoneda.Text) & "' , " &
                     "hmonsim ='" & SqlTexto(Me.cmbmonedasimbolo.Text) & "'," &
                     "hcorreo1 = '" & SqlTexto(Me.txtrecip.Text) & "'," &
                     "hserial ='" & Me.chkserial.CheckState & "' ;"
 
 
-        If CrearVarios(IsSQLconsult, 0) Then
+        If CrearVarios(sqlFijos, 0) Then
 
-            If eloi Then
+            If secuenciasCambiadas Then
                 ' This check runs only after the main UPDATE has succeeded, so leaving here keeps
                 ' the company settings saved. It skips the sequence update, the condition lines
                 ' and the reload. The new number is compared with the one held in tx1.Tag, and Val
@@ -389,20 +389,4 @@ ln1.ToString & vbTab &
             MsgBox("¡Cambio No Realizado!", vbExclamation, "Cambio No Realizado")
         End If
     End Sub
-End Class
-Public Class SoportePrivAction
-    Public Function YouClearPasword() As Boolean
-        ' Resets every user whose permisos is not 'soporte': the password becomes the MySQL
-        ' SHA2-256 hash of a fixed four-digit value, logsg becomes 25, and permisos becomes 200
-        ' '1' characters.
-        Dim Sttxt As Boolean = CrearVarios("UPDATE usuarios SET password=SHA2('" & "0000" & "',256),logsg =25, permisos ='" & StrDup(200, "1") & "' where permisos <>'soporte'", 0)
-        Return Sttxt
-    End Function
-    Public Function UpGradeDataBase(nxbite As Integer) As Boolean
-        ' The stored level is 17 minus the requested step, so a step of 1 writes 16 and a step of
-        ' 10 writes 7. Only the fijos row with hdecov = 10 changes.
-        Dim txtactual As Integer = CDbl("17") - nxbite
-        Dim Sttxt As Boolean = CrearVarios("UPDATE fijos SET hdbmysqlversion =' " & txtactual & "' where hdecov=10", 0)
-        Return Sttxt
-    End Function
 End Class

@@ -61,8 +61,8 @@ Partial Public Class setup
     Friend WithEvents BtnResetKets As System.Windows.Forms.Button
     Friend WithEvents Label160 As System.Windows.Forms.Label
     ''' <summary>
-    ''' Declared with Dim at class level, so it is Private to this class and starts as False. Unlike
-    ''' the fields above, it raises and handles no events.
+    ''' True once a numbering box changed; Save then also writes the sequence columns. Declared
+    ''' with Dim at class level, so it is Private to this class and starts as False.
     ''' </summary>
-    Dim eloi As Boolean
+    Dim secuenciasCambiadas As Boolean
 End Class
